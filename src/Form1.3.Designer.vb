@@ -1,0 +1,50 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ContextMenuStrip_listbox_log As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents SendToSeparateLogFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents ContextMenuStrip_listbox1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents SelectSourceDirectoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExploreSourceDirectoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RefresFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveSelectedItemsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
+    Friend WithEvents Timerblink As System.Windows.Forms.Timer
+    Friend WithEvents ListBox_log As System.Windows.Forms.ListBox
+    Friend WithEvents StatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStrip4 As System.Windows.Forms.ToolStrip
+    Friend WithEvents Button_browselogfile As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Textbox_logfilename As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ImageListfiles1 As System.Windows.Forms.ImageList
+    Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents ListView1 As System.Windows.Forms.ListView
+    Friend WithEvents ToolStrip3 As System.Windows.Forms.ToolStrip
+    Friend WithEvents Buttonremoveitemsfromlistview1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents StatusStrip2 As System.Windows.Forms.StatusStrip
+    Friend WithEvents Listview1status As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents MenuStrip3 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ComboBox_Source_Dir As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ComboBox_SourceDir_Wildcard As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ListView2 As System.Windows.Forms.ListView
+    Friend WithEvents ToolStrip6 As System.Windows.Forms.ToolStrip
+    Friend WithEvents Buttonremoveitemsfromlistview2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents StatusStrip3 As System.Windows.Forms.StatusStrip
+    Friend WithEvents Listview2status As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents MenuStrip4 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ComboBox_Destination_dir As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents buttonopentreeview As System.Windows.Forms.ToolStripButton
+    Friend WithEvents comboboxlistviewtype As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents combobox_fileimagesize As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents Labelviewtype1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents LabelImagesize1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents buttoncopyormove As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+End Class

@@ -1,0 +1,49 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SelectedFilesHiddenOFFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectedFilesSystemONToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectedFilesSystemOFFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator33 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator34 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ProgramLogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip8 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStrip7 As System.Windows.Forms.ToolStrip
+    Friend WithEvents SplitButton_consletters1 As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents UcaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LcaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SplitButton_consnumbers1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents textboxquickrenamepadding As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator36 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator35 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents button_quickreplacefilename As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel_QUICKRENAME As System.Windows.Forms.Panel
+    Friend WithEvents StatusStrip4 As System.Windows.Forms.StatusStrip
+    Friend WithEvents Label_quickrenamesample As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Button_showquickrenameoptions As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents buttonquickrenameCustomstring As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents AfterExistingFilenameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BeforeFilenameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents textboxquickrename As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents buttonquickrename As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents AllFilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectedFilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip5 As System.Windows.Forms.StatusStrip
+    Friend WithEvents NillSpacer As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Buttonquickrenamelcase As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Buttonquickrenameucase As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Button_filerenamemode As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Button_Folderrenamemode As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Button_form1stopservicemonitor As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ContextMenuStripUNDO As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ButtonUndo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MenuUndo As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,163 @@
+Imports System.IO
+Imports System.Threading
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Renames, moves or copies each file in ListView1 to the name at the same position in
+    ''' ListView2, then clears both lists. When the source and destination folders match, files are
+    ''' renamed in place. Otherwise they are moved or copied.
+    ''' </summary>
+    Private Sub Start_Rename_Process()
+        ' An empty batch leaves the progress bar, the counters and the numbering untouched.
+        If ListView1.Items.Count <= 0 Then Exit Sub
+        ToolStripProgressBar1.Visible = True
+            ToolStripProgressBar1.Maximum = ListView2.Items.Count
+            ' The count is taken before the lists are cleared, because the numbering step after
+            ' the loop needs it.
+            Dim ct As Integer = ListView2.Items.Count
+            If aresourceanddestinationequal() Then
+
+                For Each i In ListView1.Items
+
+                    ' Pairing is by position only, so both lists must have the same length and
+                    ' order.
+                    Dim s As String = ListView2.Items(ListView1.Items.IndexOf(i)).Text
+                    Dim txt As String = ComboBox_Destination_dir.Text & s
+
+                    ' Skips unchanged names and never overwrites an existing file at the target
+                    ' name.
+                    If (Not i.Text = ListView2.Items(ListView1.Items.IndexOf(i)).Text) And (Not My.Computer.FileSystem.FileExists(txt)) Then
+                        Try
+                            ' RenameFile takes a bare file name, not a path, so ListView2 entries
+                            ' must not contain folders.
+                            My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text & i.Text, ListView2.Items(ListView1.Items.IndexOf(i)).Text)
+                            ' The undo entry is written only after the rename returns without
+                            ' throwing.
+                            SAVERENAMETOUNDOLIST("R", ComboBox_Source_Dir.Text & i.Text, ComboBox_Destination_dir.Text & ListView2.Items(ListView1.Items.IndexOf(i)).Text)
+
+                            If My.Settings("LOGFILERENAMES") = True Then logitem("Renamed File [" & ComboBox_Source_Dir.Text & i.Text & "]" & "      -      [" & ComboBox_Destination_dir.Text & ListView2.Items(ListView1.Items.IndexOf(i)).Text & "]")
+
+
+                            ' Text replacement works on the file under its new name.
+                            If CheckBox_internalfilechanges.Checked Then
+                                Dim IntFileChanges As Boolean = changeinternalfileitems(txt, TextBox_findinfile.Text, TextBox_replaceinfile.Text, CheckBox_replaceentireline.Checked)
+                                If My.Settings.LOGINTERNALCHANGES = True Then
+                                    If IntFileChanges Then
+                                        logitem("Internal file change [" & ComboBox_Source_Dir.Text & i.Text & "]" & "      -      [Replaced ''" & TextBox_findinfile.Text & "'' with ''" & TextBox_replaceinfile.Text & "] " & If(CheckBox_replaceentireline.Checked, "(Entire line)", "(Replace matched text only)"))
+                                    Else
+                                        logitem("Internal file change [" & ComboBox_Source_Dir.Text & i.Text & "]" & "      -      [''" & TextBox_findinfile.Text & "'' not found, (no internal changes made)")
+                                    End If
+                                End If
+
+                            End If
+                        Catch ex As Exception
+                            ' A failure is logged and the loop carries on with the next file.
+                            If My.Settings.LOGFILEERRORS = True Then logitem("Error: Cannot rename [" & ComboBox_Source_Dir.Text & i.Text & "] to [" & txt & "] ->>" & ex.Message)
+                        End Try
+                        StatusLabel.Text = "Renaming < " & i.Text & " >"
+                        StatusStrip1.Refresh()
+                    Else
+                        If My.Settings("LOGFILEERRORS") = True Then logitem("**Skip file rename [" & ComboBox_Source_Dir.Text & i.Text & "] (No changes to filename)")
+
+                    End If
+                    ' Runs for every item, whether it was renamed, skipped or failed.
+                    applyattributestofile(txt)
+                    ToolStripProgressBar1.Increment(1)
+                    ' The counter is read from the label's leading number, so "12 Files Processed"
+                    ' becomes "13 Files Processed". The label must start with a number followed by
+                    ' a space.
+                    labelstatuslistboxlog.Text = CDbl(Split(labelstatuslistboxlog.Text, " ")(0) + 1) & " Files Processed"
+                    ' The monitor window keeps its own count, and it is advanced only while
+                    ' monitoring runs.
+                    If Timer2.Enabled Then Form2.labelmonitorlog.Text = CDbl(Split(Form2.labelmonitorlog.Text, " ")(0) + 1) & " Files Processed"
+                Next
+            Else
+                For Each i In ListView1.Items
+                    Dim s As String = ListView2.Items(ListView1.Items.IndexOf(i)).Text
+                    Dim txt As String = ComboBox_Destination_dir.Text & s
+                    ' The source must still exist and the target must be free. Existing files are
+                    ' never replaced.
+                    If My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & i.Text) And Not My.Computer.FileSystem.FileExists(txt) Then
+
+
+                        ' While monitoring is active, files are always moved, whatever the button
+                        ' says.
+                        If buttoncopyormove.Text Like "Move*" Or Timer2.Enabled Then
+                            StatusLabel.Text = "Moving & Renaming < " & i.Text & " >"
+                            StatusStrip1.Refresh()
+                            Try
+                                My.Computer.FileSystem.MoveFile(ComboBox_Source_Dir.Text & i.Text, txt)
+                                ' Move entries are recorded as "M" and copies as "C", with full
+                                ' source and target paths, so undo can tell them apart.
+                                SAVERENAMETOUNDOLIST("M", ComboBox_Source_Dir.Text & i.Text, txt)
+                                If My.Settings("LOGFILERENAMES") = True Then logitem("Moved File [" & ComboBox_Source_Dir.Text & i.Text & "]" & "      -      [" & txt & "]")
+                                If CheckBox_internalfilechanges.Checked Then
+                                    Dim IntFileChanges As Boolean = changeinternalfileitems(txt, TextBox_findinfile.Text, TextBox_replaceinfile.Text, CheckBox_replaceentireline.Checked)
+                                    If My.Settings.LOGINTERNALCHANGES = True Then
+                                        If IntFileChanges Then
+                                            logitem("Internal file change [" & txt & "]" & "      -      [Replaced ''" & TextBox_findinfile.Text & "'' with ''" & TextBox_replaceinfile.Text & "] " & If(CheckBox_replaceentireline.Checked, "(Entire line)", "(Replace matched text only)"))
+                                        Else
+                                            logitem("Internal file change [" & txt & "]" & "      -      [''" & TextBox_findinfile.Text & "'' not found, (no internal changes made)")
+                                        End If
+                                    End If
+
+                                End If
+                            Catch ex As Exception
+                                If My.Settings.LOGFILEERRORS = True Then logitem("Error: Cannot rename [" & ComboBox_Source_Dir.Text & i.Text & "] to [" & txt & "] ->>" & ex.Message)
+                            End Try
+                        Else
+
+
+                            StatusLabel.Text = "Copying & Renaming < " & i.Text & " >"
+                            StatusStrip1.Refresh()
+                            Try
+                                My.Computer.FileSystem.CopyFile(ComboBox_Source_Dir.Text & i.Text, txt)
+                                SAVERENAMETOUNDOLIST("C", ComboBox_Source_Dir.Text & i.Text, txt)
+                                If My.Settings("LOGFILERENAMES") = True Then logitem("Copied File [" & ComboBox_Source_Dir.Text & i.Text & "]" & "      -      [" & txt & "]")
+                                If CheckBox_internalfilechanges.Checked Then
+                                    Dim IntFileChanges As Boolean = changeinternalfileitems(txt, TextBox_findinfile.Text, TextBox_replaceinfile.Text, CheckBox_replaceentireline.Checked)
+                                    If My.Settings.LOGINTERNALCHANGES = True Then
+
+                                        If IntFileChanges Then
+                                            logitem("Internal file change [" & txt & "]" & "      -      [Replaced ''" & TextBox_findinfile.Text & "'' with ''" & TextBox_replaceinfile.Text & "] " & If(CheckBox_replaceentireline.Checked, "(Entire line)", "(Replace matched text only)"))
+                                        Else
+                                            logitem("Internal file change [" & txt & "]" & "      -      [''" & TextBox_findinfile.Text & "'' not found, (no internal changes made)")
+                                        End If
+                                    End If
+
+                                End If
+                            Catch ex As Exception
+                                If My.Settings.LOGFILEERRORS = True Then logitem("Error: Cannot rename [" & ComboBox_Source_Dir.Text & i.Text & "] to [" & txt & "] ->>" & ex.Message)
+                            End Try
+
+                        End If
+                    Else
+                        If My.Settings("LOGFILEERRORS") = True Then logitem("**Skipped File [" & ComboBox_Source_Dir.Text & i.Text & "] (Destination file already exists or / Source File does not exist)")
+                    End If
+                    applyattributestofile(txt)
+                    ToolStripProgressBar1.Increment(1)
+                    labelstatuslistboxlog.Text = CDbl(Split(labelstatuslistboxlog.Text, " ")(0) + 1) & " Files Processed"
+                    If Timer2.Enabled Then Form2.labelmonitorlog.Text = CDbl(Split(Form2.labelmonitorlog.Text, " ")(0) + 1) & " Files Processed"
+                Next
+
+            End If
+            ' While a folder is being monitored, numbering carries forward to the next batch. For
+            ' example, with a start of 1 and a batch of 5, the next batch starts at 6. The step
+            ' counts every listed item, including skipped ones.
+            If Form2.buttonmonitorcontrol.Text Like "*Stop*" Then
+                If (CheckBox_useconsnumsb4file.Checked = True Or CheckBox_useconslettersb4file.Checked = True) Then NumericUpDown_beginconsecwithnum1.Value = NumericUpDown_beginconsecwithnum1.Value + ct
+                If (CheckBox_useconsnumsafterfile.Checked = True Or CheckBox_useconslettersafterfile.Checked = True) Then NumericUpDown_beginconsecwithnum2.Value = NumericUpDown_beginconsecwithnum2.Value + ct
+
+            End If
+            ' Clearing both lists keeps the next batch from pairing against stale names.
+            ListView1.Items.Clear()
+            ListView2.Items.Clear()
+            GC.Collect()
+            ToolStripProgressBar1.Value = 0
+            ToolStripProgressBar1.Visible = False
+            StatusLabel.Text = "Rename Finished."
+        
+    End Sub
+
+End Class

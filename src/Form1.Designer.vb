@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents imagelisttreeview As System.Windows.Forms.ImageList
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveCurrentSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowDirectoryTreeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExpertModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RunToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StartRenameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TestRenameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents TreeView1 As System.Windows.Forms.TreeView
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox_String_Rename As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox_replaceextension As System.Windows.Forms.GroupBox
+    Friend WithEvents Button_removereplacementextensions As System.Windows.Forms.Button
+    Friend WithEvents Button_addreplacementextensions As System.Windows.Forms.Button
+    Friend WithEvents ListBox_replacementextensions As System.Windows.Forms.ListBox
+    Friend WithEvents Label_replacewith2 As System.Windows.Forms.Label
+    Friend WithEvents Label_replacestring2 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_replace_string2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_replace_string_with2 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox_filenameuppercase As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_removeallspaces As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_removeallletters As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_filenamelowercase As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_removeallnumbers As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox_replacecharacters As System.Windows.Forms.GroupBox
+    Friend WithEvents Button_addreplacementchars As System.Windows.Forms.Button
+    Friend WithEvents Button_removereplacementchars As System.Windows.Forms.Button
+    Friend WithEvents ListBox_Replacechars1 As System.Windows.Forms.ListBox
+    Friend WithEvents TextBox_replace_string As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_replace_string_with As System.Windows.Forms.TextBox
+    Friend WithEvents Label_replacewith As System.Windows.Forms.Label
+    Friend WithEvents Label_replacestring As System.Windows.Forms.Label
+    Friend WithEvents CheckBox_replaceentirefilename As System.Windows.Forms.CheckBox
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox_endstring As System.Windows.Forms.GroupBox
+End Class
