@@ -96,7 +96,7 @@ Partial Public Class Form1
             End If
             Dim SourceDirectory1 As DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(ComboBox_Source_Dir.Text)
             Dim lvwitem As ListViewItem
-            For Each Name In My.Computer.FileSystem.GetDirectories(ComboBox_Source_Dir.Text)
+            For Each Name As String In My.Computer.FileSystem.GetDirectories(ComboBox_Source_Dir.Text)
                 Dim regdir1 As DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(Name)
                 ' The empty branch skips folders that are not in the remembered list when
                 ' reloading from the last listing. Skipped folders do not advance the progress
