@@ -422,7 +422,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Form1_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         ComboBox_Source_Dir.Size = New Size(MenuStrip3.Size.Width - ComboBox_SourceDir_Wildcard.Size.Width - button_sourcedirup.Width - 24, ComboBox_Source_Dir.Size.Height)
 
         If buttoncopyormove.Visible = True Then

@@ -40,7 +40,7 @@ Partial Public Class Form1
 
         End If
     End Sub
-    Private Sub Form1_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form1_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'if we have selected to save settings to file on form shutdown, do that.
         If My.Settings.savesettingstofileonshutdown = True Then
             saveallrenamesettings(My.Settings.settingsfiletoloadatstartup)
@@ -224,7 +224,7 @@ Partial Public Class Form1
     End Sub
     Private Sub Form1_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs)
     End Sub
-    Private Sub Form1_Closed(sender As Object, e As System.EventArgs)
+    Private Sub Form1_Closed(sender As Object, e As System.EventArgs) Handles Me.FormClosed
         ' The undo list is emptied on close, so undo history never survives a restart.
         My.Settings.UNDOLIST = Nothing
         My.Settings.Save()

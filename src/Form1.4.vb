@@ -356,7 +356,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Form1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub Form1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
         ' Only file drops are accepted; for any other data Effect stays None and the cursor
         ' shows no-drop.
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
@@ -371,7 +371,7 @@ Partial Public Class Form1
     ''' Bring the window to the front after a drop. Setting TopMost on and straight off raises
     ''' it without leaving it pinned above other windows.
     ''' </summary>
-    Private Sub Form1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub Form1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
 
         Me.Show()
         Me.TopMost = True

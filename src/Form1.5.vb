@@ -187,8 +187,9 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs)
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.Title & " " & My.Application.Info.Version.ToString()
+        autopopulatelistbox2 = True
         filter_history_load()
         Source_dir_cache_locations_load()
         Destination_dir_cache_locations_load()

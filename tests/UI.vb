@@ -1,0 +1,90 @@
+Imports System.Collections.Concurrent
+Imports System.Threading
+
+''' <summary>
+''' Runs every test body on one long-lived thread, so the program's default form instances
+''' (My.Forms is per thread) and their window handles stay the same from test to test.
+''' </summary>
+Public Module UI
+    Private ReadOnly work As New BlockingCollection(Of Action)
+    Private worker As Thread
+
+    Public Sub Run(body As Action)
+        SyncLock work
+            If worker Is Nothing Then
+                worker = New Thread(Sub()
+                                        For Each a In work.GetConsumingEnumerable()
+                                            a()
+                                        Next
+                                    End Sub)
+                worker.IsBackground = True
+                worker.SetApartmentState(ApartmentState.STA)
+                worker.Start()
+            End If
+        End SyncLock
+        Dim done As New ManualResetEventSlim()
+        Dim failure As Exception = Nothing
+        work.Add(Sub()
+                     Try
+                         body()
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         done.Set()
+                     End Try
+                 End Sub)
+        done.Wait()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>The main window as the program makes it (My.Forms), shown and loaded.</summary>
+    Public Function Main() As Personal_Renamer.Form1
+        Dim f = Personal_Renamer.My.MyProject.Forms.Form1
+        If Not f.Visible Then f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>A new empty folder with the given files in it; the path ends with a separator.</summary>
+    Public Function NewFolder(ParamArray files As String()) As String
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "prtest-" & Guid.NewGuid().ToString("N")) & IO.Path.DirectorySeparatorChar
+        IO.Directory.CreateDirectory(dir)
+        For Each f In files
+            IO.File.WriteAllText(dir & f, f)
+        Next
+        Return dir
+    End Function
+
+    ''' <summary>Types text into a box of the window and presses Enter, as a person would.</summary>
+    Public Sub TypeAndEnter(box As ToolStripComboBox, text As String)
+        box.Text = text
+        PressKey(box.ComboBox, ChrW(Keys.Enter))
+    End Sub
+
+    Public Sub PressKey(target As Control, key As Char)
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {New KeyPressEventArgs(key)})
+        Application.DoEvents()
+    End Sub
+
+    Public Function Texts(list As ListView) As String()
+        Return list.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
+    End Function
+End Module
+
+''' <summary>All tests share the UI thread; at the end the windows are closed on it.</summary>
+<CollectionDefinition("UI")>
+Public Class UICollection
+    Implements ICollectionFixture(Of UIFixture)
+End Class
+
+Public Class UIFixture
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        UI.Run(Sub()
+                   For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                       f.Dispose()
+                   Next
+               End Sub)
+    End Sub
+End Class
