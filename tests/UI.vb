@@ -45,6 +45,23 @@ Public Module UI
         Return f
     End Function
 
+    ''' <summary>
+    ''' A new main window as the program makes it, on default settings with expert mode on (so no
+    ''' message box waits for a click). The windows of the test before are disposed first.
+    ''' </summary>
+    Public Function Fresh() As Personal_Renamer.Form1
+        With Personal_Renamer.My.MyProject.Forms
+            .Form2 = Nothing
+            .Form3 = Nothing
+            .AboutBox1 = Nothing
+            .Helpform = Nothing
+            .Form1 = Nothing
+        End With
+        Personal_Renamer.My.Settings.Reset()
+        Personal_Renamer.My.Settings.IMANEXPERT = True
+        Return Main()
+    End Function
+
     ''' <summary>A new empty folder with the given files in it; the path ends with a separator.</summary>
     Public Function NewFolder(ParamArray files As String()) As String
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "prtest-" & Guid.NewGuid().ToString("N")) & IO.Path.DirectorySeparatorChar
