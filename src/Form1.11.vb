@@ -418,9 +418,7 @@ skipint:
         Dim somethingremoved As Boolean = False
         If ListBox_Replacechars1.SelectedItems.Count > 0 Then
             Do While ListBox_Replacechars1.SelectedIndices.Count > 0
-                For Each removereplacer In ListBox_Replacechars1.SelectedIndices
-                    ListBox_Replacechars1.Items.RemoveAt(removereplacer)
-                Next
+                ListBox_Replacechars1.Items.RemoveAt(ListBox_Replacechars1.SelectedIndices(0))
             Loop
             somethingremoved = True
 
@@ -434,9 +432,7 @@ skipint:
         Dim somethingremoved As Boolean = False
         If ListBox_replacementextensions.SelectedItems.Count > 0 Then
             Do While ListBox_replacementextensions.SelectedIndices.Count > 0
-                For Each removereplacer In ListBox_replacementextensions.SelectedIndices
-                    ListBox_replacementextensions.Items.RemoveAt(removereplacer)
-                Next
+                ListBox_replacementextensions.Items.RemoveAt(ListBox_replacementextensions.SelectedIndices(0))
             Loop
             somethingremoved = True
         End If
