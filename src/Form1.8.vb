@@ -97,11 +97,10 @@ Partial Public Class Form1
                         If Checkbox_filetrimleft.Checked Then
                             stringtorename_no_extension = Mid(stringtorename_no_extension, NumericUpDown_trimleft.Value + 1)
                         ElseIf Checkbox_filetrimleft2.Checked Then
-                            If Len(stringtorename_no_extension) > NumericUpDown_trimleft.Value + 1 Then
+                            If Len(stringtorename_no_extension) > NumericUpDown_trimleft.Value Then
                                 ' Keeps only the first N characters (N = trim left value) of what
                                 ' follows the protected part, for example "abcdefgh" with N = 3
-                                ' gives "abc". The string is left unchanged unless it is longer
-                                ' than N + 1.
+                                ' gives "abc". A string of N characters or fewer is left unchanged.
                                 stringtorename_no_extension = StrReverse(Mid(StrReverse(stringtorename_no_extension), Len(stringtorename_no_extension) - NumericUpDown_trimleft.Value + 1)) 'make string smaller
                             End If
                         End If
@@ -125,10 +124,9 @@ Partial Public Class Form1
                             ' failing.
                             stringtorename_no_extension = StrReverse(Mid(StrReverse(stringtorename_no_extension), NumericUpDown_trimright.Value + 1))
                         ElseIf Checkbox_filetrimright2.Checked Then
-                            If Len(stringtorename_no_extension) > NumericUpDown_trimright.Value + 1 Then
+                            If Len(stringtorename_no_extension) > NumericUpDown_trimright.Value Then
                                 ' Keeps only the last N characters, for example "abcdefgh" with N
-                                ' = 3 gives "fgh". As on the left side, nothing changes unless the
-                                ' length exceeds N + 1.
+                                ' = 3 gives "fgh". As on the left side, a shorter string is kept.
                                 stringtorename_no_extension = Mid(stringtorename_no_extension, Len(stringtorename_no_extension) - NumericUpDown_trimright.Value + 1)  'make string smaller
                             End If
                         End If

@@ -265,7 +265,11 @@ Partial Public Class Form1
             ListView1.Items.Clear()
             DisableRenameStart("Source directory does not exist.")
         End If
-        checkforinvalidchars()
+        Dim message As String = ""
+        If checkforinvalidchars() Then
+            errorsfound = True
+            message = "Invalid Characters Used in Filename. "
+        End If
 
         ' Clearing the selection keeps selected rows from hiding the error color set below.
         ListView2.SelectedItems.Clear()
@@ -274,7 +278,6 @@ Partial Public Class Form1
         Dim thesame = testforsamefilenames()
         Dim empties = testforemptyfilenames()
 
-        Dim message As String = ""
         ' All three lists hold ListView2 indices. A row can be in more than one list and is then
         ' counted in each message part.
         If alreadyexists.count > 0 Then
@@ -309,7 +312,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Sub checkforinvalidchars()
+    Function checkforinvalidchars() As Boolean
 
         Dim problemtextbox As Object = Nothing
         Dim errorfound As Boolean = False
@@ -356,8 +359,8 @@ Partial Public Class Form1
             Button_addreplacementextensions.Enabled = True
 
         End If
-
-    End Sub
+        Return errorfound
+    End Function
 
     Function testforexistingfilenames()
         Dim exists As New List(Of Integer)
@@ -405,16 +408,13 @@ Partial Public Class Form1
                 ' List(Of String).Contains uses the default case-sensitive string equality, so "A"
                 ' and "a" are not reported as the same. Every occurrence of a repeated name is
                 ' flagged once. Example: names a, b, a, a give indices 0, 2, 3.
-                If Not samelist.Contains(Item.Text) Then
-                    samelist.Add(Item.Text)
-                Else
-                    ' The earlier duplicate's position is taken from samelist, which only holds
-                    ' non-empty names. It matches the ListView2 index only while no empty name
-                    ' comes before it.
+                If samelist.Contains(Item.Text) Then
+                    ' samelist holds every name in ListView2 order, so IndexOf gives the first row.
                     If Not thesame.Contains(samelist.IndexOf(Item.Text)) Then thesame.Add(samelist.IndexOf(Item.Text))
                     If Not thesame.Contains(Item.Index) Then thesame.Add(Item.Index)
                 End If
             End If
+            samelist.Add(Item.Text)
             ToolStripProgressBar1.Increment(1)
         Next
 

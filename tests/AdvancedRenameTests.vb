@@ -146,4 +146,117 @@ Public Class AdvancedRenameTests
                End Sub)
     End Sub
 
+    ''' <summary>Lists the given names in ListView1 (Details rows) and rebuilds the preview.</summary>
+    Private Shared Function PreviewOf(f As Form1, ParamArray names As String()) As String()
+        f.ListView1.Items.Clear()
+        For Each n In names
+            f.ListView1.Items.Add(New ListViewItem({n, "", "", "", "", "", ""}))
+        Next
+        f.ToolStripButton1.PerformClick()
+        Return Preview(f)
+    End Function
+
+    <Fact>
+    Public Sub RemovalSplitAndTrimRules()
+        UI.Run(Sub()
+                   Dim dir As String = Nothing
+                   Dim f = Open(dir)
+                   f.CheckBox_removeallsymbols.Checked = True
+                   Assert.Equal("abc 1.txt", f.Rename_File_string("a-b_c (1).txt"))
+                   f.CheckBox_removeallsymbols.Checked = False
+                   f.CheckBox_removeallletters.Checked = True
+                   Assert.Equal("1 .txt", f.Rename_File_string("ab1 c.txt"))
+                   f.CheckBox_removeallletters.Checked = False
+
+                   f.TextBox_stringsplitchar.Text = "_"
+                   f.TextBox_splitstringitems.Text = "3,,9,1"
+                   f.TextBox_newdelimeter.Text = "-"
+                   f.CheckBox_splitfilename.Checked = True
+                   Assert.Equal("beach-2021.jpg", f.Rename_File_string("2021_trip_beach.jpg"))
+                   f.TextBox_splitstringitems.Text = "1,2,3"
+                   Assert.Equal("a-b", f.Rename_File_string("_a_b"))
+                   f.TextBox_splitstringitems.Text = "3,1"
+                   f.TextBox_newdelimeter.Text = ""
+                   Assert.Equal("beach2021", f.Rename_File_string("2021_trip_beach"))
+                   f.TextBox_splitstringitems.Text = "9"
+                   Assert.Equal(".jpg", f.Rename_File_string("2021_trip_beach.jpg"))
+                   f.CheckBox_splitfilename.Checked = False
+
+                   f.NumericUpDown_trimleft.Value = 1
+                   f.NumericUpDown_trimstart.Value = 4
+                   f.Checkbox_filetrimleft.Checked = True
+                   Assert.Equal("IMG_001.jpg", f.Rename_File_string("IMG_0001.jpg"))
+                   f.NumericUpDown_trimstart.Value = 0
+                   f.NumericUpDown_trimleft.Value = 3
+                   f.Checkbox_filetrimleft2.Checked = True
+                   Assert.Equal("abc", f.Rename_File_string("abcdefgh"))
+                   Assert.Equal("abc", f.Rename_File_string("abcd"))
+                   Assert.Equal("ab", f.Rename_File_string("ab"))
+                   f.Checkbox_filetrimright2.Checked = True
+                   f.NumericUpDown_trimleft.Value = 0
+                   f.NumericUpDown_trimright.Value = 3
+                   Assert.Equal("fgh", f.Rename_File_string("abcdefgh"))
+                   Assert.Equal("bcd", f.Rename_File_string("abcd"))
+                   f.Checkbox_filetrimright.Checked = True
+                   f.NumericUpDown_trimright.Value = 2
+                   f.NumericUpDown_trimstart2.Value = 2
+                   Assert.Equal("abcdgh.txt", f.Rename_File_string("abcdefgh.txt"))
+                   f.NumericUpDown_trimstart2.Value = 0
+                   f.NumericUpDown_trimright.Value = 9
+                   Assert.Equal(".txt", f.Rename_File_string("abcdefgh.txt"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NumbersWithPaddingAndLettersPastZ()
+        UI.Run(Sub()
+                   Dim dir As String = Nothing
+                   Dim f = Open(dir)
+                   f.NumericUpDown_beginconsecwithnum1.Value = 9
+                   f.NumericUpDown_padbeginningnums.Value = 2
+                   f.CheckBox_useconsnumsb4file.Checked = True
+                   f.NumericUpDown_beginconsecwithnum2.Value = 26
+                   f.CheckBox_conslettercase2.Checked = True
+                   f.CheckBox_addspace2.Checked = True
+                   f.CheckBox_useconslettersafterfile.Checked = True
+                   Assert.Equal({"09x z.txt", "10y aa.txt", "11z ab.txt"}, PreviewOf(f, "x.txt", "y.txt", "z.txt"))
+                   f.CheckBox_useconslettersb4file.Checked = True
+                   f.NumericUpDown_beginconsecwithnum1.Value = 0
+                   f.NumericUpDown_beginconsecwithnum2.Value = 701
+                   f.NumericUpDown_padendingnums.Value = 3
+                   f.CheckBox_useconsnumsafterfile.Checked = True
+                   Assert.Equal({"Ax 701.txt", "By 702.txt"}, PreviewOf(f, "x.txt", "y.txt"))
+                   Assert.Equal({"ZZ", "AAA", "BA"}, {f.itl(702), f.itl(703), f.itl(53)})
+                   f.NumericUpDown_beginconsecwithnum2.Value = 7
+                   Assert.Equal({"Ax 007.txt"}, PreviewOf(f, "x.txt"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChecksMarkExistingSameEmptyAndInvalidNames()
+        UI.Run(Sub()
+                   Dim dir As String = Nothing
+                   Dim f = Open(dir, "a.txt", "b.txt")
+                   Dim bad = Personal_Renamer.My.Settings.ERRORCOLOR
+                   Assert.Equal("2 names already exist, ", f.StatusLabel.Text)
+                   Assert.False(f.buttonstartrename.Enabled)
+                   Assert.All(f.ListView2.Items.Cast(Of ListViewItem)(), Sub(i) Assert.Equal(bad, i.BackColor))
+                   f.CheckBox_removeallletters.Checked = True
+                   Assert.Equal({"", ".txt", ".txt", ""}, PreviewOf(f, "ab", "a.txt", "b.txt", "c"))
+                   Assert.Equal("2 names are the same, 2 names are empty", f.StatusLabel.Text)
+                   Assert.All(f.ListView2.Items.Cast(Of ListViewItem)(), Sub(i) Assert.Equal(bad, i.BackColor))
+                   f.CheckBox_removeallletters.Checked = False
+                   f.CheckBox_customendstring.Checked = True
+                   f.TextBox_End_String.Text = "_1"
+                   f.ToolStripButton1.PerformClick()
+                   Assert.Equal("Ready", f.StatusLabel.Text)
+                   Assert.True(f.buttonstartrename.Enabled)
+                   f.TextBox_End_String.Text = "_1?"
+                   UI.PressKey(f.TextBox_End_String, ChrW(13))
+                   Assert.Equal(bad, f.TextBox_End_String.BackColor)
+                   Assert.Equal("Invalid Characters Used in Filename. ", f.StatusLabel.Text)
+                   Assert.False(f.buttonstartrename.Enabled)
+               End Sub)
+    End Sub
+
 End Class
