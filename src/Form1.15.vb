@@ -364,10 +364,8 @@ Partial Public Class Form1
                 applyattributestofile(ComboBox_Source_Dir.Text & item.text)
             Next
             usefilesinlistview1 = True
+            ' The reload rebuilds the preview from the changed files.
             Populate_listbox1()
-            ' The preview is cleared because it was built from the files before their attributes
-            ' and dates changed.
-            ListView2.Items.Clear()
 
         End If
     End Sub

@@ -99,6 +99,7 @@ Partial Public Class Form1
                 changeinternalfileitems(ComboBox_Source_Dir.Text & item.text, cook, tobecooked, CheckBox_replaceentireline.Checked)
             Next
             usefilesinlistview1 = True
+            Populate_listbox1()
         End If
     End Sub
 

@@ -259,4 +259,111 @@ Public Class AdvancedRenameTests
                End Sub)
     End Sub
 
+    Private Shared Function Files(dir As String) As String()
+        Return IO.Directory.GetFiles(dir).Select(Function(p) IO.Path.GetFileName(p)).OrderBy(Function(n) n, StringComparer.Ordinal).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub StartRenamesInPlaceLogsAndRecordsUndo()
+        UI.Run(Sub()
+                   Dim dir As String = Nothing
+                   Dim f = Open(dir, "a.txt", "b.txt")
+                   f.TextBox_End_String.Text = "_x"
+                   f.CheckBox_customendstring.Checked = True
+                   f.buttonstartrename.PerformClick()
+                   Assert.Equal({"a_x.txt", "b_x.txt"}, Files(dir))
+                   Assert.Equal("2 Files Processed", f.labelstatuslistboxlog.Text)
+                   Assert.Equal("Rename Finished.", f.StatusLabel.Text)
+                   Assert.Empty(UI.Texts(f.ListView1))
+                   Assert.Empty(UI.Texts(f.ListView2))
+                   Assert.Contains("Renamed File [" & dir & "a.txt]      -      [" & dir & "a_x.txt]", f.ListBox_log.Items.Cast(Of String)())
+                   Assert.Contains("R>" & dir & "a_x.txt>" & dir & "a.txt", Personal_Renamer.My.Settings.UNDOLIST.Split("?"c))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StartCopiesOrMovesWithoutOverwriting()
+        UI.Run(Sub()
+                   Dim dir As String = Nothing
+                   Dim f = Open(dir, "a.txt", "b.txt")
+                   Dim dest = UI.NewFolder()
+                   UI.TypeAndEnter(f.ComboBox_Destination_dir, dest)
+                   IO.File.WriteAllText(dest & "b.txt", "kept")
+                   f.StartRenameToolStripMenuItem.PerformClick()
+                   Assert.Equal({"a.txt", "b.txt"}, Files(dir))
+                   Assert.Equal({"a.txt", "b.txt"}, Files(dest))
+                   Assert.Equal("kept", IO.File.ReadAllText(dest & "b.txt"))
+                   Assert.Contains("**Skipped File [" & dir & "b.txt] (Destination file already exists or / Source File does not exist)", f.ListBox_log.Items.Cast(Of String)())
+                   Assert.StartsWith("C>" & dest & "a.txt>" & dir & "a.txt", Personal_Renamer.My.Settings.UNDOLIST)
+                   f.buttoncopyormove.PerformClick()
+                   Assert.Equal("Move to:", f.buttoncopyormove.Text)
+                   f.CheckBox_filenameuppercase.Checked = True
+                   UI.TypeAndEnter(f.ComboBox_Source_Dir, dir)
+                   f.buttonstartrename.PerformClick()
+                   Assert.Empty(Files(dir))
+                   Assert.Equal({"A.txt", "B.txt", "a.txt", "b.txt"}, Files(dest))
+                   Assert.Equal("4 Files Processed", f.labelstatuslistboxlog.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TextInFilesDuringStartAndRunNow()
+        UI.Run(Sub()
+                   Dim dir As String = Nothing
+                   Dim f = Open(dir)
+                   IO.File.WriteAllText(dir & "a.txt", "one foo" & vbLf & "two" & vbLf)
+                   f.ToolStripButton_matchsourcedir.PerformClick()
+                   f.buttonrefreshsourcefiles.PerformClick()
+                   f.TabControl1.SelectedTab = f.TabPage5
+                   f.TextBox_findinfile.Text = "foo"
+                   f.TextBox_replaceinfile.Text = "bar"
+                   f.CheckBox_internalfilechanges.Checked = True
+                   f.TextBox_End_String.Text = "_x"
+                   f.CheckBox_customendstring.Checked = True
+                   f.buttonstartrename.PerformClick()
+                   Assert.Equal("one bar" & vbLf & "two" & vbLf, IO.File.ReadAllText(dir & "a_x.txt"))
+                   f.buttonrefreshsourcefiles.PerformClick()
+                   f.TextBox_findinfile.Text = "tw"
+                   f.TextBox_replaceinfile.Text = "three"
+                   f.CheckBox_replaceentireline.Checked = True
+                   f.Button_runinternalfilechangesnow.PerformClick()
+                   Assert.Equal("one bar" & vbLf & "three" & vbLf, IO.File.ReadAllText(dir & "a_x.txt"))
+                   Dim other = UI.NewFolder("c.txt")
+                   UI.TypeAndEnter(f.ComboBox_Source_Dir, other)
+                   Assert.Equal({"c.txt"}, UI.Texts(f.ListView1))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AttributesAndDatesDuringStartAndByTheApplyButtons()
+        UI.Run(Sub()
+                   Dim dir As String = Nothing
+                   Dim f = Open(dir, "a.txt")
+                   Dim day = New Date(2020, 1, 2)
+                   f.TabControl1.SelectedTab = f.TabPage3
+                   f.DateTimePicker_filemodified.Value = day
+                   f.CheckBox_filemodifieddate.Checked = True
+                   f.CheckBox_fileattributereadonly.Checked = True
+                   f.CheckBox_applyfileattributes.Checked = True
+                   Assert.Equal({"a.txt", "5 B", f.ListView1.Items(0).SubItems(2).Text, day.ToString, "Yes", "No", "No"},
+                                f.ListView2.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray())
+                   f.button_applyfileattribues.PerformClick()
+                   Assert.True(New IO.FileInfo(dir & "a.txt").IsReadOnly)
+                   Assert.Equal(day, IO.File.GetLastWriteTime(dir & "a.txt"))
+                   Assert.Contains("Read-Only attribute applied: [" & dir & "a.txt]", f.ListBox_log.Items.Cast(Of String)())
+                   Assert.Equal({"a.txt"}, UI.Texts(f.ListView2))
+                   f.CheckBox_fileattributereadonly.Checked = False
+                   f.DateTimePicker_filemodified.Value = day.AddDays(1)
+                   f.TextBox_End_String.Text = "_x"
+                   f.CheckBox_customendstring.Checked = True
+                   f.buttonstartrename.PerformClick()
+                   Assert.False(New IO.FileInfo(dir & "a_x.txt").IsReadOnly)
+                   Assert.Equal(day.AddDays(1), IO.File.GetLastWriteTime(dir & "a_x.txt"))
+                   f.CheckBox_fileattributereadonly.Checked = True
+                   f.buttonrefreshsourcefiles.PerformClick()
+                   f.Button_applyattributestosrcfiles.PerformClick()
+                   Assert.True(New IO.FileInfo(dir & "a_x.txt").IsReadOnly)
+               End Sub)
+    End Sub
+
 End Class
