@@ -241,8 +241,6 @@ nextitemdir:
             Populate_listbox2_foldermode()
         ElseIf autopopulatelistbox2 = True Then
 
-            ComboBox_Destination_dir.BackColor = Color.FromKnownColor(KnownColor.Window)
-
             If My.Computer.FileSystem.DirectoryExists(ComboBox_Source_Dir.Text) = False Then
                 ComboBox_Destination_dir.Enabled = False
                 ListView1.Items.Clear()
@@ -261,6 +259,8 @@ nextitemdir:
                     Exit Sub
                 End If
             End While
+            ' Reset only here, so an empty destination that took the source loses the error colour.
+            ComboBox_Destination_dir.BackColor = Color.FromKnownColor(KnownColor.Window)
 
             If My.Settings.showdestinationpanel = False Then
                 showdestinationpanel()

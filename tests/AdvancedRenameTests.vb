@@ -47,7 +47,9 @@ Public Class AdvancedRenameTests
                    f.button_sourcedirup.PerformClick()
                    Assert.Equal(dir, f.ComboBox_Source_Dir.Text)
                    Assert.Equal({"a.txt", "b.jpg"}, Sorted(f.ListView1))
+                   Personal_Renamer.My.Settings.DirHL = 1
                    Pick(f.ComboBox_Source_Dir, 0)
+                   Assert.Equal(1, f.ComboBox_Source_Dir.Items.Count)
                    Assert.Equal(sub1 & "/", f.ComboBox_Source_Dir.Text)
                    Assert.Equal({"c.txt"}, UI.Texts(f.ListView1))
                    UI.TypeAndEnter(f.ComboBox_Source_Dir, dir & "nothere")
@@ -80,6 +82,7 @@ Public Class AdvancedRenameTests
                    Dim dir As String = Nothing
                    Dim f = Open(dir, "a.txt")
                    Assert.Equal(dir, f.ComboBox_Destination_dir.Text)
+                   Assert.NotEqual(Personal_Renamer.My.Settings.ERRORCOLOR, f.ComboBox_Destination_dir.BackColor)
                    Assert.False(f.buttoncopyormove.Visible)
                    Dim dest = UI.NewFolder()
                    Dim inner = dest & "in"
