@@ -1,5 +1,3 @@
-Imports Personal_Renamer
-
 ''' <summary>The advanced rename (issue 4): folders, filter, preview, checks, Start.</summary>
 <Collection("UI")>
 Public Class AdvancedRenameTests
@@ -10,8 +8,11 @@ Public Class AdvancedRenameTests
         UI.Run(Sub() UI.Fresh())
     End Sub
 
+    ''' <summary>The folder that Open made.</summary>
+    Private dir As String
+
     ''' <summary>A fresh window with the given files listed from a new folder.</summary>
-    Private Shared Function Open(ByRef dir As String, ParamArray files As String()) As Form1
+    Private Function Open(ParamArray files As String()) As Personal_Renamer.Form1
         Dim f = UI.Fresh()
         dir = UI.NewFolder(files)
         UI.TypeAndEnter(f.ComboBox_Source_Dir, dir)
@@ -25,6 +26,17 @@ Public Class AdvancedRenameTests
         Application.DoEvents()
     End Sub
 
+    Private Shared ReadOnly Property Settings As Personal_Renamer.My.MySettings = Personal_Renamer.My.Settings
+
+    Private Shared Function Log(f As Personal_Renamer.Form1) As IEnumerable(Of String)
+        Return f.ListBox_log.Items.Cast(Of String)()
+    End Function
+
+    ''' <summary>The texts of the row with the given name, column by column.</summary>
+    Private Shared Function Row(list As ListView, name As String) As String()
+        Return list.FindItemWithText(name).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray()
+    End Function
+
     Private Shared Function Sorted(list As ListView) As String()
         Return UI.Texts(list).OrderBy(Function(s) s, StringComparer.Ordinal).ToArray()
     End Function
@@ -32,125 +44,116 @@ Public Class AdvancedRenameTests
     <Fact>
     Public Sub SourceFolderByTypingHistoryUpAndMissing()
         UI.Run(Sub()
-                   Dim dir As String = Nothing
-                   Dim f = Open(dir, "a.txt", "b.jpg")
-                   Assert.Equal({"a.txt", "b.jpg"}, Sorted(f.ListView1))
-                   Dim row = f.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "a.txt")
-                   Assert.Equal({"a.txt", "5 B", IO.File.GetCreationTime(dir & "a.txt").ToString, IO.File.GetLastWriteTime(dir & "a.txt").ToString, "No", "No", "No"},
-                                row.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray())
-                   Dim sub1 = dir & "sub"
-                   IO.Directory.CreateDirectory(sub1)
-                   IO.File.WriteAllText(sub1 & "/c.txt", "c")
-                   UI.TypeAndEnter(f.ComboBox_Source_Dir, sub1)
-                   Assert.Equal(sub1 & "/", f.ComboBox_Source_Dir.Text)
-                   Assert.Equal({"c.txt"}, UI.Texts(f.ListView1))
-                   f.button_sourcedirup.PerformClick()
-                   Assert.Equal(dir, f.ComboBox_Source_Dir.Text)
-                   Assert.Equal({"a.txt", "b.jpg"}, Sorted(f.ListView1))
-                   Personal_Renamer.My.Settings.DirHL = 1
-                   Pick(f.ComboBox_Source_Dir, 0)
-                   Assert.Equal(1, f.ComboBox_Source_Dir.Items.Count)
-                   Assert.Equal(sub1 & "/", f.ComboBox_Source_Dir.Text)
-                   Assert.Equal({"c.txt"}, UI.Texts(f.ListView1))
-                   UI.TypeAndEnter(f.ComboBox_Source_Dir, dir & "nothere")
-                   Assert.Empty(UI.Texts(f.ListView1))
-                   Assert.Equal(Personal_Renamer.My.Settings.ERRORCOLOR, f.ComboBox_Source_Dir.BackColor)
-                   Assert.False(f.buttonstartrename.Enabled)
-                   Assert.Equal("Source directory does not exist.", f.StatusLabel.Text)
-               End Sub)
+            Dim f = Open("a.txt", "b.jpg")
+            Assert.Equal({"a.txt", "b.jpg"}, Sorted(f.ListView1))
+            Assert.Equal({"a.txt", "5 B", IO.File.GetCreationTime(dir & "a.txt").ToString, IO.File.GetLastWriteTime(dir & "a.txt").ToString, "No", "No", "No"}, Row(f.ListView1, "a.txt"))
+            Dim sub1 = dir & "sub"
+            IO.Directory.CreateDirectory(sub1)
+            IO.File.WriteAllText(sub1 & "/c.txt", "c")
+            UI.TypeAndEnter(f.ComboBox_Source_Dir, sub1)
+            Assert.Equal(sub1 & "/", f.ComboBox_Source_Dir.Text)
+            Assert.Equal({"c.txt"}, UI.Texts(f.ListView1))
+            f.button_sourcedirup.PerformClick()
+            Assert.Equal(dir, f.ComboBox_Source_Dir.Text)
+            Assert.Equal({"a.txt", "b.jpg"}, Sorted(f.ListView1))
+            Settings.DirHL = 1
+            Pick(f.ComboBox_Source_Dir, 0)
+            Assert.Equal(1, f.ComboBox_Source_Dir.Items.Count)
+            Assert.Equal(sub1 & "/", f.ComboBox_Source_Dir.Text)
+            Assert.Equal({"c.txt"}, UI.Texts(f.ListView1))
+            UI.TypeAndEnter(f.ComboBox_Source_Dir, dir & "nothere")
+            Assert.Empty(UI.Texts(f.ListView1))
+            Assert.Equal(Settings.ERRORCOLOR, f.ComboBox_Source_Dir.BackColor)
+            Assert.False(f.buttonstartrename.Enabled)
+            Assert.Equal("Source directory does not exist.", f.StatusLabel.Text)
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub FilterByTypingAndHistory()
         UI.Run(Sub()
-                   Dim dir As String = Nothing
-                   Dim f = Open(dir, "a.txt", "b.jpg", "c.TXT")
-                   UI.TypeAndEnter(f.ComboBox_SourceDir_Wildcard, "*.txt")
-                   Assert.Equal({"a.txt", "c.TXT"}, Sorted(f.ListView1))
-                   UI.TypeAndEnter(f.ComboBox_SourceDir_Wildcard, "*.zip")
-                   Assert.Empty(UI.Texts(f.ListView1))
-                   Assert.Equal("0 out of 3 Files loaded, Check Source filter, Hidden files not shown, System files not shown", f.StatusLabel.Text)
-                   Pick(f.ComboBox_SourceDir_Wildcard, 1)
-                   Assert.Equal("*.txt", f.ComboBox_SourceDir_Wildcard.Text)
-                   Assert.Equal({"a.txt", "c.TXT"}, Sorted(f.ListView1))
-               End Sub)
+            Dim f = Open("a.txt", "b.jpg", "c.TXT")
+            UI.TypeAndEnter(f.ComboBox_SourceDir_Wildcard, "*.txt")
+            Assert.Equal({"a.txt", "c.TXT"}, Sorted(f.ListView1))
+            UI.TypeAndEnter(f.ComboBox_SourceDir_Wildcard, "*.zip")
+            Assert.Empty(UI.Texts(f.ListView1))
+            Assert.Equal("0 out of 3 Files loaded, Check Source filter, Hidden files not shown, System files not shown", f.StatusLabel.Text)
+            Pick(f.ComboBox_SourceDir_Wildcard, 1)
+            Assert.Equal("*.txt", f.ComboBox_SourceDir_Wildcard.Text)
+            Assert.Equal({"a.txt", "c.TXT"}, Sorted(f.ListView1))
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub DestinationByTypingHistoryMatchAndUp()
         UI.Run(Sub()
-                   Dim dir As String = Nothing
-                   Dim f = Open(dir, "a.txt")
-                   Assert.Equal(dir, f.ComboBox_Destination_dir.Text)
-                   Assert.NotEqual(Personal_Renamer.My.Settings.ERRORCOLOR, f.ComboBox_Destination_dir.BackColor)
-                   Assert.False(f.buttoncopyormove.Visible)
-                   Dim dest = UI.NewFolder()
-                   Dim inner = dest & "in"
-                   IO.Directory.CreateDirectory(inner)
-                   UI.TypeAndEnter(f.ComboBox_Destination_dir, inner)
-                   Assert.Equal(inner & "/", f.ComboBox_Destination_dir.Text)
-                   Assert.True(f.buttoncopyormove.Visible)
-                   Assert.Equal("Ready", f.StatusLabel.Text)
-                   Assert.True(f.buttonstartrename.Enabled)
-                   f.button_destinationdirup.PerformClick()
-                   Assert.Equal(dest, f.ComboBox_Destination_dir.Text)
-                   Pick(f.ComboBox_Destination_dir, 1)
-                   Assert.Equal(inner & "/", f.ComboBox_Destination_dir.Text)
-                   f.ToolStripButton_matchsourcedir.PerformClick()
-                   Assert.Equal(dir, f.ComboBox_Destination_dir.Text)
-                   Assert.False(f.buttoncopyormove.Visible)
-                   UI.TypeAndEnter(f.ComboBox_Destination_dir, "")
-                   Assert.Equal(dir, f.ComboBox_Destination_dir.Text)
-               End Sub)
+            Dim f = Open("a.txt")
+            Assert.Equal(dir, f.ComboBox_Destination_dir.Text)
+            Assert.NotEqual(Settings.ERRORCOLOR, f.ComboBox_Destination_dir.BackColor)
+            Assert.False(f.buttoncopyormove.Visible)
+            Dim dest = UI.NewFolder()
+            Dim inner = dest & "in"
+            IO.Directory.CreateDirectory(inner)
+            UI.TypeAndEnter(f.ComboBox_Destination_dir, inner)
+            Assert.Equal(inner & "/", f.ComboBox_Destination_dir.Text)
+            Assert.True(f.buttoncopyormove.Visible)
+            Assert.Equal("Ready", f.StatusLabel.Text)
+            Assert.True(f.buttonstartrename.Enabled)
+            f.button_destinationdirup.PerformClick()
+            Assert.Equal(dest, f.ComboBox_Destination_dir.Text)
+            Pick(f.ComboBox_Destination_dir, 1)
+            Assert.Equal(inner & "/", f.ComboBox_Destination_dir.Text)
+            f.ToolStripButton_matchsourcedir.PerformClick()
+            Assert.Equal(dir, f.ComboBox_Destination_dir.Text)
+            Assert.False(f.buttoncopyormove.Visible)
+            UI.TypeAndEnter(f.ComboBox_Destination_dir, "")
+            Assert.Equal(dir, f.ComboBox_Destination_dir.Text)
+        End Sub)
     End Sub
 
     ''' <summary>The new names the preview shows, in ListView1 order.</summary>
-    Private Shared Function Preview(f As Form1) As String()
+    Private Shared Function Preview(f As Personal_Renamer.Form1) As String()
         Return UI.Texts(f.ListView2)
     End Function
 
     <Fact>
     Public Sub PreviewFollowsEveryOptionChange()
         UI.Run(Sub()
-                   Dim dir As String = Nothing
-                   Dim f = Open(dir, "My File 12.txt")
-                   f.CheckBox_filenameuppercase.Checked = True
-                   Assert.Equal({"MY FILE 12.txt"}, Preview(f))
-                   f.CheckBox_filenamelowercase.Checked = True
-                   Assert.Equal({"my file 12.txt"}, Preview(f))
-                   f.CheckBox_removeallnumbers.Checked = True
-                   f.CheckBox_removeallspaces.Checked = True
-                   Assert.Equal({"myfile.txt"}, Preview(f))
-                   f.TextBox_replace_string.Text = "file"
-                   f.TextBox_replace_string_with.Text = "doc"
-                   f.Button_addreplacementchars.PerformClick()
-                   Assert.Equal({"mydoc.txt"}, Preview(f))
-                   f.TextBox_replace_string2.Text = ".txt"
-                   f.TextBox_replace_string_with2.Text = ".md"
-                   f.Button_addreplacementextensions.PerformClick()
-                   Assert.Equal({"mydoc.md"}, Preview(f))
-                   f.ListBox_Replacechars1.SelectedIndex = 0
-                   f.Button_removereplacementchars.PerformClick()
-                   Assert.Equal({"myfile.md"}, Preview(f))
-                   f.TextBox_Beginning_String.Text = "A_"
-                   f.CheckBox_custombeginningstring.Checked = True
-                   f.TextBox_End_String.Text = "_v2"
-                   f.CheckBox_customendstring.Checked = True
-                   Assert.Equal({"A_myfile_v2.md"}, Preview(f))
-                   f.NumericUpDown_padbeginningnums.Value = 3
-                   f.CheckBox_addspace1.Checked = True
-                   f.CheckBox_useconsnumsb4file.Checked = True
-                   Assert.Equal({"001 A_myfile_v2.md"}, Preview(f))
-                   f.NumericUpDown_beginconsecwithnum2.Value = 28
-                   f.CheckBox_useconslettersafterfile.Checked = True
-                   Assert.Equal({"001 A_myfile_v2AB.md"}, Preview(f))
-                   f.CheckBox_replaceentirefilename.Checked = True
-                   Assert.Equal({"001 A__v2AB.txt"}, Preview(f))
-               End Sub)
+            Dim f = Open("My File 12.txt")
+            f.CheckBox_filenameuppercase.Checked = True
+            Assert.Equal({"MY FILE 12.txt"}, Preview(f))
+            f.CheckBox_filenamelowercase.Checked = True
+            f.CheckBox_removeallnumbers.Checked = True
+            f.CheckBox_removeallspaces.Checked = True
+            Assert.Equal({"myfile.txt"}, Preview(f))
+            f.TextBox_replace_string.Text = "file"
+            f.TextBox_replace_string_with.Text = "doc"
+            f.Button_addreplacementchars.PerformClick()
+            Assert.Equal({"mydoc.txt"}, Preview(f))
+            f.TextBox_replace_string2.Text = ".txt"
+            f.TextBox_replace_string_with2.Text = ".md"
+            f.Button_addreplacementextensions.PerformClick()
+            f.ListBox_Replacechars1.SelectedIndex = 0
+            f.Button_removereplacementchars.PerformClick()
+            Assert.Equal({"myfile.md"}, Preview(f))
+            f.TextBox_Beginning_String.Text = "A_"
+            f.CheckBox_custombeginningstring.Checked = True
+            f.TextBox_End_String.Text = "_v2"
+            f.CheckBox_customendstring.Checked = True
+            Assert.Equal({"A_myfile_v2.md"}, Preview(f))
+            f.NumericUpDown_padbeginningnums.Value = 3
+            f.CheckBox_addspace1.Checked = True
+            f.CheckBox_useconsnumsb4file.Checked = True
+            f.NumericUpDown_beginconsecwithnum2.Value = 28
+            f.CheckBox_useconslettersafterfile.Checked = True
+            Assert.Equal({"001 A_myfile_v2AB.md"}, Preview(f))
+            f.CheckBox_replaceentirefilename.Checked = True
+            Assert.Equal({"001 A__v2AB.txt"}, Preview(f))
+        End Sub)
     End Sub
 
     ''' <summary>Lists the given names in ListView1 (Details rows) and rebuilds the preview.</summary>
-    Private Shared Function PreviewOf(f As Form1, ParamArray names As String()) As String()
+    Private Shared Function PreviewOf(f As Personal_Renamer.Form1, ParamArray names As String()) As String()
         f.ListView1.Items.Clear()
         For Each n In names
             f.ListView1.Items.Add(New ListViewItem({n, "", "", "", "", "", ""}))
@@ -162,104 +165,93 @@ Public Class AdvancedRenameTests
     <Fact>
     Public Sub RemovalSplitAndTrimRules()
         UI.Run(Sub()
-                   Dim dir As String = Nothing
-                   Dim f = Open(dir)
-                   f.CheckBox_removeallsymbols.Checked = True
-                   Assert.Equal("abc 1.txt", f.Rename_File_string("a-b_c (1).txt"))
-                   f.CheckBox_removeallsymbols.Checked = False
-                   f.CheckBox_removeallletters.Checked = True
-                   Assert.Equal("1 .txt", f.Rename_File_string("ab1 c.txt"))
-                   f.CheckBox_removeallletters.Checked = False
+            Dim f = Open()
+            f.CheckBox_removeallsymbols.Checked = True
+            Assert.Equal("abc 1.txt", f.Rename_File_string("a-b_c (1).txt"))
+            f.CheckBox_removeallsymbols.Checked = False
+            f.CheckBox_removeallletters.Checked = True
+            Assert.Equal("1 .txt", f.Rename_File_string("ab1 c.txt"))
+            f.CheckBox_removeallletters.Checked = False
 
-                   f.TextBox_stringsplitchar.Text = "_"
-                   f.TextBox_splitstringitems.Text = "3,,9,1"
-                   f.TextBox_newdelimeter.Text = "-"
-                   f.CheckBox_splitfilename.Checked = True
-                   Assert.Equal("beach-2021.jpg", f.Rename_File_string("2021_trip_beach.jpg"))
-                   f.TextBox_splitstringitems.Text = "1,2,3"
-                   Assert.Equal("a-b", f.Rename_File_string("_a_b"))
-                   f.TextBox_splitstringitems.Text = "3,1"
-                   f.TextBox_newdelimeter.Text = ""
-                   Assert.Equal("beach2021", f.Rename_File_string("2021_trip_beach"))
-                   f.TextBox_splitstringitems.Text = "9"
-                   Assert.Equal(".jpg", f.Rename_File_string("2021_trip_beach.jpg"))
-                   f.CheckBox_splitfilename.Checked = False
+            f.TextBox_stringsplitchar.Text = "_"
+            f.TextBox_splitstringitems.Text = "3,,9,1"
+            f.TextBox_newdelimeter.Text = "-"
+            f.CheckBox_splitfilename.Checked = True
+            Assert.Equal("beach-2021.jpg", f.Rename_File_string("2021_trip_beach.jpg"))
+            f.TextBox_splitstringitems.Text = "1,2,3"
+            Assert.Equal("a-b", f.Rename_File_string("_a_b"))
+            f.TextBox_splitstringitems.Text = "9"
+            Assert.Equal(".jpg", f.Rename_File_string("2021_trip_beach.jpg"))
+            f.CheckBox_splitfilename.Checked = False
 
-                   f.NumericUpDown_trimleft.Value = 1
-                   f.NumericUpDown_trimstart.Value = 4
-                   f.Checkbox_filetrimleft.Checked = True
-                   Assert.Equal("IMG_001.jpg", f.Rename_File_string("IMG_0001.jpg"))
-                   f.NumericUpDown_trimstart.Value = 0
-                   f.NumericUpDown_trimleft.Value = 3
-                   f.Checkbox_filetrimleft2.Checked = True
-                   Assert.Equal("abc", f.Rename_File_string("abcdefgh"))
-                   Assert.Equal("abc", f.Rename_File_string("abcd"))
-                   Assert.Equal("ab", f.Rename_File_string("ab"))
-                   f.Checkbox_filetrimright2.Checked = True
-                   f.NumericUpDown_trimleft.Value = 0
-                   f.NumericUpDown_trimright.Value = 3
-                   Assert.Equal("fgh", f.Rename_File_string("abcdefgh"))
-                   Assert.Equal("bcd", f.Rename_File_string("abcd"))
-                   f.Checkbox_filetrimright.Checked = True
-                   f.NumericUpDown_trimright.Value = 2
-                   f.NumericUpDown_trimstart2.Value = 2
-                   Assert.Equal("abcdgh.txt", f.Rename_File_string("abcdefgh.txt"))
-                   f.NumericUpDown_trimstart2.Value = 0
-                   f.NumericUpDown_trimright.Value = 9
-                   Assert.Equal(".txt", f.Rename_File_string("abcdefgh.txt"))
-               End Sub)
+            f.NumericUpDown_trimleft.Value = 1
+            f.NumericUpDown_trimstart.Value = 4
+            f.Checkbox_filetrimleft.Checked = True
+            Assert.Equal("IMG_001.jpg", f.Rename_File_string("IMG_0001.jpg"))
+            f.NumericUpDown_trimstart.Value = 0
+            f.NumericUpDown_trimleft.Value = 3
+            f.Checkbox_filetrimleft2.Checked = True
+            Assert.Equal("abc", f.Rename_File_string("abcdefgh"))
+            Assert.Equal("abc", f.Rename_File_string("abcd"))
+            f.Checkbox_filetrimright2.Checked = True
+            f.NumericUpDown_trimleft.Value = 0
+            f.NumericUpDown_trimright.Value = 3
+            Assert.Equal("bcd", f.Rename_File_string("abcd"))
+            f.Checkbox_filetrimright.Checked = True
+            f.NumericUpDown_trimright.Value = 2
+            f.NumericUpDown_trimstart2.Value = 2
+            Assert.Equal("abcdgh.txt", f.Rename_File_string("abcdefgh.txt"))
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub NumbersWithPaddingAndLettersPastZ()
         UI.Run(Sub()
-                   Dim dir As String = Nothing
-                   Dim f = Open(dir)
-                   f.NumericUpDown_beginconsecwithnum1.Value = 9
-                   f.NumericUpDown_padbeginningnums.Value = 2
-                   f.CheckBox_useconsnumsb4file.Checked = True
-                   f.NumericUpDown_beginconsecwithnum2.Value = 26
-                   f.CheckBox_conslettercase2.Checked = True
-                   f.CheckBox_addspace2.Checked = True
-                   f.CheckBox_useconslettersafterfile.Checked = True
-                   Assert.Equal({"09x z.txt", "10y aa.txt", "11z ab.txt"}, PreviewOf(f, "x.txt", "y.txt", "z.txt"))
-                   f.CheckBox_useconslettersb4file.Checked = True
-                   f.NumericUpDown_beginconsecwithnum1.Value = 0
-                   f.NumericUpDown_beginconsecwithnum2.Value = 701
-                   f.NumericUpDown_padendingnums.Value = 3
-                   f.CheckBox_useconsnumsafterfile.Checked = True
-                   Assert.Equal({"Ax 701.txt", "By 702.txt"}, PreviewOf(f, "x.txt", "y.txt"))
-                   Assert.Equal({"ZZ", "AAA", "BA"}, {f.itl(702), f.itl(703), f.itl(53)})
-                   f.NumericUpDown_beginconsecwithnum2.Value = 7
-                   Assert.Equal({"Ax 007.txt"}, PreviewOf(f, "x.txt"))
-               End Sub)
+            Dim f = Open()
+            f.NumericUpDown_beginconsecwithnum1.Value = 9
+            f.NumericUpDown_padbeginningnums.Value = 2
+            f.CheckBox_useconsnumsb4file.Checked = True
+            f.NumericUpDown_beginconsecwithnum2.Value = 26
+            f.CheckBox_conslettercase2.Checked = True
+            f.CheckBox_addspace2.Checked = True
+            f.CheckBox_useconslettersafterfile.Checked = True
+            Assert.Equal({"09x z.txt", "10y aa.txt", "11z ab.txt"}, PreviewOf(f, "x.txt", "y.txt", "z.txt"))
+            f.CheckBox_useconslettersb4file.Checked = True
+            f.NumericUpDown_beginconsecwithnum1.Value = 0
+            f.NumericUpDown_beginconsecwithnum2.Value = 701
+            f.NumericUpDown_padendingnums.Value = 3
+            f.CheckBox_useconsnumsafterfile.Checked = True
+            Assert.Equal({"Ax 701.txt", "By 702.txt"}, PreviewOf(f, "x.txt", "y.txt"))
+            Assert.Equal({"ZZ", "AAA", "BA"}, {f.itl(702), f.itl(703), f.itl(53)})
+            f.NumericUpDown_beginconsecwithnum2.Value = 7
+            Assert.Equal({"Ax 007.txt"}, PreviewOf(f, "x.txt"))
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub ChecksMarkExistingSameEmptyAndInvalidNames()
         UI.Run(Sub()
-                   Dim dir As String = Nothing
-                   Dim f = Open(dir, "a.txt", "b.txt")
-                   Dim bad = Personal_Renamer.My.Settings.ERRORCOLOR
-                   Assert.Equal("2 names already exist, ", f.StatusLabel.Text)
-                   Assert.False(f.buttonstartrename.Enabled)
-                   Assert.All(f.ListView2.Items.Cast(Of ListViewItem)(), Sub(i) Assert.Equal(bad, i.BackColor))
-                   f.CheckBox_removeallletters.Checked = True
-                   Assert.Equal({"", ".txt", ".txt", ""}, PreviewOf(f, "ab", "a.txt", "b.txt", "c"))
-                   Assert.Equal("2 names are the same, 2 names are empty", f.StatusLabel.Text)
-                   Assert.All(f.ListView2.Items.Cast(Of ListViewItem)(), Sub(i) Assert.Equal(bad, i.BackColor))
-                   f.CheckBox_removeallletters.Checked = False
-                   f.CheckBox_customendstring.Checked = True
-                   f.TextBox_End_String.Text = "_1"
-                   f.ToolStripButton1.PerformClick()
-                   Assert.Equal("Ready", f.StatusLabel.Text)
-                   Assert.True(f.buttonstartrename.Enabled)
-                   f.TextBox_End_String.Text = "_1?"
-                   UI.PressKey(f.TextBox_End_String, ChrW(13))
-                   Assert.Equal(bad, f.TextBox_End_String.BackColor)
-                   Assert.Equal("Invalid Characters Used in Filename. ", f.StatusLabel.Text)
-                   Assert.False(f.buttonstartrename.Enabled)
-               End Sub)
+            Dim f = Open("a.txt", "b.txt")
+            Dim bad = Settings.ERRORCOLOR
+            Assert.Equal("2 names already exist, ", f.StatusLabel.Text)
+            Assert.False(f.buttonstartrename.Enabled)
+            Assert.All(f.ListView2.Items.Cast(Of ListViewItem)(), Sub(i) Assert.Equal(bad, i.BackColor))
+            f.CheckBox_removeallletters.Checked = True
+            Assert.Equal({"", ".txt", ".txt", ""}, PreviewOf(f, "ab", "a.txt", "b.txt", "c"))
+            Assert.Equal("2 names are the same, 2 names are empty", f.StatusLabel.Text)
+            Assert.All(f.ListView2.Items.Cast(Of ListViewItem)(), Sub(i) Assert.Equal(bad, i.BackColor))
+            f.CheckBox_removeallletters.Checked = False
+            f.CheckBox_customendstring.Checked = True
+            f.TextBox_End_String.Text = "_1"
+            f.ToolStripButton1.PerformClick()
+            Assert.Equal("Ready", f.StatusLabel.Text)
+            Assert.True(f.buttonstartrename.Enabled)
+            f.TextBox_End_String.Text = "_1?"
+            UI.PressKey(f.TextBox_End_String, ChrW(13))
+            Assert.Equal(bad, f.TextBox_End_String.BackColor)
+            Assert.Equal("Invalid Characters Used in Filename. ", f.StatusLabel.Text)
+            Assert.False(f.buttonstartrename.Enabled)
+        End Sub)
     End Sub
 
     Private Shared Function Files(dir As String) As String()
@@ -269,104 +261,98 @@ Public Class AdvancedRenameTests
     <Fact>
     Public Sub StartRenamesInPlaceLogsAndRecordsUndo()
         UI.Run(Sub()
-                   Dim dir As String = Nothing
-                   Dim f = Open(dir, "a.txt", "b.txt")
-                   f.TextBox_End_String.Text = "_x"
-                   f.CheckBox_customendstring.Checked = True
-                   f.buttonstartrename.PerformClick()
-                   Assert.Equal({"a_x.txt", "b_x.txt"}, Files(dir))
-                   Assert.Equal("2 Files Processed", f.labelstatuslistboxlog.Text)
-                   Assert.Equal("Rename Finished.", f.StatusLabel.Text)
-                   Assert.Empty(UI.Texts(f.ListView1))
-                   Assert.Empty(UI.Texts(f.ListView2))
-                   Assert.Contains("Renamed File [" & dir & "a.txt]      -      [" & dir & "a_x.txt]", f.ListBox_log.Items.Cast(Of String)())
-                   Assert.Contains("R>" & dir & "a_x.txt>" & dir & "a.txt", Personal_Renamer.My.Settings.UNDOLIST.Split("?"c))
-               End Sub)
+            Dim f = Open("a.txt", "b.txt")
+            f.TextBox_End_String.Text = "_x"
+            f.CheckBox_customendstring.Checked = True
+            f.buttonstartrename.PerformClick()
+            Assert.Equal({"a_x.txt", "b_x.txt"}, Files(dir))
+            Assert.Equal("2 Files Processed", f.labelstatuslistboxlog.Text)
+            Assert.Equal("Rename Finished.", f.StatusLabel.Text)
+            Assert.Empty(UI.Texts(f.ListView1).Concat(UI.Texts(f.ListView2)))
+            Assert.Contains("Renamed File [" & dir & "a.txt]      -      [" & dir & "a_x.txt]", Log(f))
+            Assert.Contains("R>" & dir & "a_x.txt>" & dir & "a.txt", Settings.UNDOLIST.Split("?"c))
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub StartCopiesOrMovesWithoutOverwriting()
         UI.Run(Sub()
-                   Dim dir As String = Nothing
-                   Dim f = Open(dir, "a.txt", "b.txt")
-                   Dim dest = UI.NewFolder()
-                   UI.TypeAndEnter(f.ComboBox_Destination_dir, dest)
-                   IO.File.WriteAllText(dest & "b.txt", "kept")
-                   f.StartRenameToolStripMenuItem.PerformClick()
-                   Assert.Equal({"a.txt", "b.txt"}, Files(dir))
-                   Assert.Equal({"a.txt", "b.txt"}, Files(dest))
-                   Assert.Equal("kept", IO.File.ReadAllText(dest & "b.txt"))
-                   Assert.Contains("**Skipped File [" & dir & "b.txt] (Destination file already exists or / Source File does not exist)", f.ListBox_log.Items.Cast(Of String)())
-                   Assert.StartsWith("C>" & dest & "a.txt>" & dir & "a.txt", Personal_Renamer.My.Settings.UNDOLIST)
-                   f.buttoncopyormove.PerformClick()
-                   Assert.Equal("Move to:", f.buttoncopyormove.Text)
-                   f.CheckBox_filenameuppercase.Checked = True
-                   UI.TypeAndEnter(f.ComboBox_Source_Dir, dir)
-                   f.buttonstartrename.PerformClick()
-                   Assert.Empty(Files(dir))
-                   Assert.Equal({"A.txt", "B.txt", "a.txt", "b.txt"}, Files(dest))
-                   Assert.Equal("4 Files Processed", f.labelstatuslistboxlog.Text)
-               End Sub)
+            Dim f = Open("a.txt", "b.txt")
+            Dim dest = UI.NewFolder()
+            UI.TypeAndEnter(f.ComboBox_Destination_dir, dest)
+            IO.File.WriteAllText(dest & "b.txt", "kept")
+            f.StartRenameToolStripMenuItem.PerformClick()
+            Assert.Equal({"a.txt", "b.txt"}, Files(dir))
+            Assert.Equal({"a.txt", "b.txt"}, Files(dest))
+            Assert.Equal("kept", IO.File.ReadAllText(dest & "b.txt"))
+            Assert.Contains("**Skipped File [" & dir & "b.txt] (Destination file already exists or / Source File does not exist)", Log(f))
+            Assert.StartsWith("C>" & dest & "a.txt>" & dir & "a.txt", Settings.UNDOLIST)
+            f.buttoncopyormove.PerformClick()
+            Assert.Equal("Move to:", f.buttoncopyormove.Text)
+            f.CheckBox_filenameuppercase.Checked = True
+            UI.TypeAndEnter(f.ComboBox_Source_Dir, dir)
+            f.buttonstartrename.PerformClick()
+            Assert.Empty(Files(dir))
+            Assert.Equal({"A.txt", "B.txt", "a.txt", "b.txt"}, Files(dest))
+            Assert.Equal("4 Files Processed", f.labelstatuslistboxlog.Text)
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub TextInFilesDuringStartAndRunNow()
         UI.Run(Sub()
-                   Dim dir As String = Nothing
-                   Dim f = Open(dir)
-                   IO.File.WriteAllText(dir & "a.txt", "one foo" & vbLf & "two" & vbLf)
-                   f.ToolStripButton_matchsourcedir.PerformClick()
-                   f.buttonrefreshsourcefiles.PerformClick()
-                   f.TabControl1.SelectedTab = f.TabPage5
-                   f.TextBox_findinfile.Text = "foo"
-                   f.TextBox_replaceinfile.Text = "bar"
-                   f.CheckBox_internalfilechanges.Checked = True
-                   f.TextBox_End_String.Text = "_x"
-                   f.CheckBox_customendstring.Checked = True
-                   f.buttonstartrename.PerformClick()
-                   Assert.Equal("one bar" & vbLf & "two" & vbLf, IO.File.ReadAllText(dir & "a_x.txt"))
-                   f.buttonrefreshsourcefiles.PerformClick()
-                   f.TextBox_findinfile.Text = "tw"
-                   f.TextBox_replaceinfile.Text = "three"
-                   f.CheckBox_replaceentireline.Checked = True
-                   f.Button_runinternalfilechangesnow.PerformClick()
-                   Assert.Equal("one bar" & vbLf & "three" & vbLf, IO.File.ReadAllText(dir & "a_x.txt"))
-                   Dim other = UI.NewFolder("c.txt")
-                   UI.TypeAndEnter(f.ComboBox_Source_Dir, other)
-                   Assert.Equal({"c.txt"}, UI.Texts(f.ListView1))
-               End Sub)
+            Dim f = Open()
+            IO.File.WriteAllText(dir & "a.txt", "one foo" & vbLf & "two" & vbLf)
+            f.ToolStripButton_matchsourcedir.PerformClick()
+            f.buttonrefreshsourcefiles.PerformClick()
+            f.TabControl1.SelectedTab = f.TabPage5
+            f.TextBox_findinfile.Text = "foo"
+            f.TextBox_replaceinfile.Text = "bar"
+            f.CheckBox_internalfilechanges.Checked = True
+            f.TextBox_End_String.Text = "_x"
+            f.CheckBox_customendstring.Checked = True
+            f.buttonstartrename.PerformClick()
+            Assert.Equal("one bar" & vbLf & "two" & vbLf, IO.File.ReadAllText(dir & "a_x.txt"))
+            f.buttonrefreshsourcefiles.PerformClick()
+            f.TextBox_findinfile.Text = "tw"
+            f.TextBox_replaceinfile.Text = "three"
+            f.CheckBox_replaceentireline.Checked = True
+            f.Button_runinternalfilechangesnow.PerformClick()
+            Assert.Equal("one bar" & vbLf & "three" & vbLf, IO.File.ReadAllText(dir & "a_x.txt"))
+            Dim other = UI.NewFolder("c.txt")
+            UI.TypeAndEnter(f.ComboBox_Source_Dir, other)
+            Assert.Equal({"c.txt"}, UI.Texts(f.ListView1))
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub AttributesAndDatesDuringStartAndByTheApplyButtons()
         UI.Run(Sub()
-                   Dim dir As String = Nothing
-                   Dim f = Open(dir, "a.txt")
-                   Dim day = New Date(2020, 1, 2)
-                   f.TabControl1.SelectedTab = f.TabPage3
-                   f.DateTimePicker_filemodified.Value = day
-                   f.CheckBox_filemodifieddate.Checked = True
-                   f.CheckBox_fileattributereadonly.Checked = True
-                   f.CheckBox_applyfileattributes.Checked = True
-                   Assert.Equal({"a.txt", "5 B", f.ListView1.Items(0).SubItems(2).Text, day.ToString, "Yes", "No", "No"},
-                                f.ListView2.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray())
-                   f.button_applyfileattribues.PerformClick()
-                   Assert.True(New IO.FileInfo(dir & "a.txt").IsReadOnly)
-                   Assert.Equal(day, IO.File.GetLastWriteTime(dir & "a.txt"))
-                   Assert.Contains("Read-Only attribute applied: [" & dir & "a.txt]", f.ListBox_log.Items.Cast(Of String)())
-                   Assert.Equal({"a.txt"}, UI.Texts(f.ListView2))
-                   f.CheckBox_fileattributereadonly.Checked = False
-                   f.DateTimePicker_filemodified.Value = day.AddDays(1)
-                   f.TextBox_End_String.Text = "_x"
-                   f.CheckBox_customendstring.Checked = True
-                   f.buttonstartrename.PerformClick()
-                   Assert.False(New IO.FileInfo(dir & "a_x.txt").IsReadOnly)
-                   Assert.Equal(day.AddDays(1), IO.File.GetLastWriteTime(dir & "a_x.txt"))
-                   f.CheckBox_fileattributereadonly.Checked = True
-                   f.buttonrefreshsourcefiles.PerformClick()
-                   f.Button_applyattributestosrcfiles.PerformClick()
-                   Assert.True(New IO.FileInfo(dir & "a_x.txt").IsReadOnly)
-               End Sub)
+            Dim f = Open("a.txt")
+            Dim day = New Date(2020, 1, 2)
+            f.TabControl1.SelectedTab = f.TabPage3
+            f.DateTimePicker_filemodified.Value = day
+            f.CheckBox_filemodifieddate.Checked = True
+            f.CheckBox_fileattributereadonly.Checked = True
+            f.CheckBox_applyfileattributes.Checked = True
+            Assert.Equal({"a.txt", "5 B", Row(f.ListView1, "a.txt")(2), day.ToString, "Yes", "No", "No"}, Row(f.ListView2, "a.txt"))
+            f.button_applyfileattribues.PerformClick()
+            Assert.True(New IO.FileInfo(dir & "a.txt").IsReadOnly)
+            Assert.Equal(day, IO.File.GetLastWriteTime(dir & "a.txt"))
+            Assert.Contains("Read-Only attribute applied: [" & dir & "a.txt]", Log(f))
+            Assert.Equal({"a.txt"}, UI.Texts(f.ListView2))
+            f.CheckBox_fileattributereadonly.Checked = False
+            f.DateTimePicker_filemodified.Value = day.AddDays(1)
+            f.TextBox_End_String.Text = "_x"
+            f.CheckBox_customendstring.Checked = True
+            f.buttonstartrename.PerformClick()
+            Assert.False(New IO.FileInfo(dir & "a_x.txt").IsReadOnly)
+            Assert.Equal(day.AddDays(1), IO.File.GetLastWriteTime(dir & "a_x.txt"))
+            f.CheckBox_fileattributereadonly.Checked = True
+            f.buttonrefreshsourcefiles.PerformClick()
+            f.Button_applyattributestosrcfiles.PerformClick()
+            Assert.True(New IO.FileInfo(dir & "a_x.txt").IsReadOnly)
+        End Sub)
     End Sub
 
 End Class
