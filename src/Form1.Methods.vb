@@ -453,16 +453,15 @@ nextitemdir:
                                         lvwitem.SubItems.Add(ListView1.Items(lvwitem.Index).SubItems(cm2.Index).Text)
                                     Case "Created"
                                         If CheckBox_filecreateddate.Checked = True Then
-                                            ' A chosen date is shown as the file will get it,
-                                            ' in local time like ListView1; an unchanged date
-                                            ' is copied as it was listed.
-                                            lvwitem.SubItems.Add(DateTimePicker_filecreated.Value.ToString)
+                                            ' A chosen date is shown converted to UTC; an
+                                            ' unchanged date is copied as it was listed.
+                                            lvwitem.SubItems.Add(DateTimePicker_filecreated.Value.ToUniversalTime())
                                         Else
                                             lvwitem.SubItems.Add(ListView1.Items(lvwitem.Index).SubItems(cm2.Index).Text)
                                         End If
                                     Case "Modified"
                                         If CheckBox_filemodifieddate.Checked = True Then
-                                            lvwitem.SubItems.Add(DateTimePicker_filemodified.Value.ToString)
+                                            lvwitem.SubItems.Add(DateTimePicker_filemodified.Value.ToUniversalTime())
                                         Else
                                             lvwitem.SubItems.Add(ListView1.Items(lvwitem.Index).SubItems(cm2.Index).Text)
                                         End If

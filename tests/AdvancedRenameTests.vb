@@ -1,12 +1,6 @@
 ''' <summary>The advanced rename (issue 4): folders, filter, preview, checks, Start.</summary>
 <Collection("UI")>
 Public Class AdvancedRenameTests
-    Implements IDisposable
-
-    ''' <summary>Leaves a main window on default settings for the tests that reuse it.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        UI.Run(Sub() UI.Fresh())
-    End Sub
 
     ''' <summary>The folder that Open made.</summary>
     Private dir As String
@@ -335,7 +329,7 @@ Public Class AdvancedRenameTests
             f.CheckBox_filemodifieddate.Checked = True
             f.CheckBox_fileattributereadonly.Checked = True
             f.CheckBox_applyfileattributes.Checked = True
-            Assert.Equal({"a.txt", "5 B", Row(f.ListView1, "a.txt")(2), day.ToString, "Yes", "No", "No"}, Row(f.ListView2, "a.txt"))
+            Assert.Equal({"a.txt", "5 B", Row(f.ListView1, "a.txt")(2), CStr(day.ToUniversalTime()), "Yes", "No", "No"}, Row(f.ListView2, "a.txt"))
             f.button_applyfileattribues.PerformClick()
             Assert.True(New IO.FileInfo(dir & "a.txt").IsReadOnly)
             Assert.Equal(day, IO.File.GetLastWriteTime(dir & "a.txt"))

@@ -4,7 +4,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub StartsAndListsATypedFolderWithItsPreview()
         UI.Run(Sub()
-                   Dim f = UI.Main()
+                   Dim f = UI.Fresh()
                    Assert.Equal("Personal Renamer 1.0.0.0", f.Text)
                    Dim root = IO.Path.GetPathRoot(IO.Path.GetTempPath())
                    Assert.Contains(f.TreeView1.Nodes.Cast(Of TreeNode)(), Function(n) CStr(n.Tag) = root)
