@@ -16,6 +16,17 @@ Namespace My
             End Get
         End Property
 
+        ''' <summary>
+        ''' Mono writes a setting that was never assigned in this run as an empty value, which reads back
+        ''' empty at the next start; assigning each one to itself first writes its real value.
+        ''' </summary>
+        Public Overrides Sub Save()
+            For Each setting As Global.System.Configuration.SettingsProperty In Me.Properties
+                Me(setting.Name) = Me(setting.Name)
+            Next
+            MyBase.Save()
+        End Sub
+
         <Global.System.Configuration.UserScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("")> _
