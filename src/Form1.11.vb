@@ -54,7 +54,7 @@ retryrename:
                 selectedfilenameextwhole = split_filename(removefileext.text)
                 selectedfilenameprefinal = selectedfilenameextwhole.Item(1)
                 If button_quickreplacefilename.Checked Then
-                    selectedfilename = ""
+                    selectedfilename = textboxquickrename.Text
                 Else
                     selectedfilename = selectedfilenameextwhole.Item(0)
                     If Buttonquickrenamelcase.Checked Then

@@ -240,7 +240,7 @@ Partial Public Class Form1
     ''' The wrap happens only at exactly 10 or 1, and the text is converted to a number on each
     ''' click.
     ''' </summary>
-    Private Sub textboxquickrenamepadding_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles textboxquickrenamepadding.MouseDown
+    Private Sub textboxquickrenamepadding_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             If textboxquickrenamepadding.Text = 10 Then
                 textboxquickrenamepadding.Text = 1

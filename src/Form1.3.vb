@@ -327,7 +327,8 @@ Partial Public Class Form1
         Dim sDocument = "" : Dim ftypee = ".ext"
 
         If button_quickreplacefilename.Checked = True Then
-            sDocument = ""
+            ' The typed text is the new name; its before/after items are disabled meanwhile.
+            sDocument = textboxquickrename.Text
         Else
             sDocument = "Filename"
             If Buttonquickrenamelcase.Checked = True Then

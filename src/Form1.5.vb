@@ -190,6 +190,9 @@ Partial Public Class Form1
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = My.Application.Info.Title & " " & My.Application.Info.Version.ToString()
         autopopulatelistbox2 = True
+        ' Mono's ToolStripTextBox passes no mouse events on to the item, so the padding box's
+        ' clicks are taken from its TextBox (on .NET the item only relays these same events).
+        AddHandler textboxquickrenamepadding.TextBox.MouseDown, AddressOf textboxquickrenamepadding_MouseDown
         filter_history_load()
         Source_dir_cache_locations_load()
         Destination_dir_cache_locations_load()
