@@ -331,7 +331,7 @@ Partial Public Class Form1
                         ' no undo entry.
                         SAVERENAMETOUNDOLIST("R", ComboBox_Source_Dir.Text & sender.focuseditem.text, ComboBox_Source_Dir.Text & e.Label)
                         If My.Settings.LOGFILERENAMES = True Then
-                            logitem("Manual Rename: [" & ComboBox_Source_Dir.Text & sender.focuseditem.text & "] to [" & ComboBox_Source_Dir.Text & e.Label)
+                            logitem("Manual Rename: [" & ComboBox_Source_Dir.Text & sender.focuseditem.text & "] to [" & ComboBox_Source_Dir.Text & e.Label & "]")
                         End If
                     Catch ex As Exception
                         ' Cancelling the edit keeps the old label, so the list still shows the
@@ -355,7 +355,7 @@ Partial Public Class Form1
                         My.Computer.FileSystem.RenameDirectory(ComboBox_Source_Dir.Text & sender.focuseditem.text, e.Label)
 
                         If My.Settings.LOGFILERENAMES = True Then
-                            logitem("Manual Rename: [" & ComboBox_Source_Dir.Text & sender.focuseditem.text & "] to [" & ComboBox_Source_Dir.Text & e.Label)
+                            logitem("Manual Rename: [" & ComboBox_Source_Dir.Text & sender.focuseditem.text & "] to [" & ComboBox_Source_Dir.Text & e.Label & "]")
                         End If
                     Catch ex As Exception
                         e.CancelEdit = True

@@ -77,21 +77,19 @@ Partial Public Class Form1
             Dim arrayforundo() As String
             Dim newundolist As String = String.Empty
             arrayforundo = Split(My.Settings.UNDOLIST, "?")
-            Dim listcounter As Integer = 1
             Dim item As String = arrayforundo(number)
             Dim splitstring() As String
             splitstring = Split(arrayforundo(number), ">")
             For Each it As String In arrayforundo
                 ' Every item equal to the selected record is dropped, along with empty items left
-                ' by a trailing "?".
+                ' by a trailing "?". The others keep their order, newest first.
                 If item <> it And it <> String.Empty Then
-                    If listcounter > 1 Then
-                        newundolist = it & "?" & newundolist
+                    If newundolist <> String.Empty Then
+                        newundolist = newundolist & "?" & it
                     Else
                         newundolist = it
                     End If
                 End If
-                listcounter = listcounter + 1
             Next
             My.Settings.UNDOLIST = newundolist
             ' Only a copy undo deletes a file, so only "C" asks for confirmation. Expert mode
