@@ -1671,6 +1671,8 @@ Partial Class Form1
         '
         Me.textboxquickrename.Name = "textboxquickrename"
         Me.textboxquickrename.Size = New System.Drawing.Size(100, 25)
+        ' Mono sizes a tool strip text box by its text, so an empty box would get no width.
+        Me.textboxquickrename.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.textboxquickrename.ToolTipText = "Name to give renamed files"
         '
         'StatusStrip4

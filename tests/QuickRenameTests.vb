@@ -46,6 +46,7 @@ Public Class QuickRenameTests
                    shows("[Filename1.ext]")
                    f.Buttonquickrenamelcase.PerformClick() : shows("[filename1.ext]")
                    f.Buttonquickrenameucase.PerformClick() : shows("[FILENAME1.ext]")
+                   Assert.Equal(100, f.textboxquickrename.Width)
                    f.textboxquickrename.Text = "_x" : shows("[FILENAME_x1.ext]")
                    f.BeforeFilenameToolStripMenuItem.PerformClick() : shows("[_xFILENAME1.ext]")
                    ClickPadding(f, MouseButtons.Right) : shows("[_xFILENAME0000000001.ext]")
