@@ -94,7 +94,8 @@ Partial Public Class Form1
                     End If
                 Next
             Else
-                For Each item As ListViewItem In ListView1.Items
+                ' A copy is walked, because removing items from the live collection skips the next one.
+                For Each item As ListViewItem In ListView1.Items.Cast(Of ListViewItem)().ToList()
                     If item.Selected = False Then
                         item.Remove()
                         If comboboxlistviewtype.SelectedIndex = 2 Then
@@ -125,7 +126,7 @@ Partial Public Class Form1
                     item.Remove()
                 Next
             Else
-                For Each item As ListViewItem In ListView2.Items
+                For Each item As ListViewItem In ListView2.Items.Cast(Of ListViewItem)().ToList()
                     If item.Selected = False Then
                         If comboboxlistviewtype.SelectedIndex = 2 Then
                             ImageListfiles1.Images.RemoveByKey(item.ImageKey)

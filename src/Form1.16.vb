@@ -140,9 +140,11 @@ Partial Public Class Form1
     End Sub
     Private Sub ChangeSelectedSourceFilesToUppercaseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeSelectedSourceFilesToUppercaseToolStripMenuItem.Click
         changeselectedsourcefilestoucase()
+        refreshlistview2()
     End Sub
     Private Sub ChangeSelectedSourceFilesToLowercaseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeSelectedSourceFilesToLowercaseToolStripMenuItem.Click
         changeselectedsourcefilestolcase()
+        refreshlistview2()
     End Sub
 
     Private Sub SelectedFilesReadOnlyONToolStripMenuItem_Click(ByVal sender As System.Object, _

@@ -27,7 +27,7 @@ Partial Public Class Form1
                         Dim cb As Image.GetThumbnailImageAbort = New Image.GetThumbnailImageAbort(AddressOf Me.ThumbnailCallback)
                         Dim imagesize As Size = My.Settings.fileimagesize
                         Try
-                            Dim MyImage As Bitmap = New Bitmap(fileInfo.Name)
+                            Dim MyImage As Bitmap = New Bitmap(fileInfo.FullName)
                             Dim i As Image = MyImage.GetThumbnailImage(imagesize.Width, imagesize.Height, cb, IntPtr.Zero)
                             ImageListfiles1.Images.Add(My.Computer.FileSystem.GetName(fileInfo.Name), i)
                             ' Sizes use 1000 bytes per KB, so 2,560 bytes shows as 2.56KB.

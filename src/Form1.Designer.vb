@@ -1059,6 +1059,7 @@ Partial Class Form1
         Me.ListView1.LargeImageList = Me.ImageListfiles1
         Me.ListView1.Location = New System.Drawing.Point(0, 52)
         Me.ListView1.Name = "ListView1"
+        Me.ListView1.ShowItemToolTips = True
         Me.ListView1.Size = New System.Drawing.Size(380, 300)
         Me.ListView1.TabIndex = 2
         Me.ListView1.UseCompatibleStateImageBehavior = False

@@ -103,11 +103,11 @@ Partial Public Class Form1
                 ' bar. Contains compares case-sensitively.
                 If usefilesinlistview1 = True And loadfromlastlistinglistview1.Contains(regdir1.Name) = False Then
                 Else
-                    ' Name is the full path, not the folder name. SelectedItem is matched as is,
-                    ' while Text is matched with both sides upper-cased, so that test ignores
-                    ' case. Like treats a dot literally, so *.* passes only if the path contains a
-                    ' dot.
-                    If Name Like ComboBox_SourceDir_Wildcard.SelectedItem Or UCase(Name) Like UCase(ComboBox_SourceDir_Wildcard.Text) Then
+                    ' The folder name is matched, as file mode matches the file name. SelectedItem
+                    ' is matched as is, while Text is matched with both sides upper-cased, so that
+                    ' test ignores case. Like treats a dot literally, so *.* passes only if the
+                    ' name contains a dot.
+                    If regdir1.Name Like ComboBox_SourceDir_Wildcard.SelectedItem Or UCase(regdir1.Name) Like UCase(ComboBox_SourceDir_Wildcard.Text) Then
                         'This line will check if the file is a system file. if "system" matches in the file attributes then we will take action upon the outcome of the checkbox in youroptions form
                         If LCase(regdir1.Attributes.ToString) Like "*system*" And My.Settings.showsystemitems = False Then
                             ' Attributes.ToString lists flag names such as "Hidden, System,
