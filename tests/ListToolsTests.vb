@@ -22,7 +22,7 @@ Public Class ListToolsTests
     End Function
 
     <Fact>
-    Public Sub RemovesAndKeepsSelectedItemsInBothListsWithCountsAndEnabling()
+    Public Sub RemovesOrKeepsTheSelectedSourceItemsWithCountsAndEnabling()
         UI.Run(Sub()
                    Dim dir As String = Nothing
                    Dim f = Listing(dir, "a.txt", "b.txt", "c.txt", "d.txt", "e.txt", "f.txt")
@@ -36,40 +36,36 @@ Public Class ListToolsTests
                    Assert.True(f.DeleteSelectedFilesFromMyComputerToolStripMenuItem.Enabled)
                    Assert.True(f.AdvancedSourceFileOptionsToolStripMenuItem.Enabled)
                    SelectOnly(f.ListView1, "b.txt", "f.txt")
+                   Assert.Equal("2 Files selected.", f.Listview1status.Text)
                    f.Buttonremoveitemsfromlistview1.PerformClick()
                    Assert.Equal({"a.txt", "c.txt", "d.txt", "e.txt"}, Sorted(f.ListView1))
                    Assert.Equal(UI.Texts(f.ListView1), UI.Texts(f.ListView2))
                    Assert.Equal("4 Files.", f.Listview1status.Text)
                    Assert.False(f.Buttonremoveitemsfromlistview1.Enabled)
+                   Assert.True(IO.File.Exists(dir & "b.txt"))
 
-                   SelectOnly(f.ListView1, "a.txt", "c.txt")
-                   Assert.Equal("2 Files selected.", f.Listview1status.Text)
+                   Dim first = f.ListView1.Items(0).Text
+                   SelectOnly(f.ListView1, first)
                    f.KeepSelectedFilesRemoveAllOthersToolStripMenuItem.PerformClick()
-                   Assert.Equal({"a.txt", "c.txt"}, Sorted(f.ListView1))
-                   Assert.Equal(UI.Texts(f.ListView1), UI.Texts(f.ListView2))
-
-                   Assert.False(f.Buttonremoveitemsfromlistview2.Enabled)
-                   SelectOnly(f.ListView2, "c.txt")
-                   Assert.Equal("1 Item selected.", f.Listview2status.Text)
-                   Assert.True(f.Buttonremoveitemsfromlistview2.Enabled)
-                   f.Buttonremoveitemsfromlistview2.PerformClick()
-                   Assert.Equal({"a.txt"}, UI.Texts(f.ListView1))
-                   Assert.Equal({"a.txt"}, UI.Texts(f.ListView2))
-                   Assert.Equal("1 Item.", f.Listview2status.Text)
-                   Assert.True(IO.File.Exists(dir & "c.txt"))
+                   Assert.Equal({first}, UI.Texts(f.ListView1))
+                   Assert.Equal({first}, UI.Texts(f.ListView2))
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub KeepsTheSelectedDestinationRowsWithTheirSourceRows()
+    Public Sub RemovesOrKeepsTheSelectedDestinationRowsWithTheirSourceRows()
         UI.Run(Sub()
                    Dim dir As String = Nothing
-                   Dim f = Listing(dir, "a.txt", "b.txt", "c.txt", "d.txt", "e.txt")
+                   Dim f = Listing(dir, "a.txt", "b.txt", "c.txt", "d.txt", "e.txt", "f.txt")
                    f.CheckBox_filenameuppercase.Checked = True
+                   Assert.False(f.Buttonremoveitemsfromlistview2.Enabled)
                    SelectOnly(f.ListView2, "B.txt", "D.txt")
-                   f.RemoveSelectedFilesToolStripMenuItem.PerformClick()
-                   Assert.Equal({"a.txt", "c.txt", "e.txt"}, Sorted(f.ListView1))
+                   Assert.Equal("2 Items selected.", f.Listview2status.Text)
+                   Assert.True(f.KeepSelectedFilesremoveAllOthersToolStripMenuItem1.Enabled)
+                   f.Buttonremoveitemsfromlistview2.PerformClick()
+                   Assert.Equal({"a.txt", "c.txt", "e.txt", "f.txt"}, Sorted(f.ListView1))
                    Assert.Equal(UI.Texts(f.ListView1).Select(Function(t) UCase(t(0)) & t.Substring(1)), UI.Texts(f.ListView2))
+                   Assert.Equal("4 Items.", f.Listview2status.Text)
                    Dim first = f.ListView1.Items(0).Text
                    f.ListView2.Items(0).Selected = True
                    f.KeepSelectedFilesremoveAllOthersToolStripMenuItem1.PerformClick()
