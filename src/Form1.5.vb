@@ -75,8 +75,6 @@ Partial Public Class Form1
         ' Any stored size whose text contains "64" selects index 0, so "64" and "164" both do.
         If My.Settings.fileimagesize.ToString Like "*64*" Then
             combobox_fileimagesize.SelectedIndex = 0
-        ElseIf My.Settings.fileimagesize.ToString Like "*128*" Then
-            combobox_fileimagesize.SelectedIndex = 2
         Else
             combobox_fileimagesize.SelectedIndex = 1
         End If

@@ -764,7 +764,7 @@ Partial Class Form1
         'combobox_fileimagesize
         '
         Me.combobox_fileimagesize.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.combobox_fileimagesize.Items.AddRange(New Object() {"64x64", "32x32", "128x128"})
+        Me.combobox_fileimagesize.Items.AddRange(New Object() {"64x64", "128x128"})
         Me.combobox_fileimagesize.Name = "combobox_fileimagesize"
         Me.combobox_fileimagesize.Size = New System.Drawing.Size(80, 25)
         '

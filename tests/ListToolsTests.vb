@@ -178,7 +178,7 @@ Public Class ListToolsTests
                    Assert.True(f.ImageListfiles1.Images.ContainsKey("pic.png"))
                    Dim pic = f.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "pic.png")
                    Assert.Contains("Width = 20", pic.ToolTipText)
-                   f.combobox_fileimagesize.SelectedIndex = 2
+                   f.combobox_fileimagesize.SelectedIndex = 1
                    Assert.Equal(New Drawing.Size(128, 128), Personal_Renamer.My.Settings.fileimagesize)
                    Assert.Equal(New Drawing.Size(128, 128), f.ImageListfiles1.ImageSize)
                    ' Reloading the selected file after an attribute change rebuilds its thumbnail.
@@ -198,7 +198,7 @@ Public Class ListToolsTests
                    Dim f = UI.Fresh()
                    f.DateToolStripMenuItem.PerformClick()
                    f.SystemToolStripMenuItem1.PerformClick()
-                   f.combobox_fileimagesize.SelectedIndex = 2
+                   f.combobox_fileimagesize.SelectedIndex = 1
                    Assert.Equal(0, f.ListView1.Columns(2).Width)
                    Assert.False(f.DateToolStripMenuItem.Checked)
                    Assert.Equal(0, f.ListView2.Columns(6).Width)
