@@ -1,0 +1,98 @@
+Imports System.IO
+Imports Personal_Renamer
+
+''' <summary>Issue 8: the directory tree, drag and drop, opening folders and the web site.</summary>
+<Collection("UI")>
+Public Class TreeAndDropTests
+
+    ''' <summary>Opens the tree from its drive node down to the folder, one level at a time as a person clicks.</summary>
+    Private Shared Function ExpandTo(f As Form1, folder As String) As TreeNode
+        Dim node = f.TreeView1.Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = "/")
+        For Each part In folder.Trim("/"c).Split("/"c)
+            node.Expand()
+            node = node.Nodes.Cast(Of TreeNode)().First(Function(n) Path.GetFileName(CStr(n.Tag)) = part)
+        Next
+        node.Expand()
+        Return node
+    End Function
+
+    Private Shared Function Names(node As TreeNode) As String()
+        Return node.Nodes.Cast(Of TreeNode)().Select(Function(n) Path.GetFileName(CStr(n.Tag))).OrderBy(Function(s) s).ToArray()
+    End Function
+
+    Private Shared Function Sorted(list As ListView) As String()
+        Return UI.Texts(list).OrderBy(Function(s) s).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub TreeOpensOneLevelAtATimeShowsInfoCollapsesAndRefreshes()
+        UI.Run(Sub()
+                   Dim f = UI.Fresh()
+                   Dim dir = UI.NewFolder("a.txt", "b.txt")
+                   Directory.CreateDirectory(dir & "sub1/inner")
+                   Directory.CreateDirectory(dir & "sub2")
+                   Dim node = ExpandTo(f, dir)
+                   Assert.Equal({"sub1", "sub2"}, Names(node))
+                   Dim sub1 = node.Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag).EndsWith("sub1"))
+                   Assert.Equal("Loading...", sub1.Nodes.Cast(Of TreeNode)().Single().Text)
+                   sub1.Expand()
+                   Assert.Equal({"inner"}, Names(sub1))
+
+                   f.TreeView1.SelectedNode = node
+                   Assert.Equal("2 Files found", f.treeviewstatuslabel.Text)
+                   Assert.Matches("^Folders: sub[12], sub[12], \.\.\.\.\r?\nFiles: [ab]\.txt, [ab]\.txt, \.\.\.\.$", f.TextBox_treeviewinfo.Text)
+                   Assert.True(f.Panel_bottomtreeview.Visible)
+                   f.TreeView1.SelectedNode = node.Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag).EndsWith("sub2"))
+                   Assert.Equal("0 Files found", f.treeviewstatuslabel.Text)
+                   Assert.False(f.Panel_bottomtreeview.Visible)
+
+                   f.buttoncollapsetreeview.PerformClick()
+                   Assert.False(node.IsExpanded)
+                   ' A folder is read once; a folder made later shows after Refresh.
+                   Directory.CreateDirectory(dir & "sub3")
+                   Assert.Equal({"sub1", "sub2"}, Names(ExpandTo(f, dir)))
+                   f.RefreshToolStripMenuItem.PerformClick()
+                   Assert.Equal({"sub1", "sub2", "sub3"}, Names(ExpandTo(f, dir)))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TreeClosesAndReopensByButtonsAndMenus()
+        UI.Run(Sub()
+                   Dim f = UI.Fresh()
+                   f.buttonclosetreeview.PerformClick()
+                   Assert.True(f.SplitContainer1.Panel1Collapsed)
+                   Assert.True(f.buttonopentreeview.Visible)
+                   f.buttonopentreeview.PerformClick()
+                   Assert.False(f.SplitContainer1.Panel1Collapsed)
+                   Assert.False(f.buttonopentreeview.Visible)
+                   f.CloseDirectoryTreeToolStripMenuItem.PerformClick()
+                   Assert.True(f.SplitContainer1.Panel1Collapsed)
+                   f.ShowDirectoryTreeToolStripMenuItem.PerformClick()
+                   Assert.False(f.SplitContainer1.Panel1Collapsed)
+                   Assert.True(f.ShowDirectoryTreeToolStripMenuItem.Checked)
+                   f.ShowDirectoryTreeToolStripMenuItem.PerformClick()
+                   Assert.True(f.SplitContainer1.Panel1Collapsed)
+                   Assert.False(f.ShowDirectoryTreeToolStripMenuItem.Checked)
+                   Assert.False(Personal_Renamer.My.Settings.TREEVIEWON)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TreeMenuSetsSourceAndDestination()
+        UI.Run(Sub()
+                   Dim f = UI.Fresh()
+                   Dim src = UI.NewFolder("a.txt", "b.txt")
+                   Dim dst = UI.NewFolder()
+                   f.TreeView1.SelectedNode = ExpandTo(f, src)
+                   f.SetCurrentSelectionAsSourceFolderToolStripMenuItem.PerformClick()
+                   Assert.Equal(src, f.ComboBox_Source_Dir.Text)
+                   Assert.Equal({"a.txt", "b.txt"}, Sorted(f.ListView1))
+                   f.TreeView1.SelectedNode = ExpandTo(f, dst)
+                   f.SetCurrentSelectionAsDestinationFolderToolStripMenuItem.PerformClick()
+                   Assert.Equal(dst, f.ComboBox_Destination_dir.Text)
+                   Assert.Equal({"a.txt", "b.txt"}, Sorted(f.ListView2))
+               End Sub)
+    End Sub
+
+End Class
