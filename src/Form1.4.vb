@@ -433,9 +433,10 @@ Partial Public Class Form1
                         End If
                     Next
 
-                    ' drophasfiles is False when the first item was a file, so that branch
-                    ' sets usefilesinlistview1 again before refreshing.
+                    ' drophasfiles is False when the first item was a file: then only the
+                    ' dropped files are listed. A dropped folder lists all its files.
                     If drophasfiles Then
+                        usefilesinlistview1 = False
                         Populate_listbox1()
                     Else
                         usefilesinlistview1 = True

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 Imports Personal_Renamer
 
 ''' <summary>Issue 8: the directory tree, drag and drop, opening folders and the web site.</summary>
@@ -22,6 +23,23 @@ Public Class TreeAndDropTests
 
     Private Shared Function Sorted(list As ListView) As String()
         Return UI.Texts(list).OrderBy(Function(s) s).ToArray()
+    End Function
+
+    ''' <summary>Hands the data to the window's own drag handlers, as a file manager's drag does.</summary>
+    Private Shared Function Drag(f As Form1, handler As String, data As DataObject) As DragEventArgs
+        Dim args As New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
+        GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {args})
+        Application.DoEvents()
+        Return args
+    End Function
+
+    Private Shared Function FileDrop(ParamArray paths As String()) As DataObject
+        Return New DataObject(DataFormats.FileDrop, paths)
+    End Function
+
+    ''' <summary>The source folder the window shows, with the backslash the drop appends read as a separator.</summary>
+    Private Shared Function SourceFolder(f As Form1) As String
+        Return f.ComboBox_Source_Dir.Text.Replace("\", "/").Replace("//", "/")
     End Function
 
     <Fact>
@@ -92,6 +110,39 @@ Public Class TreeAndDropTests
                    f.SetCurrentSelectionAsDestinationFolderToolStripMenuItem.PerformClick()
                    Assert.Equal(dst, f.ComboBox_Destination_dir.Text)
                    Assert.Equal({"a.txt", "b.txt"}, Sorted(f.ListView2))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DroppedFilesBecomeTheSourceAloneAndAreLogged()
+        UI.Run(Sub()
+                   Dim f = UI.Fresh()
+                   Dim dir = UI.NewFolder("a.txt", "b.txt", "c.txt")
+                   Assert.Equal(DragDropEffects.None, Drag(f, "OnDragEnter", New DataObject(DataFormats.Text, "a.txt")).Effect)
+                   Assert.Equal(DragDropEffects.All, Drag(f, "OnDragEnter", FileDrop(dir & "a.txt")).Effect)
+                   Drag(f, "OnDragDrop", FileDrop(dir & "a.txt", dir & "c.txt"))
+                   Assert.Equal(dir, SourceFolder(f))
+                   Assert.Equal({"a.txt", "c.txt"}, Sorted(f.ListView1))
+                   Assert.Equal({"a.txt", "c.txt"}, Sorted(f.ListView2))
+                   Dim log = f.ListBox_log.Items.Cast(Of String)()
+                   Assert.Contains(log, Function(l) l.StartsWith("Directory Drop: ["))
+                   Assert.Contains("File Drop Success: [a.txt]", log)
+                   Assert.Contains("File Drop Success: [c.txt]", log)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DroppedFolderBecomesTheSourceWithAllItsFilesUnloggedWhenLoggingIsOff()
+        UI.Run(Sub()
+                   Dim f = UI.Fresh()
+                   UI.TypeAndEnter(f.ComboBox_Source_Dir, UI.NewFolder("x.txt"))
+                   Personal_Renamer.My.Settings.LOGDRAGDROP = False
+                   Dim dir = UI.NewFolder("a.txt", "b.txt")
+                   Drag(f, "OnDragDrop", FileDrop(dir.TrimEnd("/"c)))
+                   Assert.Equal(dir, SourceFolder(f))
+                   Assert.Equal({"a.txt", "b.txt"}, Sorted(f.ListView1))
+                   Assert.Equal({"a.txt", "b.txt"}, Sorted(f.ListView2))
+                   Assert.DoesNotContain(f.ListBox_log.Items.Cast(Of String)(), Function(l) l.Contains("Drop"))
                End Sub)
     End Sub
 
