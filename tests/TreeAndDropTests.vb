@@ -42,6 +42,31 @@ Public Class TreeAndDropTests
         Return f.ComboBox_Source_Dir.Text.Replace("\", "/").Replace("//", "/")
     End Function
 
+    ''' <summary>
+    ''' Runs the body with a recording program of that name first on PATH (in place of a host this
+    ''' machine lacks) and returns the argument lines it was started with, sorted.
+    ''' </summary>
+    Private Shared Function Calls(program As String, body As Action) As String()
+        Dim bin = UI.NewFolder(), log = bin & "calls.txt", path = Environment.GetEnvironmentVariable("PATH")
+        File.WriteAllText(bin & program, "#!/bin/sh" & vbLf & "echo ""$*"" >> '" & log & "'" & vbLf)
+        Process.Start("chmod", "+x " & bin & program).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & path)
+        Try
+            body()
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+        End Try
+        ' The programs run on their own; wait until their lines stop coming.
+        Dim count = -1, deadline = Now.AddSeconds(10)
+        Do
+            Threading.Thread.Sleep(500)
+            Dim n = If(File.Exists(log), File.ReadAllLines(log).Length, 0)
+            If n > 0 AndAlso n = count Then Exit Do
+            count = n
+        Loop Until Now > deadline
+        Return If(File.Exists(log), File.ReadAllLines(log), {}).OrderBy(Function(l) l).ToArray()
+    End Function
+
     <Fact>
     Public Sub TreeOpensOneLevelAtATimeShowsInfoCollapsesAndRefreshes()
         UI.Run(Sub()
@@ -143,6 +168,27 @@ Public Class TreeAndDropTests
                    Assert.Equal({"a.txt", "b.txt"}, Sorted(f.ListView1))
                    Assert.Equal({"a.txt", "b.txt"}, Sorted(f.ListView2))
                    Assert.DoesNotContain(f.ListBox_log.Items.Cast(Of String)(), Function(l) l.Contains("Drop"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExploreButtonsAndMenusOpenTheFolderInExplorer()
+        UI.Run(Sub()
+                   Dim f = UI.Fresh()
+                   Dim src = UI.NewFolder("a.txt"), dst = UI.NewFolder()
+                   UI.TypeAndEnter(f.ComboBox_Source_Dir, src)
+                   UI.TypeAndEnter(f.ComboBox_Destination_dir, dst)
+                   f.TreeView1.SelectedNode = ExpandTo(f, dst)
+                   Dim expected = {"/n," & src, "/n," & src, "/n," & dst, "/n," & dst, "/n," & dst.TrimEnd("/"c), "/n," & dst.TrimEnd("/"c)}
+                   Assert.Equal(expected.OrderBy(Function(l) l),
+                                Calls("Explorer.exe", Sub()
+                                                          f.buttonexploresourcedir.PerformClick()
+                                                          f.ExploreSourceDirectoryToolStripMenuItem.PerformClick()
+                                                          f.buttonexploredestinationdir2.PerformClick()
+                                                          f.ExploreDestinationDirectoryToolStripMenuItem1.PerformClick()
+                                                          f.buttonexploretreenode.PerformClick()
+                                                          f.ExploreCurrentSelectionToolStripMenuItem.PerformClick()
+                                                      End Sub))
                End Sub)
     End Sub
 
