@@ -217,10 +217,20 @@ Partial Public Class Form1
     End Sub
 
     Private Sub EnterKeyToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles EnterKeyToolStripMenuItem.Click
-        Process.Start("http://www.product-store.example/")
+        Try
+            Process.Start("http://www.product-store.example/")
+        Catch ex As System.ComponentModel.Win32Exception
+            ' Mono on Linux finds an opener for an address but does not run it; run it by name.
+            Process.Start("xdg-open", "http://www.product-store.example/")
+        End Try
     End Sub
     Private Sub PurchaseOnlineToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PurchaseOnlineToolStripMenuItem.Click
-        Process.Start("http://www.product-store.example/")
+        Try
+            Process.Start("http://www.product-store.example/")
+        Catch ex As System.ComponentModel.Win32Exception
+            ' Mono on Linux finds an opener for an address but does not run it; run it by name.
+            Process.Start("xdg-open", "http://www.product-store.example/")
+        End Try
     End Sub
     Private Sub Form1_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs)
     End Sub

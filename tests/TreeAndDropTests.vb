@@ -192,4 +192,16 @@ Public Class TreeAndDropTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub WebSiteItemsHandTheAddressToTheOpener()
+        UI.Run(Sub()
+                   Dim f = UI.Fresh()
+                   Assert.Equal({"http://www.product-store.example/", "http://www.product-store.example/"},
+                                Calls("xdg-open", Sub()
+                                                      f.EnterKeyToolStripMenuItem.PerformClick()
+                                                      f.PurchaseOnlineToolStripMenuItem.PerformClick()
+                                                  End Sub))
+               End Sub)
+    End Sub
+
 End Class
