@@ -932,6 +932,7 @@ Partial Class Form1
         'MenuStrip3
         '
         Me.MenuStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.button_sourcedirup, Me.ComboBox_Source_Dir, Me.ComboBox_SourceDir_Wildcard})
+        Me.MenuStrip3.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.Flow
         Me.MenuStrip3.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip3.Name = "MenuStrip3"
         Me.MenuStrip3.Size = New System.Drawing.Size(380, 27)
@@ -1259,6 +1260,7 @@ Partial Class Form1
         'MenuStrip4
         '
         Me.MenuStrip4.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.button_destinationdirup, Me.buttoncopyormove, Me.ComboBox_Destination_dir})
+        Me.MenuStrip4.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.Flow
         Me.MenuStrip4.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip4.Name = "MenuStrip4"
         Me.MenuStrip4.Size = New System.Drawing.Size(380, 27)
