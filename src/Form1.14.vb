@@ -175,11 +175,12 @@ Partial Public Class Form1
                                     Checkbox_filetrimright2.Checked = False
                                 End If
                             Case Is = "NumericUpDown_trimleft"
-                                ' The value is assigned as text, the same way as the other numeric
-                                ' fields in this block.
-                                NumericUpDown_trimleft.Text = Split(getfiletext, "=")(1)
+                                ' The trim counts are set through Value: under Mono a NumericUpDown
+                                ' that still shows its first value of 0 ignores the first Text it is
+                                ' given. The other numbers are assigned as text.
+                                NumericUpDown_trimleft.Value = CDec(Split(getfiletext, "=")(1))
                             Case Is = "NumericUpDown_trimright"
-                                NumericUpDown_trimright.Text = Split(getfiletext, "=")(1)
+                                NumericUpDown_trimright.Value = CDec(Split(getfiletext, "=")(1))
                             Case Is = "CheckBox_conslettercase"
                                 If Split(getfiletext, "=")(1) = "True" Then
                                     CheckBox_conslettercase.Checked = True
@@ -331,9 +332,9 @@ Partial Public Class Form1
                                 NumericUpDown_trimright.Text = Split(getfiletext, "=")(1)
 
                             Case Is = "NumericUpDown_trimstart"
-                                NumericUpDown_trimstart.Text = Split(getfiletext, "=")(1)
+                                NumericUpDown_trimstart.Value = CDec(Split(getfiletext, "=")(1))
                             Case Is = "NumericUpDown_trimstart2"
-                                NumericUpDown_trimstart2.Text = Split(getfiletext, "=")(1)
+                                NumericUpDown_trimstart2.Value = CDec(Split(getfiletext, "=")(1))
                             Case Is = "CheckBox_applyfileattributes"
                                 If Split(getfiletext, "=")(1) = "True" Then
                                     CheckBox_applyfileattributes.Checked = True

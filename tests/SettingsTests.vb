@@ -1,0 +1,130 @@
+Imports Personal_Renamer
+Imports PR = Personal_Renamer
+
+''' <summary>Issue 7: settings files.</summary>
+<Collection("UI")>
+Public Class SettingsTests
+    Implements IDisposable
+
+    ''' <summary>The next test finds a default window again, with the settings files switched off.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        UI.Run(Sub() UI.Fresh())
+    End Sub
+
+    ''' <summary>The next start: the windows go, the settings are read back as saved, a new main window is made.</summary>
+    Private Shared Function NextStart() As Form1
+        With PR.My.MyProject.Forms
+            .Form2 = Nothing
+            .Form3 = Nothing
+            .AboutBox1 = Nothing
+            .Helpform = Nothing
+            .Form1 = Nothing
+        End With
+        PR.My.Settings.Reload()
+        Return UI.Main()
+    End Function
+
+    ''' <summary>The settings file named in the settings, saved at shutdown and loaded at start.</summary>
+    Private Shared Sub UseSettingsFile(path As String)
+        PR.My.Settings.settingsfiletoloadatstartup = path
+        PR.My.Settings.savesettingstofileonshutdown = True
+        PR.My.Settings.loadsettingsfileatstartup = True
+    End Sub
+
+    ''' <summary>Every value that saveallrenamesettings writes, as text.</summary>
+    Private Shared Function Snapshot(f As Form1) As String()
+        Dim s As New List(Of String) From {f.ComboBox_SourceDir_Wildcard.Text, f.ComboBox_Source_Dir.Text, f.ComboBox_Destination_dir.Text,
+            f.buttoncopyormove.Text, CStr(PR.My.MyProject.Forms.Form2.NumericUpDownmonitorsourcedirtick.Value),
+            f.TextBox_Beginning_String.Text, f.TextBox_End_String.Text, f.TextBox_stringsplitchar.Text, f.TextBox_splitstringitems.Text,
+            f.TextBox_newdelimeter.Text, f.TextBox_findinfile.Text, f.TextBox_replaceinfile.Text,
+            f.DateTimePicker_filecreated.Value.ToString("s"), f.DateTimePicker_filemodified.Value.ToString("s")}
+        For Each c In f.TabControl1.Controls.Cast(Of Control).SelectMany(Function(p) All(p)).OfType(Of CheckBox)()
+            s.Add(c.Name & "=" & c.Checked)
+        Next
+        For Each n In {f.NumericUpDown_trimleft, f.NumericUpDown_trimright, f.NumericUpDown_beginconsecwithnum1, f.NumericUpDown_padbeginningnums,
+                       f.NumericUpDown_beginconsecwithnum2, f.NumericUpDown_padendingnums, f.NumericUpDown_trimstart, f.NumericUpDown_trimstart2}
+            s.Add(n.Name & "=" & n.Value)
+        Next
+        s.AddRange(f.ListBox_Replacechars1.Items.Cast(Of Object).Select(Function(o) "R1:" & CStr(o)))
+        s.AddRange(f.ListBox_replacementextensions.Items.Cast(Of Object).Select(Function(o) "R2:" & CStr(o)))
+        Return s.ToArray()
+    End Function
+
+    Private Shared Function All(c As Control) As IEnumerable(Of Control)
+        Return {c}.Concat(c.Controls.Cast(Of Control).SelectMany(Function(x) All(x)))
+    End Function
+
+    <Fact>
+    Public Sub RenameSettingsFileBringsEveryOptionBackAtTheNextStart()
+        UI.Run(Sub()
+                   Dim f = UI.Fresh()
+                   Dim src = UI.NewFolder("a1.txt", "b2.txt")
+                   Dim ini = UI.NewFolder() & "rename.ini"
+                   UI.TypeAndEnter(f.ComboBox_Source_Dir, src)
+                   UI.TypeAndEnter(f.ComboBox_Destination_dir, UI.NewFolder())
+                   f.ComboBox_SourceDir_Wildcard.Text = "*.txt"
+                   f.buttoncopyormove.PerformClick()
+                   PR.My.MyProject.Forms.Form2.NumericUpDownmonitorsourcedirtick.Value = 45
+                   For Each c In {f.CheckBox_filenamelowercase, f.CheckBox_removeallnumbers, f.CheckBox_removeallspaces, f.CheckBox_removeallsymbols,
+                                  f.CheckBox_conslettercase, f.CheckBox_addspace2, f.Checkbox_filetrimleft, f.Checkbox_filetrimright,
+                                  f.CheckBox_custombeginningstring, f.CheckBox_useconsnumsb4file, f.CheckBox_customendstring, f.CheckBox_useconslettersafterfile,
+                                  f.CheckBox_splitfilename, f.CheckBox_internalfilechanges, f.CheckBox_applyfileattributes, f.CheckBox_fileattributereadonly,
+                                  f.CheckBox_filecreateddate}
+                       c.Checked = True
+                   Next
+                   Dim n = 2
+                   For Each c In {f.NumericUpDown_trimleft, f.NumericUpDown_trimright, f.NumericUpDown_beginconsecwithnum1, f.NumericUpDown_padbeginningnums,
+                                  f.NumericUpDown_beginconsecwithnum2, f.NumericUpDown_padendingnums, f.NumericUpDown_trimstart, f.NumericUpDown_trimstart2}
+                       c.Value = n
+                       n += 1
+                   Next
+                   f.TextBox_Beginning_String.Text = "pre"
+                   f.TextBox_End_String.Text = "post"
+                   f.TextBox_stringsplitchar.Text = "-"
+                   f.TextBox_splitstringitems.Text = "21"
+                   f.TextBox_newdelimeter.Text = "_"
+                   f.TextBox_findinfile.Text = "old"
+                   f.TextBox_replaceinfile.Text = "new"
+                   f.ListBox_Replacechars1.Items.Add("a | b")
+                   f.ListBox_replacementextensions.Items.Add("txt | log")
+                   f.DateTimePicker_filecreated.Value = New Date(2020, 3, 4, 5, 6, 7)
+                   f.DateTimePicker_filemodified.Value = New Date(2021, 8, 9, 10, 11, 12)
+                   Dim before = Snapshot(f)
+                   PR.My.Settings.savelistoffileswithrenamesettings = True
+                   UseSettingsFile(ini)
+                   f.Close()
+                   Dim lines = IO.File.ReadAllLines(ini)
+                   Dim order = {"[PRSAVEDATA]", "[Filter]", "FText=*.txt", "[Source Directory]", "SD=" & src, "[Destination Directory]",
+                                "[FORM1SETTINGS]", "MOVEORCOPY=Move to:", "[LISTBOXREPLACE1]", "a | b", "[ENDLISTBOXREPLACE1]", "[EndForm1]"}
+                   Assert.Equal(order, lines.Where(Function(l) order.Contains(l)).Distinct().ToArray())
+                   Dim listed = lines.SkipWhile(Function(l) l <> "SD=" & src).Skip(1).TakeWhile(Function(l) l <> "[Destination Directory]")
+                   Assert.Equal({"a1.txt=Existing", "b2.txt=Existing"}, listed.OrderBy(Function(l) l).ToArray())
+                   ' The saved files are gone, so the list is made from the folder and no question is asked.
+                   IO.File.Delete(src & "a1.txt")
+                   IO.File.Move(src & "b2.txt", src & "c3.txt")
+                   Dim g = NextStart()
+                   Assert.Equal(before, Snapshot(g))
+                   Assert.Equal({"c3.txt"}, UI.Texts(g.ListView1))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SettingsFileStopsReadingAtABadValueAndKeepsWhatCameBefore()
+        UI.Run(Sub()
+                   UI.Fresh()
+                   Dim src = UI.NewFolder("a.txt")
+                   Dim ini = UI.NewFolder() & "bad.ini"
+                   IO.File.WriteAllLines(ini, {"[PRSAVEDATA]", "[Filter]", "FText=*.txt", "[Source Directory]", "SD=" & src, "[Destination Directory]",
+                                               "DD=" & src, "[FORM1SETTINGS]", "MOVEORCOPY=Copy to:", "NumericUpDownmonitorsourcedirtick=30",
+                                               "CheckBox_filenameuppercase=True", "DateTimePicker_filecreated=not a date",
+                                               "CheckBox_removeallletters=True", "[EndForm1]"})
+                   UseSettingsFile(ini)
+                   PR.My.Settings.Save()
+                   Dim g = NextStart()
+                   Assert.True(g.CheckBox_filenameuppercase.Checked)
+                   Assert.False(g.CheckBox_removeallletters.Checked)
+                   Assert.Equal({"A.txt"}, UI.Texts(g.ListView2))
+               End Sub)
+    End Sub
+
+End Class
