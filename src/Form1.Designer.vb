@@ -2890,7 +2890,6 @@ Partial Class Form1
         Me.SplitContainer1.Panel2.Controls.Add(Me.Panel_QUICKRENAME)
         Me.SplitContainer1.Panel2.Controls.Add(Me.Panel1)
         Me.SplitContainer1.Size = New System.Drawing.Size(1000, 659)
-        Me.SplitContainer1.SplitterDistance = 220
         Me.SplitContainer1.TabIndex = 1
         '
         'ToolStripContainer1

@@ -331,6 +331,7 @@ Public Class Form3
                 ' new.
                 If My.Computer.FileSystem.DirectoryExists(Replace(TextBox_loadsettingsfileatstartup.Text, My.Computer.FileSystem.GetName(TextBox_loadsettingsfileatstartup.Text), "")) = True Then
                     My.Settings.loadsettingsfileatstartup = True
+                    My.Settings.settingsfiletoloadatstartup = TextBox_loadsettingsfileatstartup.Text
                 Else
                     CheckBox_loadsettingsfileatstartup.Checked = False
                     MsgBox("The directory in file textbox does not exist.")
@@ -362,6 +363,7 @@ Public Class Form3
             ' file.
             If My.Computer.FileSystem.DirectoryExists(Replace(TextBox_loadsettingsfileatstartup.Text, My.Computer.FileSystem.GetName(TextBox_loadsettingsfileatstartup.Text), "")) = True Then
                 My.Settings.savesettingstofileonshutdown = True
+                My.Settings.settingsfiletoloadatstartup = TextBox_loadsettingsfileatstartup.Text
             Else
                 MsgBox("The directory in file textbox does not exist.")
                 ' Unchecking raises this handler again, and its Else branch stores False.

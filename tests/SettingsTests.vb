@@ -1,7 +1,7 @@
 Imports Personal_Renamer
 Imports PR = Personal_Renamer
 
-''' <summary>Issue 7: settings files.</summary>
+''' <summary>Issue 7: settings files, the Settings dialog, the window's options, Help.</summary>
 <Collection("UI")>
 Public Class SettingsTests
     Implements IDisposable
@@ -29,6 +29,10 @@ Public Class SettingsTests
         PR.My.Settings.settingsfiletoloadatstartup = path
         PR.My.Settings.savesettingstofileonshutdown = True
         PR.My.Settings.loadsettingsfileatstartup = True
+    End Sub
+
+    Private Shared Sub Raise(target As Object, method As String, args As EventArgs)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {args})
     End Sub
 
     ''' <summary>Every value that saveallrenamesettings writes, as text.</summary>
@@ -124,6 +128,106 @@ Public Class SettingsTests
                    Assert.True(g.CheckBox_filenameuppercase.Checked)
                    Assert.False(g.CheckBox_removeallletters.Checked)
                    Assert.Equal({"A.txt"}, UI.Texts(g.ListView2))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SettingsFileTypedInTheDialogIsSavedAtExitAndLoadedAtStart()
+        UI.Run(Sub()
+                   Dim f = UI.Fresh()
+                   Dim ini = UI.NewFolder() & "start.ini"
+                   f.SettingsToolStripMenuItem.PerformClick()
+                   Dim d = PR.My.MyProject.Forms.Form3
+                   d.TextBox_loadsettingsfileatstartup.Text = ini
+                   d.CheckBox_loadsettingsfileatstartup.Checked = True
+                   d.CheckBox_savesettinstofileatshutdown.Checked = True
+                   f.TextBox_Beginning_String.Text = "pre"
+                   f.ExitToolStripMenuItem.PerformClick()
+                   Assert.Equal("[PRSAVEDATA]", IO.File.ReadLines(ini).First())
+                   Assert.Equal("pre", NextStart().TextBox_Beginning_String.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SettingsDialogStoresItsOptionsAndShowsThemInTheMainWindow()
+        UI.Run(Sub()
+                   Dim f = UI.Fresh()
+                   f.SettingsToolStripMenuItem.PerformClick()
+                   Dim d = PR.My.MyProject.Forms.Form3
+                   d.NumericUpDown_directoryhistorylines.Value = 3
+                   Raise(d.NumericUpDown_directoryhistorylines, "OnValidated", EventArgs.Empty)
+                   For Each c In {d.CheckBox_log_renames, d.CheckBox_log_filerenamerrors, d.CheckBox_log_Dragdrop, d.CheckBox_log_attributechanges, d.CheckBox_loginternalfilechanges}
+                       c.Checked = False
+                   Next
+                   For Each c In {d.CheckBox_savefilelistatsettingsave, d.CheckBox_showhiddenitems, d.CheckBox_showsystemitems, d.CheckBox_showgridlines}
+                       c.Checked = True
+                   Next
+                   Assert.True(f.ListView1.GridLines And f.ListView2.GridLines)
+                   d.TabControl1.SelectedIndex = 1
+                   d.HScrollBar_Form1Opacity.Value = 60
+                   Raise(d.HScrollBar_Form1Opacity, "OnScroll", New ScrollEventArgs(ScrollEventType.EndScroll, 60))
+                   Assert.Equal(0.6, f.Opacity, 2)
+                   ' Colours and font as if chosen in their dialogs, then back to the defaults.
+                   PR.My.Settings.Listview1forecolor = Drawing.Color.Red
+                   PR.My.Settings.Listview2forecolor = Drawing.Color.Red
+                   PR.My.Settings.ERRORCOLOR = Drawing.Color.Blue
+                   PR.My.Settings.listviewfont = New Drawing.Font(Drawing.FontFamily.GenericSerif, 14)
+                   f.loadallcolors()
+                   f.loadfonts()
+                   d.ListBox1.SelectedIndex = 0
+                   Assert.Equal(Drawing.Color.Red, d.Button_colorpreview.BackColor)
+                   d.Button_restorecurrentcolor.PerformClick()
+                   Assert.Equal(Drawing.SystemColors.WindowText, f.ListView1.ForeColor)
+                   Assert.Equal(Drawing.Color.Red, f.ListView2.ForeColor)
+                   d.ButtonRestoredefaultcolors.PerformClick()
+                   Assert.Equal(Drawing.SystemColors.WindowText, f.ListView2.ForeColor)
+                   Assert.Equal(Drawing.Color.PaleVioletRed, PR.My.Settings.ERRORCOLOR)
+                   d.Button_resetfilenamefont.PerformClick()
+                   Assert.Equal(PR.My.Settings.listviewdefaultfont, f.ListView2.Font)
+                   f.ExitToolStripMenuItem.PerformClick()
+                   Dim g = NextStart()
+                   With PR.My.Settings
+                       Assert.Equal(3, .DirHL)
+                       Assert.False(.LOGFILERENAMES Or .LOGFILEERRORS Or .LOGDRAGDROP Or .LOGATTRIBUTECHANGES Or .LOGINTERNALCHANGES)
+                       Assert.True(.savelistoffileswithrenamesettings And .showhiddenitems And .showsystemitems)
+                   End With
+                   Assert.True(g.ListView1.GridLines)
+                   Assert.Equal(0.6, g.Opacity, 2)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WindowOptionsAreRestoredAtTheNextStart()
+        UI.Run(Sub()
+                   Dim f = UI.Fresh()
+                   f.SplitContainer1.SplitterDistance = 300
+                   f.ShowDirectoryTreeToolStripMenuItem.PerformClick()
+                   Assert.True(f.SplitContainer1.Panel1Collapsed)
+                   f.RenameOptionsMenuToolStripMenuItem.PerformClick()
+                   Assert.True(f.SplitContainer2.Panel2Collapsed)
+                   f.Button_showquickrenameoptions.PerformClick()
+                   Assert.Equal(0, f.Panel_QUICKRENAME.Height)
+                   f.ExpertModeToolStripMenuItem.PerformClick()
+                   f.ShowTipsOnStartToolStripMenuItem.PerformClick()
+                   f.ExitToolStripMenuItem.PerformClick()
+                   Dim g = NextStart()
+                   Assert.True(g.SplitContainer1.Panel1Collapsed)
+                   Assert.False(g.ShowDirectoryTreeToolStripMenuItem.Checked)
+                   Assert.Equal("Show Advanced Menu", g.button_toggletabcontrol.Text)
+                   Assert.True(g.SplitContainer2.Panel2Collapsed)
+                   Assert.Equal("^", g.Button_showquickrenameoptions.Text)
+                   Assert.False(g.ExpertModeToolStripMenuItem.Checked)
+                   Assert.True(g.ShowTipsOnStartToolStripMenuItem.Checked)
+                   g.ShowDirectoryTreeToolStripMenuItem.PerformClick()
+                   Assert.Equal(300, g.SplitContainer1.SplitterDistance)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HelpMenuShowsTheHelpWindow()
+        UI.Run(Sub()
+                   UI.Fresh().HelpToolStripMenuItem2.PerformClick()
+                   Assert.True(PR.My.MyProject.Forms.Helpform.Visible)
                End Sub)
     End Sub
 
