@@ -128,10 +128,11 @@ Partial Public Class Form1
                 Try
                     objWrite = My.Computer.FileSystem.OpenTextFileWriter(filename, True) 'append to file
                 Catch ex As Exception
-                    ' When the file cannot be opened, the error goes to logitem instead of a
-                    ' message box. The method returns with nothing written.
+                    ' When the file cannot be opened, the error goes to the log tab instead of a
+                    ' message box, not through logitem, which would try this same file again. The
+                    ' method returns with nothing written.
                     If My.Settings.IMANEXPERT = True Then
-                        logitem(ex.Message)
+                        ListBox_log.Items.Add(ex.Message)
                     Else
                         MsgBox(ex.Message)
                     End If
