@@ -2707,6 +2707,7 @@ Partial Class Form1
         '
         Me.Textbox_logfilename.Name = "Textbox_logfilename"
         Me.Textbox_logfilename.Size = New System.Drawing.Size(250, 25)
+        Me.Textbox_logfilename.TextBox.MinimumSize = New System.Drawing.Size(250, 0)
         Me.Textbox_logfilename.ToolTipText = "Log file"
         '
         'buttonclearlogfilename

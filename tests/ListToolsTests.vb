@@ -219,7 +219,6 @@ Public Class ListToolsTests
                    g.DateToolStripMenuItem.PerformClick()
                    Assert.NotEqual(0, g.ListView1.Columns(2).Width)
                    Assert.True(g.DateToolStripMenuItem.Checked)
-                   UI.Fresh()
                End Sub)
     End Sub
 
@@ -252,7 +251,6 @@ Public Class ListToolsTests
                    Dim g = UI.Main()
                    Assert.True(g.Button_Folderrenamemode.Checked)
                    Assert.Equal("Folder Name", g.ListView1.Columns(0).Text)
-                   UI.Fresh()
                End Sub)
     End Sub
 

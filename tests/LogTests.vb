@@ -1,12 +1,6 @@
 ''' <summary>Issue 7: the program log, in its tab and in the log file.</summary>
 <Collection("UI")>
 Public Class LogTests
-    Implements IDisposable
-
-    ''' <summary>The next test finds a default window again.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        UI.Run(Sub() UI.Fresh())
-    End Sub
 
     <Fact>
     Public Sub RenamesAreLoggedInTheTabAndAppendedToTheTypedLogFile()

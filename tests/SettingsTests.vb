@@ -4,12 +4,6 @@ Imports PR = Personal_Renamer
 ''' <summary>Issue 7: settings files, the Settings dialog, the window's options, Help.</summary>
 <Collection("UI")>
 Public Class SettingsTests
-    Implements IDisposable
-
-    ''' <summary>The next test finds a default window again, with the settings files switched off.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        UI.Run(Sub() UI.Fresh())
-    End Sub
 
     ''' <summary>The next start: the windows go, the settings are read back as saved, a new main window is made.</summary>
     Private Shared Function NextStart() As Form1
