@@ -99,9 +99,7 @@ Public Class ListRenameUndoTests
     Public Sub RenamesAreStillRecordedAfterTheProgramIsClosedAndStartedAgain()
         UI.Run(Sub()
                    UI.Fresh().Close()
-                   Personal_Renamer.My.Settings.Reload()
-                   Personal_Renamer.My.MyProject.Forms.Form1 = Nothing
-                   Dim f = UI.Main()
+                   Dim f = UI.NextStart()
                    Dim dir = UI.NewFolder("a.txt")
                    UI.TypeAndEnter(f.ComboBox_Source_Dir, dir)
                    f.buttonquickrename.PerformButtonClick()

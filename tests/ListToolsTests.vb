@@ -205,9 +205,7 @@ Public Class ListToolsTests
                    Assert.Equal("13456", Personal_Renamer.My.Settings.listview1shownheaders)
                    Assert.Equal("12345", Personal_Renamer.My.Settings.listview2shownheaders)
                    Personal_Renamer.My.Settings.Save()
-                   Personal_Renamer.My.MyProject.Forms.Form1 = Nothing
-                   Personal_Renamer.My.Settings.Reload()
-                   Dim g = UI.Main()
+                   Dim g = UI.NextStart()
                    Assert.Equal(0, g.ListView1.Columns(2).Width)
                    Assert.False(g.DateToolStripMenuItem.Checked)
                    Assert.True(g.SizeToolStripMenuItem.Checked)
@@ -246,9 +244,7 @@ Public Class ListToolsTests
                    Assert.Equal({"f.txt"}, UI.Texts(f.ListView1))
                    f.Button_Folderrenamemode.PerformClick()
                    Personal_Renamer.My.Settings.Save()
-                   Personal_Renamer.My.MyProject.Forms.Form1 = Nothing
-                   Personal_Renamer.My.Settings.Reload()
-                   Dim g = UI.Main()
+                   Dim g = UI.NextStart()
                    Assert.True(g.Button_Folderrenamemode.Checked)
                    Assert.Equal("Folder Name", g.ListView1.Columns(0).Text)
                End Sub)

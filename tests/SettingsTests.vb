@@ -5,19 +5,6 @@ Imports PR = Personal_Renamer
 <Collection("UI")>
 Public Class SettingsTests
 
-    ''' <summary>The next start: the windows go, the settings are read back as saved, a new main window is made.</summary>
-    Private Shared Function NextStart() As Form1
-        With PR.My.MyProject.Forms
-            .Form2 = Nothing
-            .Form3 = Nothing
-            .AboutBox1 = Nothing
-            .Helpform = Nothing
-            .Form1 = Nothing
-        End With
-        PR.My.Settings.Reload()
-        Return UI.Main()
-    End Function
-
     ''' <summary>The settings file named in the settings, saved at shutdown and loaded at start.</summary>
     Private Shared Sub UseSettingsFile(path As String)
         PR.My.Settings.settingsfiletoloadatstartup = path
@@ -100,7 +87,7 @@ Public Class SettingsTests
                    ' The saved files are gone, so the list is made from the folder and no question is asked.
                    IO.File.Delete(src & "a1.txt")
                    IO.File.Move(src & "b2.txt", src & "c3.txt")
-                   Dim g = NextStart()
+                   Dim g = UI.NextStart()
                    Assert.Equal(before, Snapshot(g))
                    Assert.Equal({"c3.txt"}, UI.Texts(g.ListView1))
                End Sub)
@@ -118,7 +105,7 @@ Public Class SettingsTests
                                                "CheckBox_removeallletters=True", "[EndForm1]"})
                    UseSettingsFile(ini)
                    PR.My.Settings.Save()
-                   Dim g = NextStart()
+                   Dim g = UI.NextStart()
                    Assert.True(g.CheckBox_filenameuppercase.Checked)
                    Assert.False(g.CheckBox_removeallletters.Checked)
                    Assert.Equal({"A.txt"}, UI.Texts(g.ListView2))
@@ -138,7 +125,7 @@ Public Class SettingsTests
                    f.TextBox_Beginning_String.Text = "pre"
                    f.ExitToolStripMenuItem.PerformClick()
                    Assert.Equal("[PRSAVEDATA]", IO.File.ReadLines(ini).First())
-                   Assert.Equal("pre", NextStart().TextBox_Beginning_String.Text)
+                   Assert.Equal("pre", UI.NextStart().TextBox_Beginning_String.Text)
                End Sub)
     End Sub
 
@@ -179,7 +166,7 @@ Public Class SettingsTests
                    d.Button_resetfilenamefont.PerformClick()
                    Assert.Equal(PR.My.Settings.listviewdefaultfont, f.ListView2.Font)
                    f.ExitToolStripMenuItem.PerformClick()
-                   Dim g = NextStart()
+                   Dim g = UI.NextStart()
                    With PR.My.Settings
                        Assert.Equal(3, .DirHL)
                        Assert.False(.LOGFILERENAMES Or .LOGFILEERRORS Or .LOGDRAGDROP Or .LOGATTRIBUTECHANGES Or .LOGINTERNALCHANGES)
@@ -204,7 +191,7 @@ Public Class SettingsTests
                    f.ExpertModeToolStripMenuItem.PerformClick()
                    f.ShowTipsOnStartToolStripMenuItem.PerformClick()
                    f.ExitToolStripMenuItem.PerformClick()
-                   Dim g = NextStart()
+                   Dim g = UI.NextStart()
                    Assert.True(g.SplitContainer1.Panel1Collapsed)
                    Assert.False(g.ShowDirectoryTreeToolStripMenuItem.Checked)
                    Assert.Equal("Show Advanced Menu", g.button_toggletabcontrol.Text)

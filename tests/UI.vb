@@ -50,6 +50,20 @@ Public Module UI
     ''' message box waits for a click). The windows of the test before are disposed first.
     ''' </summary>
     Public Function Fresh() As Personal_Renamer.Form1
+        CloseAll()
+        Personal_Renamer.My.Settings.Reset()
+        Personal_Renamer.My.Settings.IMANEXPERT = True
+        Return Main()
+    End Function
+
+    ''' <summary>The next start: the windows go, the settings are read back as saved, a new main window is made.</summary>
+    Public Function NextStart() As Personal_Renamer.Form1
+        CloseAll()
+        Personal_Renamer.My.Settings.Reload()
+        Return Main()
+    End Function
+
+    Private Sub CloseAll()
         With Personal_Renamer.My.MyProject.Forms
             .Form2 = Nothing
             .Form3 = Nothing
@@ -57,10 +71,7 @@ Public Module UI
             .Helpform = Nothing
             .Form1 = Nothing
         End With
-        Personal_Renamer.My.Settings.Reset()
-        Personal_Renamer.My.Settings.IMANEXPERT = True
-        Return Main()
-    End Function
+    End Sub
 
     ''' <summary>A new empty folder with the given files in it; the path ends with a separator.</summary>
     Public Function NewFolder(ParamArray files As String()) As String
