@@ -15,7 +15,7 @@ Public Class AdvancedRenameTests
 
     ''' <summary>Opens a box's drop-down as a person would, then picks the entry at index.</summary>
     Private Shared Sub Pick(box As ToolStripComboBox, index As Integer)
-        GetType(ToolStripComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, New Object() {EventArgs.Empty})
+        UI.Raise(box, "OnDropDown", EventArgs.Empty)
         box.SelectedIndex = index
         Application.DoEvents()
     End Sub

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Personal_Renamer
 Imports App = Personal_Renamer.My
 
@@ -11,11 +10,7 @@ Public Class MonitorTests
 
     ''' <summary>Raises a timer's Tick as its interval running out would.</summary>
     Private Shared Sub Tick(t As Timer)
-        GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, New Object() {EventArgs.Empty})
-    End Sub
-
-    Private Shared Sub Raise(target As Control, name As String)
-        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {EventArgs.Empty})
+        UI.Raise(t, "OnTick", EventArgs.Empty)
     End Sub
 
     ''' <summary>A main window on src and dst folders with the monitor window open.</summary>
@@ -71,7 +66,7 @@ Public Class MonitorTests
                    m.NumericUpDownmonitorsourcedirtick.Value = 90
                    Assert.Equal("01:30", m.Label_MonitorMin.Text)
                    Assert.Equal(30, App.Settings.currentmonitorseconds)
-                   Raise(m.NumericUpDownmonitorsourcedirtick, "OnValidated")
+                   UI.Raise(m.NumericUpDownmonitorsourcedirtick, "OnValidated", EventArgs.Empty)
                    Assert.Equal(90, App.Settings.currentmonitorseconds)
                    Assert.False(f.Timer1.Enabled)
 

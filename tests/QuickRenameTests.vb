@@ -1,28 +1,24 @@
-Imports System.Reflection
-
 ''' <summary>Steps a person takes on the quick rename bar, the source list and the undo menu.</summary>
 Friend Module QuickRenameSteps
-    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-
     ''' <summary>The names of the files in a folder, sorted.</summary>
     Function OnDisk(dir As String) As String()
         Return IO.Directory.GetFiles(dir).Select(Function(p) IO.Path.GetFileName(p)).OrderBy(Function(n) n, StringComparer.Ordinal).ToArray()
     End Function
 
     Sub ClickPadding(f As Personal_Renamer.Form1, button As MouseButtons)
-        GetType(Control).GetMethod("OnMouseDown", Hidden).Invoke(f.textboxquickrenamepadding.TextBox, {New MouseEventArgs(button, 1, 5, 5, 0)})
+        UI.Raise(f.textboxquickrenamepadding.TextBox, "OnMouseDown", New MouseEventArgs(button, 1, 5, 5, 0))
     End Sub
 
     ''' <summary>Types a new label for the item in the list and presses Enter; returns whether the edit was cancelled.</summary>
     Function EditLabel(list As ListView, item As ListViewItem, text As String) As Boolean
         list.FocusedItem = item
         Dim e As New LabelEditEventArgs(item.Index, text)
-        GetType(ListView).GetMethod("OnAfterLabelEdit", Hidden).Invoke(list, {e})
+        UI.Raise(list, "OnAfterLabelEdit", e)
         Return e.CancelEdit
     End Function
 
     Sub ClickMenuItem(menu As ToolStrip, index As Integer)
-        GetType(ToolStrip).GetMethod("OnItemClicked", Hidden).Invoke(menu, {New ToolStripItemClickedEventArgs(menu.Items(index))})
+        UI.Raise(menu, "OnItemClicked", New ToolStripItemClickedEventArgs(menu.Items(index)))
     End Sub
 
     Function Item(list As ListView, text As String) As ListViewItem

@@ -12,10 +12,6 @@ Public Class SettingsTests
         PR.My.Settings.loadsettingsfileatstartup = True
     End Sub
 
-    Private Shared Sub Raise(target As Object, method As String, args As EventArgs)
-        target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {args})
-    End Sub
-
     ''' <summary>Every value that saveallrenamesettings writes, as text.</summary>
     Private Shared Function Snapshot(f As Form1) As String()
         Dim s As New List(Of String) From {f.ComboBox_SourceDir_Wildcard.Text, f.ComboBox_Source_Dir.Text, f.ComboBox_Destination_dir.Text,
@@ -136,7 +132,7 @@ Public Class SettingsTests
                    f.SettingsToolStripMenuItem.PerformClick()
                    Dim d = PR.My.MyProject.Forms.Form3
                    d.NumericUpDown_directoryhistorylines.Value = 3
-                   Raise(d.NumericUpDown_directoryhistorylines, "OnValidated", EventArgs.Empty)
+                   UI.Raise(d.NumericUpDown_directoryhistorylines, "OnValidated", EventArgs.Empty)
                    For Each c In {d.CheckBox_log_renames, d.CheckBox_log_filerenamerrors, d.CheckBox_log_Dragdrop, d.CheckBox_log_attributechanges, d.CheckBox_loginternalfilechanges}
                        c.Checked = False
                    Next
@@ -146,7 +142,7 @@ Public Class SettingsTests
                    Assert.True(f.ListView1.GridLines And f.ListView2.GridLines)
                    d.TabControl1.SelectedIndex = 1
                    d.HScrollBar_Form1Opacity.Value = 60
-                   Raise(d.HScrollBar_Form1Opacity, "OnScroll", New ScrollEventArgs(ScrollEventType.EndScroll, 60))
+                   UI.Raise(d.HScrollBar_Form1Opacity, "OnScroll", New ScrollEventArgs(ScrollEventType.EndScroll, 60))
                    Assert.Equal(0.6, f.Opacity, 2)
                    ' Colours and font as if chosen in their dialogs, then back to the defaults.
                    PR.My.Settings.Listview1forecolor = Drawing.Color.Red

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Personal_Renamer
 
 ''' <summary>Issue 8: the directory tree, drag and drop, opening folders and the web site.</summary>
@@ -28,7 +27,7 @@ Public Class TreeAndDropTests
     ''' <summary>Hands the data to the window's own drag handlers, as a file manager's drag does.</summary>
     Private Shared Function Drag(f As Form1, handler As String, data As DataObject) As DragEventArgs
         Dim args As New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
-        GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {args})
+        UI.Raise(f, handler, args)
         Application.DoEvents()
         Return args
     End Function

@@ -90,8 +90,13 @@ Public Module UI
     End Sub
 
     Public Sub PressKey(target As Control, key As Char)
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {New KeyPressEventArgs(key)})
+        Raise(target, "OnKeyPress", New KeyPressEventArgs(key))
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>Raises an event through the object's own protected On... method, as the input behind it does.</summary>
+    Public Sub Raise(target As Object, method As String, args As EventArgs)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {args})
     End Sub
 
     Public Function Texts(list As ListView) As String()
