@@ -31,15 +31,11 @@ Public Class AdvancedRenameTests
         Return list.FindItemWithText(name).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray()
     End Function
 
-    Private Shared Function Sorted(list As ListView) As String()
-        Return UI.Texts(list).OrderBy(Function(s) s, StringComparer.Ordinal).ToArray()
-    End Function
-
     <Fact>
     Public Sub SourceFolderByTypingHistoryUpAndMissing()
         UI.Run(Sub()
             Dim f = Open("a.txt", "b.jpg")
-            Assert.Equal({"a.txt", "b.jpg"}, Sorted(f.ListView1))
+            Assert.Equal({"a.txt", "b.jpg"}, UI.Sorted(f.ListView1))
             Assert.Equal({"a.txt", "5 B", IO.File.GetCreationTime(dir & "a.txt").ToString, IO.File.GetLastWriteTime(dir & "a.txt").ToString, "No", "No", "No"}, Row(f.ListView1, "a.txt"))
             Dim sub1 = dir & "sub"
             IO.Directory.CreateDirectory(sub1)
@@ -49,7 +45,7 @@ Public Class AdvancedRenameTests
             Assert.Equal({"c.txt"}, UI.Texts(f.ListView1))
             f.button_sourcedirup.PerformClick()
             Assert.Equal(dir, f.ComboBox_Source_Dir.Text)
-            Assert.Equal({"a.txt", "b.jpg"}, Sorted(f.ListView1))
+            Assert.Equal({"a.txt", "b.jpg"}, UI.Sorted(f.ListView1))
             Settings.DirHL = 1
             Pick(f.ComboBox_Source_Dir, 0)
             Assert.Equal(1, f.ComboBox_Source_Dir.Items.Count)
@@ -68,13 +64,13 @@ Public Class AdvancedRenameTests
         UI.Run(Sub()
             Dim f = Open("a.txt", "b.jpg", "c.TXT")
             UI.TypeAndEnter(f.ComboBox_SourceDir_Wildcard, "*.txt")
-            Assert.Equal({"a.txt", "c.TXT"}, Sorted(f.ListView1))
+            Assert.Equal({"a.txt", "c.TXT"}, UI.Sorted(f.ListView1))
             UI.TypeAndEnter(f.ComboBox_SourceDir_Wildcard, "*.zip")
             Assert.Empty(UI.Texts(f.ListView1))
             Assert.Equal("0 out of 3 Files loaded, Check Source filter, Hidden files not shown, System files not shown", f.StatusLabel.Text)
             Pick(f.ComboBox_SourceDir_Wildcard, 1)
             Assert.Equal("*.txt", f.ComboBox_SourceDir_Wildcard.Text)
-            Assert.Equal({"a.txt", "c.TXT"}, Sorted(f.ListView1))
+            Assert.Equal({"a.txt", "c.TXT"}, UI.Sorted(f.ListView1))
         End Sub)
     End Sub
 

@@ -17,10 +17,6 @@ Public Class ListToolsTests
         Application.DoEvents()
     End Sub
 
-    Private Shared Function Sorted(list As ListView) As String()
-        Return UI.Texts(list).OrderBy(Function(s) s).ToArray()
-    End Function
-
     <Fact>
     Public Sub RemovesOrKeepsTheSelectedSourceItemsWithCountsAndEnabling()
         UI.Run(Sub()
@@ -38,7 +34,7 @@ Public Class ListToolsTests
                    SelectOnly(f.ListView1, "b.txt", "f.txt")
                    Assert.Equal("2 Files selected.", f.Listview1status.Text)
                    f.Buttonremoveitemsfromlistview1.PerformClick()
-                   Assert.Equal({"a.txt", "c.txt", "d.txt", "e.txt"}, Sorted(f.ListView1))
+                   Assert.Equal({"a.txt", "c.txt", "d.txt", "e.txt"}, UI.Sorted(f.ListView1))
                    Assert.Equal(UI.Texts(f.ListView1), UI.Texts(f.ListView2))
                    Assert.Equal("4 Files.", f.Listview1status.Text)
                    Assert.False(f.Buttonremoveitemsfromlistview1.Enabled)
@@ -63,7 +59,7 @@ Public Class ListToolsTests
                    Assert.Equal("2 Items selected.", f.Listview2status.Text)
                    Assert.True(f.KeepSelectedFilesremoveAllOthersToolStripMenuItem1.Enabled)
                    f.Buttonremoveitemsfromlistview2.PerformClick()
-                   Assert.Equal({"a.txt", "c.txt", "e.txt", "f.txt"}, Sorted(f.ListView1))
+                   Assert.Equal({"a.txt", "c.txt", "e.txt", "f.txt"}, UI.Sorted(f.ListView1))
                    Assert.Equal(UI.Texts(f.ListView1).Select(Function(t) UCase(t(0)) & t.Substring(1)), UI.Texts(f.ListView2))
                    Assert.Equal("4 Items.", f.Listview2status.Text)
                    Dim first = f.ListView1.Items(0).Text
@@ -81,7 +77,7 @@ Public Class ListToolsTests
                    Dim f = Listing(dir, "a.txt")
                    IO.File.WriteAllText(dir & "b.txt", "b")
                    f.buttonrefreshsourcefiles.PerformClick()
-                   Assert.Equal({"a.txt", "b.txt"}, Sorted(f.ListView1))
+                   Assert.Equal({"a.txt", "b.txt"}, UI.Sorted(f.ListView1))
                    IO.File.WriteAllText(dir & "c.txt", "c")
                    f.RefresFileToolStripMenuItem.PerformClick()
                    Assert.Equal(3, f.ListView1.Items.Count)
@@ -102,7 +98,7 @@ Public Class ListToolsTests
                    SelectOnly(f.ListView1, "Mixed.Txt")
                    f.ChangeSelectedSourceFilesToUppercaseToolStripMenuItem.PerformClick()
                    Assert.Equal({"MIXED.TXT", "other.txt"}, IO.Directory.GetFiles(dir).Select(Function(p) IO.Path.GetFileName(p)).OrderBy(Function(s) s).ToArray())
-                   Assert.Equal({"MIXED.TXT", "other.txt"}, Sorted(f.ListView1))
+                   Assert.Equal({"MIXED.TXT", "other.txt"}, UI.Sorted(f.ListView1))
                    Assert.Equal(UI.Texts(f.ListView1), UI.Texts(f.ListView2))
                    f.ChangeSelectedSourceFilesToLowercaseToolStripMenuItem.PerformClick()
                    Assert.Equal({"mixed.txt", "other.txt"}, IO.Directory.GetFiles(dir).Select(Function(p) IO.Path.GetFileName(p)).OrderBy(Function(s) s).ToArray())
@@ -231,7 +227,7 @@ Public Class ListToolsTests
                    f.Button_Folderrenamemode.PerformClick()
                    Assert.True(Personal_Renamer.My.Settings.FOLDERMODE)
                    Assert.False(Personal_Renamer.My.Settings.FILEMODE)
-                   Assert.Equal({"alpha", "beta"}, Sorted(f.ListView1))
+                   Assert.Equal({"alpha", "beta"}, UI.Sorted(f.ListView1))
                    f.CheckBox_useconsnumsafterfile.Checked = True
                    Assert.Equal(UI.Texts(f.ListView1).Select(Function(s, i) s & (i + 1).ToString).ToArray(), UI.Texts(f.ListView2))
                    Dim alpha = f.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "alpha")

@@ -10,7 +10,7 @@ Public Class MainWindowTests
                    Assert.Contains(f.TreeView1.Nodes.Cast(Of TreeNode)(), Function(n) CStr(n.Tag) = root)
                    Dim dir = UI.NewFolder("alpha.txt", "beta.txt")
                    UI.TypeAndEnter(f.ComboBox_Source_Dir, dir)
-                   Assert.Equal({"alpha.txt", "beta.txt"}, UI.Texts(f.ListView1).OrderBy(Function(s) s).ToArray())
+                   Assert.Equal({"alpha.txt", "beta.txt"}, UI.Sorted(f.ListView1))
                    Assert.Equal(UI.Texts(f.ListView1), UI.Texts(f.ListView2))
                End Sub)
     End Sub

@@ -20,10 +20,6 @@ Public Class TreeAndDropTests
         Return node.Nodes.Cast(Of TreeNode)().Select(Function(n) Path.GetFileName(CStr(n.Tag))).OrderBy(Function(s) s).ToArray()
     End Function
 
-    Private Shared Function Sorted(list As ListView) As String()
-        Return UI.Texts(list).OrderBy(Function(s) s).ToArray()
-    End Function
-
     ''' <summary>Hands the data to the window's own drag handlers, as a file manager's drag does.</summary>
     Private Shared Function Drag(f As Form1, handler As String, data As DataObject) As DragEventArgs
         Dim args As New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
@@ -129,11 +125,11 @@ Public Class TreeAndDropTests
                    f.TreeView1.SelectedNode = ExpandTo(f, src)
                    f.SetCurrentSelectionAsSourceFolderToolStripMenuItem.PerformClick()
                    Assert.Equal(src, f.ComboBox_Source_Dir.Text)
-                   Assert.Equal({"a.txt", "b.txt"}, Sorted(f.ListView1))
+                   Assert.Equal({"a.txt", "b.txt"}, UI.Sorted(f.ListView1))
                    f.TreeView1.SelectedNode = ExpandTo(f, dst)
                    f.SetCurrentSelectionAsDestinationFolderToolStripMenuItem.PerformClick()
                    Assert.Equal(dst, f.ComboBox_Destination_dir.Text)
-                   Assert.Equal({"a.txt", "b.txt"}, Sorted(f.ListView2))
+                   Assert.Equal({"a.txt", "b.txt"}, UI.Sorted(f.ListView2))
                End Sub)
     End Sub
 
@@ -146,8 +142,8 @@ Public Class TreeAndDropTests
                    Assert.Equal(DragDropEffects.All, Drag(f, "OnDragEnter", FileDrop(dir & "a.txt")).Effect)
                    Drag(f, "OnDragDrop", FileDrop(dir & "a.txt", dir & "c.txt"))
                    Assert.Equal(dir, SourceFolder(f))
-                   Assert.Equal({"a.txt", "c.txt"}, Sorted(f.ListView1))
-                   Assert.Equal({"a.txt", "c.txt"}, Sorted(f.ListView2))
+                   Assert.Equal({"a.txt", "c.txt"}, UI.Sorted(f.ListView1))
+                   Assert.Equal({"a.txt", "c.txt"}, UI.Sorted(f.ListView2))
                    Dim log = f.ListBox_log.Items.Cast(Of String)()
                    Assert.Contains(log, Function(l) l.StartsWith("Directory Drop: ["))
                    Assert.Contains("File Drop Success: [a.txt]", log)
@@ -164,8 +160,8 @@ Public Class TreeAndDropTests
                    Dim dir = UI.NewFolder("a.txt", "b.txt")
                    Drag(f, "OnDragDrop", FileDrop(dir.TrimEnd("/"c)))
                    Assert.Equal(dir, SourceFolder(f))
-                   Assert.Equal({"a.txt", "b.txt"}, Sorted(f.ListView1))
-                   Assert.Equal({"a.txt", "b.txt"}, Sorted(f.ListView2))
+                   Assert.Equal({"a.txt", "b.txt"}, UI.Sorted(f.ListView1))
+                   Assert.Equal({"a.txt", "b.txt"}, UI.Sorted(f.ListView2))
                    Assert.DoesNotContain(f.ListBox_log.Items.Cast(Of String)(), Function(l) l.Contains("Drop"))
                End Sub)
     End Sub

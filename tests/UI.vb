@@ -102,6 +102,11 @@ Public Module UI
     Public Function Texts(list As ListView) As String()
         Return list.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
     End Function
+
+    ''' <summary>The item texts in name order (Mono lists a folder's files unsorted).</summary>
+    Public Function Sorted(list As ListView) As String()
+        Return Texts(list).OrderBy(Function(s) s, StringComparer.Ordinal).ToArray()
+    End Function
 End Module
 
 ''' <summary>All tests share the UI thread; at the end the windows are closed on it.</summary>
