@@ -218,19 +218,20 @@ Partial Public Class Form1
     End Sub
 
     Private Sub EnterKeyToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles EnterKeyToolStripMenuItem.Click
-        Try
-            Process.Start("http://www.product-store.example/")
-        Catch ex As System.ComponentModel.Win32Exception
-            ' Mono on Linux finds an opener for an address but does not run it; run it by name.
-            Process.Start("xdg-open", "http://www.product-store.example/")
-        End Try
+        opensite("http://www.product-store.example/")
     End Sub
     Private Sub PurchaseOnlineToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PurchaseOnlineToolStripMenuItem.Click
+        opensite("http://www.product-store.example/")
+    End Sub
+    ''' <summary>
+    ''' Opens a web address. Mono on Linux finds an opener for an address but does not run it, so
+    ''' the opener is then run by name.
+    ''' </summary>
+    Private Sub opensite(address As String)
         Try
-            Process.Start("http://www.product-store.example/")
+            Process.Start(address)
         Catch ex As System.ComponentModel.Win32Exception
-            ' Mono on Linux finds an opener for an address but does not run it; run it by name.
-            Process.Start("xdg-open", "http://www.product-store.example/")
+            Process.Start("xdg-open", address)
         End Try
     End Sub
     Private Sub Form1_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs)
