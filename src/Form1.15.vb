@@ -376,8 +376,8 @@ Partial Public Class Form1
                 applyattributestofile(ComboBox_Source_Dir.Text & item.text)
             Next
             usefilesinlistview1 = True
+            ' The reload rebuilds the preview from the changed files.
             Populate_listbox1()
-            ListView2.Items.Clear()
 
         End If
 

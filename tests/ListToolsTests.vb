@@ -155,6 +155,7 @@ Public Class ListToolsTests
                    Dim b = f.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "b.txt")
                    Assert.Equal("Yes", b.SubItems(f.filereadonlyheader.Index).Text)
                    Assert.Equal(stamp.ToString, b.SubItems(f.filedateheader.Index).Text)
+                   Assert.Equal(UI.Texts(f.ListView1), UI.Texts(f.ListView2))
                End Sub)
     End Sub
 
