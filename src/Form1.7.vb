@@ -6,7 +6,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' Renames, moves or copies each file in ListView1 to the name at the same position in
     ''' ListView2, then clears both lists. When the source and destination folders match, files are
-    ''' renamed in place. Otherwise they are moved or copied.
+    ''' renamed in place. Otherwise they are moved or copied. In folder mode the same is done with the
+    ''' listed folders.
     ''' </summary>
     Private Sub Start_Rename_Process()
         ' An empty batch leaves the progress bar, the counters and the numbering untouched.
@@ -16,6 +17,9 @@ Partial Public Class Form1
             ' The count is taken before the lists are cleared, because the numbering step after
             ' the loop needs it.
             Dim ct As Integer = ListView2.Items.Count
+            ' In folder mode the listed items are folders, so the folder calls are made instead.
+            Dim folders As Boolean = My.Settings.FOLDERMODE
+            Dim exists As Func(Of String, Boolean) = Function(p) If(folders, My.Computer.FileSystem.DirectoryExists(p), My.Computer.FileSystem.FileExists(p))
             If aresourceanddestinationequal() Then
 
                 For Each i In ListView1.Items
@@ -27,14 +31,14 @@ Partial Public Class Form1
 
                     ' Skips unchanged names and never overwrites an existing file at the target
                     ' name.
-                    If (Not i.Text = ListView2.Items(ListView1.Items.IndexOf(i)).Text) And (Not My.Computer.FileSystem.FileExists(txt)) Then
+                    If (Not i.Text = ListView2.Items(ListView1.Items.IndexOf(i)).Text) And (Not exists(txt)) Then
                         Try
                             ' RenameFile takes a bare file name, not a path, so ListView2 entries
                             ' must not contain folders.
-                            My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text & i.Text, ListView2.Items(ListView1.Items.IndexOf(i)).Text)
+                            If folders Then My.Computer.FileSystem.RenameDirectory(ComboBox_Source_Dir.Text & i.Text, s) Else My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text & i.Text, ListView2.Items(ListView1.Items.IndexOf(i)).Text)
                             ' The undo entry is written only after the rename returns without
-                            ' throwing.
-                            SAVERENAMETOUNDOLIST("R", ComboBox_Source_Dir.Text & i.Text, ComboBox_Destination_dir.Text & ListView2.Items(ListView1.Items.IndexOf(i)).Text)
+                            ' throwing. Folder changes are not recorded, as undo knows only files.
+                            If Not folders Then SAVERENAMETOUNDOLIST("R", ComboBox_Source_Dir.Text & i.Text, ComboBox_Destination_dir.Text & ListView2.Items(ListView1.Items.IndexOf(i)).Text)
 
                             If My.Settings("LOGFILERENAMES") = True Then logitem("Renamed File [" & ComboBox_Source_Dir.Text & i.Text & "]" & "      -      [" & ComboBox_Destination_dir.Text & ListView2.Items(ListView1.Items.IndexOf(i)).Text & "]")
 
@@ -78,7 +82,7 @@ Partial Public Class Form1
                     Dim txt As String = ComboBox_Destination_dir.Text & s
                     ' The source must still exist and the target must be free. Existing files are
                     ' never replaced.
-                    If My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & i.Text) And Not My.Computer.FileSystem.FileExists(txt) Then
+                    If exists(ComboBox_Source_Dir.Text & i.Text) And Not exists(txt) Then
 
 
                         ' While monitoring is active, files are always moved, whatever the button
@@ -87,10 +91,10 @@ Partial Public Class Form1
                             StatusLabel.Text = "Moving & Renaming < " & i.Text & " >"
                             StatusStrip1.Refresh()
                             Try
-                                My.Computer.FileSystem.MoveFile(ComboBox_Source_Dir.Text & i.Text, txt)
+                                If folders Then My.Computer.FileSystem.MoveDirectory(ComboBox_Source_Dir.Text & i.Text, txt) Else My.Computer.FileSystem.MoveFile(ComboBox_Source_Dir.Text & i.Text, txt)
                                 ' Move entries are recorded as "M" and copies as "C", with full
                                 ' source and target paths, so undo can tell them apart.
-                                SAVERENAMETOUNDOLIST("M", ComboBox_Source_Dir.Text & i.Text, txt)
+                                If Not folders Then SAVERENAMETOUNDOLIST("M", ComboBox_Source_Dir.Text & i.Text, txt)
                                 If My.Settings("LOGFILERENAMES") = True Then logitem("Moved File [" & ComboBox_Source_Dir.Text & i.Text & "]" & "      -      [" & txt & "]")
                                 If CheckBox_internalfilechanges.Checked Then
                                     Dim IntFileChanges As Boolean = changeinternalfileitems(txt, TextBox_findinfile.Text, TextBox_replaceinfile.Text, CheckBox_replaceentireline.Checked)
@@ -112,8 +116,8 @@ Partial Public Class Form1
                             StatusLabel.Text = "Copying & Renaming < " & i.Text & " >"
                             StatusStrip1.Refresh()
                             Try
-                                My.Computer.FileSystem.CopyFile(ComboBox_Source_Dir.Text & i.Text, txt)
-                                SAVERENAMETOUNDOLIST("C", ComboBox_Source_Dir.Text & i.Text, txt)
+                                If folders Then My.Computer.FileSystem.CopyDirectory(ComboBox_Source_Dir.Text & i.Text, txt) Else My.Computer.FileSystem.CopyFile(ComboBox_Source_Dir.Text & i.Text, txt)
+                                If Not folders Then SAVERENAMETOUNDOLIST("C", ComboBox_Source_Dir.Text & i.Text, txt)
                                 If My.Settings("LOGFILERENAMES") = True Then logitem("Copied File [" & ComboBox_Source_Dir.Text & i.Text & "]" & "      -      [" & txt & "]")
                                 If CheckBox_internalfilechanges.Checked Then
                                     Dim IntFileChanges As Boolean = changeinternalfileitems(txt, TextBox_findinfile.Text, TextBox_replaceinfile.Text, CheckBox_replaceentireline.Checked)

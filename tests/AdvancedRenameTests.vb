@@ -288,6 +288,67 @@ Public Class AdvancedRenameTests
         End Sub)
     End Sub
 
+    Private Shared Function Folders(dir As String) As String()
+        Return IO.Directory.GetDirectories(dir).Select(Function(p) IO.Path.GetFileName(p)).OrderBy(Function(n) n, StringComparer.Ordinal).ToArray()
+    End Function
+
+    ''' <summary>Folder mode with the subfolders alpha (holding in.txt) and beta listed, UPPER CASE on.</summary>
+    Private Function OpenFolders() As Personal_Renamer.Form1
+        Dim f = Open("f.txt")
+        IO.Directory.CreateDirectory(dir & "alpha")
+        IO.Directory.CreateDirectory(dir & "beta")
+        IO.File.WriteAllText(dir & "alpha/in.txt", "in")
+        f.Button_Folderrenamemode.PerformClick()
+        f.CheckBox_filenameuppercase.Checked = True
+        Assert.Equal({"ALPHA", "BETA"}, UI.Sorted(f.ListView2))
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub FolderModeStartRenamesTheFoldersInPlaceWithoutUndoRecords()
+        UI.Run(Sub()
+            Dim f = OpenFolders()
+            Assert.True(f.buttonstartrename.Enabled)
+            f.buttonstartrename.PerformClick()
+            Assert.Equal({"ALPHA", "BETA"}, Folders(dir))
+            Assert.Equal("in", IO.File.ReadAllText(dir & "ALPHA/in.txt"))
+            Assert.Equal({"f.txt"}, Files(dir))
+            Assert.Equal("2 Files Processed", f.labelstatuslistboxlog.Text)
+            Assert.Equal("Rename Finished.", f.StatusLabel.Text)
+            Assert.Empty(UI.Texts(f.ListView1).Concat(UI.Texts(f.ListView2)))
+            Assert.Contains("Renamed File [" & dir & "alpha]      -      [" & dir & "ALPHA]", Log(f))
+            Assert.False(f.ButtonUndo.Enabled)
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FolderModeStartCopiesOrMovesFoldersWithoutOverwriting()
+        UI.Run(Sub()
+            Dim f = OpenFolders()
+            Dim dest = UI.NewFolder()
+            UI.TypeAndEnter(f.ComboBox_Destination_dir, dest)
+            IO.Directory.CreateDirectory(dest & "BETA")
+            IO.File.WriteAllText(dest & "BETA/kept.txt", "kept")
+            Assert.True(f.StartRenameToolStripMenuItem.Enabled)
+            f.StartRenameToolStripMenuItem.PerformClick()
+            Assert.Equal({"alpha", "beta"}, Folders(dir))
+            Assert.Equal({"ALPHA", "BETA"}, Folders(dest))
+            Assert.Equal("in", IO.File.ReadAllText(dest & "ALPHA/in.txt"))
+            Assert.Equal({"kept.txt"}, Files(dest & "BETA"))
+            Assert.Contains("**Skipped File [" & dir & "beta] (Destination file already exists or / Source File does not exist)", Log(f))
+            f.buttoncopyormove.PerformClick()
+            f.CheckBox_filenameuppercase.Checked = False
+            UI.TypeAndEnter(f.ComboBox_Source_Dir, dir)
+            f.buttonstartrename.PerformClick()
+            Assert.Empty(Folders(dir))
+            Assert.Equal({"ALPHA", "BETA", "alpha", "beta"}, Folders(dest))
+            Assert.Equal("in", IO.File.ReadAllText(dest & "alpha/in.txt"))
+            Assert.Contains("Moved File [" & dir & "alpha]      -      [" & dest & "alpha]", Log(f))
+            Assert.Equal("4 Files Processed", f.labelstatuslistboxlog.Text)
+            Assert.False(f.ButtonUndo.Enabled)
+        End Sub)
+    End Sub
+
     <Fact>
     Public Sub TextInFilesDuringStartAndRunNow()
         UI.Run(Sub()
