@@ -1791,7 +1791,6 @@ Partial Class Form1
         'button_applyfileattribues
         '
         Me.button_applyfileattribues.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        Me.button_applyfileattribues.Enabled = False
         Me.button_applyfileattribues.Name = "button_applyfileattribues"
         Me.button_applyfileattribues.Text = "Apply Attributes and Dates to All Source Files"
         '
@@ -2139,16 +2138,16 @@ Partial Class Form1
         Me.GroupBox_filenamelefttrim.Controls.Add(Me.NumericUpDown_trimleft)
         Me.GroupBox_filenamelefttrim.Controls.Add(Me.Label1)
         Me.GroupBox_filenamelefttrim.Controls.Add(Me.NumericUpDown_trimstart)
-        Me.GroupBox_filenamelefttrim.Location = New System.Drawing.Point(6, 6)
+        Me.GroupBox_filenamelefttrim.Location = New System.Drawing.Point(6, 4)
         Me.GroupBox_filenamelefttrim.Name = "GroupBox_filenamelefttrim"
-        Me.GroupBox_filenamelefttrim.Size = New System.Drawing.Size(170, 120)
+        Me.GroupBox_filenamelefttrim.Size = New System.Drawing.Size(170, 106)
         Me.GroupBox_filenamelefttrim.TabIndex = 0
         Me.GroupBox_filenamelefttrim.Text = "Left"
         '
         'Checkbox_filetrimleft
         '
         Me.Checkbox_filetrimleft.AutoSize = True
-        Me.Checkbox_filetrimleft.Location = New System.Drawing.Point(8, 20)
+        Me.Checkbox_filetrimleft.Location = New System.Drawing.Point(8, 16)
         Me.Checkbox_filetrimleft.Name = "Checkbox_filetrimleft"
         Me.Checkbox_filetrimleft.TabIndex = 0
         Me.Checkbox_filetrimleft.Text = "Trim left"
@@ -2156,7 +2155,7 @@ Partial Class Form1
         'Checkbox_filetrimleft2
         '
         Me.Checkbox_filetrimleft2.AutoSize = True
-        Me.Checkbox_filetrimleft2.Location = New System.Drawing.Point(8, 42)
+        Me.Checkbox_filetrimleft2.Location = New System.Drawing.Point(8, 36)
         Me.Checkbox_filetrimleft2.Name = "Checkbox_filetrimleft2"
         Me.Checkbox_filetrimleft2.TabIndex = 1
         Me.Checkbox_filetrimleft2.Text = "Keep only left"
@@ -2164,14 +2163,14 @@ Partial Class Form1
         'Label_ltrim
         '
         Me.Label_ltrim.AutoSize = True
-        Me.Label_ltrim.Location = New System.Drawing.Point(8, 68)
+        Me.Label_ltrim.Location = New System.Drawing.Point(8, 60)
         Me.Label_ltrim.Name = "Label_ltrim"
         Me.Label_ltrim.TabIndex = 2
         Me.Label_ltrim.Text = "Characters:"
         '
         'NumericUpDown_trimleft
         '
-        Me.NumericUpDown_trimleft.Location = New System.Drawing.Point(100, 66)
+        Me.NumericUpDown_trimleft.Location = New System.Drawing.Point(100, 58)
         Me.NumericUpDown_trimleft.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
         Me.NumericUpDown_trimleft.Name = "NumericUpDown_trimleft"
         Me.NumericUpDown_trimleft.Size = New System.Drawing.Size(50, 20)
@@ -2181,14 +2180,14 @@ Partial Class Form1
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(8, 94)
+        Me.Label1.Location = New System.Drawing.Point(8, 83)
         Me.Label1.Name = "Label1"
         Me.Label1.TabIndex = 4
         Me.Label1.Text = "Protect first:"
         '
         'NumericUpDown_trimstart
         '
-        Me.NumericUpDown_trimstart.Location = New System.Drawing.Point(100, 92)
+        Me.NumericUpDown_trimstart.Location = New System.Drawing.Point(100, 81)
         Me.NumericUpDown_trimstart.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
         Me.NumericUpDown_trimstart.Name = "NumericUpDown_trimstart"
         Me.NumericUpDown_trimstart.Size = New System.Drawing.Size(50, 20)
@@ -2203,16 +2202,16 @@ Partial Class Form1
         Me.GroupBox_filenamerighttrim.Controls.Add(Me.NumericUpDown_trimright)
         Me.GroupBox_filenamerighttrim.Controls.Add(Me.Label2)
         Me.GroupBox_filenamerighttrim.Controls.Add(Me.NumericUpDown_trimstart2)
-        Me.GroupBox_filenamerighttrim.Location = New System.Drawing.Point(6, 130)
+        Me.GroupBox_filenamerighttrim.Location = New System.Drawing.Point(6, 114)
         Me.GroupBox_filenamerighttrim.Name = "GroupBox_filenamerighttrim"
-        Me.GroupBox_filenamerighttrim.Size = New System.Drawing.Size(170, 120)
+        Me.GroupBox_filenamerighttrim.Size = New System.Drawing.Size(170, 106)
         Me.GroupBox_filenamerighttrim.TabIndex = 1
         Me.GroupBox_filenamerighttrim.Text = "Right"
         '
         'Checkbox_filetrimright
         '
         Me.Checkbox_filetrimright.AutoSize = True
-        Me.Checkbox_filetrimright.Location = New System.Drawing.Point(8, 20)
+        Me.Checkbox_filetrimright.Location = New System.Drawing.Point(8, 16)
         Me.Checkbox_filetrimright.Name = "Checkbox_filetrimright"
         Me.Checkbox_filetrimright.TabIndex = 0
         Me.Checkbox_filetrimright.Text = "Trim right"
@@ -2220,7 +2219,7 @@ Partial Class Form1
         'Checkbox_filetrimright2
         '
         Me.Checkbox_filetrimright2.AutoSize = True
-        Me.Checkbox_filetrimright2.Location = New System.Drawing.Point(8, 42)
+        Me.Checkbox_filetrimright2.Location = New System.Drawing.Point(8, 36)
         Me.Checkbox_filetrimright2.Name = "Checkbox_filetrimright2"
         Me.Checkbox_filetrimright2.TabIndex = 1
         Me.Checkbox_filetrimright2.Text = "Keep only right"
@@ -2228,14 +2227,14 @@ Partial Class Form1
         'Label_rtrim
         '
         Me.Label_rtrim.AutoSize = True
-        Me.Label_rtrim.Location = New System.Drawing.Point(8, 68)
+        Me.Label_rtrim.Location = New System.Drawing.Point(8, 60)
         Me.Label_rtrim.Name = "Label_rtrim"
         Me.Label_rtrim.TabIndex = 2
         Me.Label_rtrim.Text = "Characters:"
         '
         'NumericUpDown_trimright
         '
-        Me.NumericUpDown_trimright.Location = New System.Drawing.Point(100, 66)
+        Me.NumericUpDown_trimright.Location = New System.Drawing.Point(100, 58)
         Me.NumericUpDown_trimright.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
         Me.NumericUpDown_trimright.Name = "NumericUpDown_trimright"
         Me.NumericUpDown_trimright.Size = New System.Drawing.Size(50, 20)
@@ -2245,14 +2244,14 @@ Partial Class Form1
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(8, 94)
+        Me.Label2.Location = New System.Drawing.Point(8, 83)
         Me.Label2.Name = "Label2"
         Me.Label2.TabIndex = 4
         Me.Label2.Text = "Protect last:"
         '
         'NumericUpDown_trimstart2
         '
-        Me.NumericUpDown_trimstart2.Location = New System.Drawing.Point(100, 92)
+        Me.NumericUpDown_trimstart2.Location = New System.Drawing.Point(100, 81)
         Me.NumericUpDown_trimstart2.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
         Me.NumericUpDown_trimstart2.Name = "NumericUpDown_trimstart2"
         Me.NumericUpDown_trimstart2.Size = New System.Drawing.Size(50, 20)

@@ -387,8 +387,10 @@ Public Class AdvancedRenameTests
             f.CheckBox_fileattributereadonly.Checked = True
             f.CheckBox_applyfileattributes.Checked = True
             Assert.Equal({"a.txt", "5 B", Row(f.ListView1, "a.txt")(2), CStr(day.ToUniversalTime()), "Yes", "No", "No"}, Row(f.ListView2, "a.txt"))
+            Assert.True(f.button_applyfileattribues.Enabled)
             f.button_applyfileattribues.PerformClick()
             Assert.True(New IO.FileInfo(dir & "a.txt").IsReadOnly)
+            Assert.Equal("Yes", Row(f.ListView1, "a.txt")(4))
             Assert.Equal(day, IO.File.GetLastWriteTime(dir & "a.txt"))
             Assert.Contains("Read-Only attribute applied: [" & dir & "a.txt]", Log(f))
             Assert.Equal({"a.txt"}, UI.Texts(f.ListView2))
