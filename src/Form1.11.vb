@@ -31,7 +31,7 @@ Partial Public Class Form1
             ' mode never asks. An empty answer keeps the name empty, so only the counter and the
             ' kept part remain.
             If (textboxquickrename.Text = String.Empty) And button_quickreplacefilename.Checked And (My.Settings.IMANEXPERT = False) Then
-                Dim iexpintoquickrename = InputBox("You have removed the filename and have no custom/common new name, this is fine but if you meant to have one you may do so here.", "Name for new files")
+                Dim iexpintoquickrename = InputBox("You have removed the filename and have no" & vbCr & "custom/common new name, this is fine but if" & vbCr & "you meant to have one you may do so here.", "Name for new files")
                 If iexpintoquickrename <> String.Empty Then
                     textboxquickrename.Text = iexpintoquickrename
                     Label_quickrenamesample.Text = createquickrenamelabel()

@@ -500,7 +500,7 @@ Partial Public Class Form1
             Dim folder_to_delete_name As String = selectednode.Tag
             Dim dInfo As IO.DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(folder_to_delete_name)
 
-            Dim messagetogo As String = "Are you sure you want to delete the directory:  " & dInfo.Name & vbCr & "This can not be undone!"
+            Dim messagetogo As String = "Are you sure you want to delete the directory:" & vbCr & dInfo.Name & vbCr & "This can not be undone!"
             ' GetDirectories and GetFiles count only direct children, so nested contents are not
             ' included in these numbers.
             If dInfo.GetDirectories.Count > 0 Then

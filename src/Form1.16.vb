@@ -46,7 +46,7 @@ Partial Public Class Form1
             Else
                 ' Cancel returns an empty string and is rejected. Any answer containing DELETE in
                 ' any case passes the Like test, for example "delete files".
-                If UCase(InputBox("Are you sure you want to delete the " + ListView1.SelectedItems.Count.ToString + " selected file(s)?" + vbCr + "Type DELETE to continue.")) Like "*DELETE*" Then
+                If UCase(InputBox("Are you sure you want to delete" + vbCr + "the " + ListView1.SelectedItems.Count.ToString + " selected file(s)?" + vbCr + "Type DELETE to continue.")) Like "*DELETE*" Then
                     For Each i In ListView1.SelectedItems
                         Try
                             My.Computer.FileSystem.DeleteFile(ComboBox_Source_Dir.Text + i.text)
