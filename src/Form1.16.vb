@@ -78,6 +78,7 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub disable_enable_sourceattributebutton()
+        button_applyfileattribues.Enabled = CheckBox_applyfileattributes.Checked Or CheckBox_filecreateddate.Checked Or CheckBox_filemodifieddate.Checked
         If CheckBox_applyfileattributes.Checked = True Or CheckBox_filecreateddate.Checked = True Or CheckBox_filemodifieddate.Checked = True And ListView1.SelectedIndices.Count > 0 Then
             Button_applyattributestosrcfiles.Enabled = True
             ApplyAttributeSettingsToSourceFilesToolStripMenuItem.Enabled = True

@@ -380,6 +380,9 @@ Public Class AdvancedRenameTests
     Public Sub AttributesAndDatesDuringStartAndByTheApplyButtons()
         UI.Run(Sub()
             Dim f = Open("a.txt")
+            ' An empty folder on the way disables the toolbar button; ticking an option gives it back.
+            UI.TypeAndEnter(f.ComboBox_Source_Dir, UI.NewFolder())
+            UI.TypeAndEnter(f.ComboBox_Source_Dir, dir)
             Dim day = New Date(2020, 1, 2)
             f.TabControl1.SelectedTab = f.TabPage3
             f.DateTimePicker_filemodified.Value = day
