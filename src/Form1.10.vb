@@ -163,7 +163,7 @@ Partial Public Class Form1
 
     Private Sub ExploreCurrentSelectionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExploreCurrentSelectionToolStripMenuItem.Click
         Dim currentnode As TreeNode = CType(TreeView1.SelectedNode, TreeNode)
-        If Not currentnode.Tag = Nothing Then
+        If currentnode IsNot Nothing AndAlso Not currentnode.Tag = Nothing Then
             Open_Explorer(currentnode.Tag)
         Else
             Alert("Selection Error.", "Sorry NO Item Selection found.")
@@ -482,7 +482,8 @@ Partial Public Class Form1
     Public Sub treeview1setsourcedir()
         ' This is true when a node is selected.
         If TreeView1.SelectedNode Is Nothing = False Then
-            Dim currentnode As String = TreeView1.SelectedNode.Tag.ToString
+            ' A node without a Tag (the "Loading..." placeholder) gives Nothing, which fails the test below.
+            Dim currentnode As String = CStr(TreeView1.SelectedNode.Tag)
             ' Only a folder that exists on disk becomes the source.
             If currentnode <> String.Empty And My.Computer.FileSystem.DirectoryExists(currentnode) = True Then
                 ComboBox_Source_Dir.Text = TreeView1.SelectedNode.Tag.ToString
@@ -495,7 +496,7 @@ Partial Public Class Form1
         If TreeView1.SelectedNode Is Nothing = False Then
             ' The destination path is taken from the node's Tag and is not checked for existence
             ' here.
-            If TreeView1.SelectedNode.Text <> Nothing AndAlso TreeView1.SelectedNode.Tag.ToString <> String.Empty Then
+            If TreeView1.SelectedNode.Text <> Nothing AndAlso CStr(TreeView1.SelectedNode.Tag) <> String.Empty Then
                 ComboBox_Destination_dir.Text = TreeView1.SelectedNode.Tag.ToString
                 Populate_listbox2()
             End If

@@ -302,7 +302,7 @@ Partial Public Class Form1
 
     Private Sub buttonexploretreenode_Click(sender As Object, e As System.EventArgs) Handles buttonexploretreenode.Click
         If TreeView1.SelectedNode IsNot Nothing Then
-            Dim directory As String = TreeView1.SelectedNode.Tag.ToString()
+            Dim directory As String = CStr(TreeView1.SelectedNode.Tag)
             ' Only a non-empty path to an existing directory is opened.
             If Not directory = String.Empty And My.Computer.FileSystem.DirectoryExists(directory) Then
                 Open_Explorer(directory)

@@ -13,7 +13,8 @@ Partial Public Class Form1
         Dim previoushashlist As New List(Of String)
         ' Any runtime error jumps straight to L0. Examples are a line without "=", a number CDec
         ' cannot convert, or a date CDate cannot parse. Settings applied before the error stay in
-        ' place.
+        ' place, and L0 closes the file. Each search for a header also ends at the end of the
+        ' file.
         On Error GoTo L0
         If My.Computer.FileSystem.FileExists(filenametoopen) Then
             ' Every list is cleared first because the reading below only appends. Without this,
@@ -32,7 +33,7 @@ Partial Public Class Form1
             ' Like with "*" on both sides matches the marker anywhere in the first line. Any other
             ' first line is rejected as the wrong format.
             If getfiletext Like "*PRSAVEDATA*" Then
-                Do Until getfiletext Like "*Filter*"
+                Do Until getfiletext Like "*Filter*" Or getfiletext Is Nothing
                     getfiletext = loadfiletext.ReadLine()
                 Loop
                 getfiletext = loadfiletext.ReadLine()
@@ -42,7 +43,7 @@ Partial Public Class Form1
                     ComboBox_SourceDir_Wildcard.Text = Split(getfiletext, "=")(1)
                 End If
                 'Source Dir------------------
-                Do Until getfiletext Like "*Source Dir*"
+                Do Until getfiletext Like "*Source Dir*" Or getfiletext Is Nothing
                     'Loop until we get to then next field
                     getfiletext = loadfiletext.ReadLine()
                 Loop
@@ -54,7 +55,7 @@ Partial Public Class Form1
                 usefilesinlistview1 = True
                 ComboBox_Source_Dir.Text = sourcedirisset
                 'Has to be before populatelistbox1 or there will be no files to check
-                Do Until getfiletext Like "*Destination Dir*"
+                Do Until getfiletext Like "*Destination Dir*" Or getfiletext Is Nothing
                     '-----------Check if file exists------------
                     If Not getfiletext = Nothing And Not getfiletext = String.Empty And My.Computer.FileSystem.FileExists(sourcedirisset & Split(getfiletext, "=")(0)) Then
                         previoushashlist.Add(Split(getfiletext, "=")(0))
@@ -110,7 +111,7 @@ Partial Public Class Form1
                     ' The key is the text before the first "=". A key with no matching Case is
                     ' skipped, so settings this code doesn't know are ignored rather than
                     ' rejected.
-                    Do Until getfiletext Like "*EndForm1*"
+                    Do Until getfiletext Like "*EndForm1*" Or getfiletext Is Nothing
                         Select Case filerenamesetting
                             Case Is = "CheckBox_filenamelowercase"
                                 ' Only the exact text "True" checks the box. Any other value,
@@ -394,6 +395,7 @@ Partial Public Class Form1
         End If
 
 L0:
+        If loadfiletext IsNot Nothing Then loadfiletext.Close()
         autopopulatelistbox2 = True
         If ListView1.Items.Count < 0 Then
             Populate_listbox1()

@@ -91,14 +91,14 @@ Partial Public Class Form1
                     End If
                 End If
             Next
-            My.Settings.UNDOLIST = newundolist
             ' Only a copy undo deletes a file, so only "C" asks for confirmation. Expert mode
-            ' skips the prompt.
+            ' skips the prompt. Cancel keeps the record in the list.
             If splitstring(0) = "C" And My.Settings.IMANEXPERT = False Then
                 If MsgBox("The item you have selected to UNDO is a COPY" & vbCr & "In this situation the copy will be deleted from your computer", MsgBoxStyle.OkCancel, "Confirm Delete") = MsgBoxResult.Cancel Then
                     Exit Sub
                 End If
             End If
+            My.Settings.UNDOLIST = newundolist
             Try
                 Select Case splitstring(0)
 

@@ -98,12 +98,14 @@ Partial Public Class Form1
     ''' <summary>
     ''' generate random integer with the given number of digits
     ''' </summary>
-    Public Function rint(ByVal intt As Integer) As Integer
+    Public Function rint(ByVal intt As Integer) As String
         If intt < 1 Then
             intt = 1
         End If
         Dim filenoo = ""
-        Dim NewRandom = New Random()
+        ' One generator serves every call; a new one made within the same clock tick would repeat
+        ' the last draw.
+        Static NewRandom As New Random()
         Dim Buffer As Byte() = New Byte(2) {}
         NewRandom.NextBytes(Buffer)
         While Len(filenoo) <> intt
@@ -126,11 +128,13 @@ Partial Public Class Form1
         Dim filename = ""
         While Len(filename) <> inttt
             ' Digits three and four of the six-digit draw give 0 to 99. Values above 26 are
-            ' redrawn. For example, digits "12" become Chr(76), "L".
+            ' redrawn. For example, digits "12" become Chr(76), "L". Each letter takes a new
+            ' draw.
             While Mid(filenoo, 3, 2) > 26
                 filenoo = rint(6)
             End While
             filename &= Chr(Mid(filenoo, 3, 2) + 64)
+            filenoo = rint(6)
         End While
         Return filename.ToString()
     End Function

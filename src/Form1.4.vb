@@ -152,8 +152,9 @@ Partial Public Class Form1
     End Sub
     Private Sub logitems(ByVal stringlist As List(Of String), ByVal filename As String)
 
-        ' Logging is skipped when MAINTAINLOGFILE is off or no file name is given.
-        If My.Settings.MAINTAINLOGFILE = True And filename <> String.Empty Then
+        ' The whole log is saved to the chosen file whatever the continuous log setting is; only
+        ' an empty file name is skipped.
+        If filename <> String.Empty Then
             If My.Computer.FileSystem.DirectoryExists(Replace(filename, My.Computer.FileSystem.GetName(filename), "")) = True Then
                 Dim dateinfo As String = ""
 

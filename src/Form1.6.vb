@@ -37,6 +37,8 @@ Partial Public Class Form1
                                         "Height = " & MyImage.Height.ToString & vbCr &
                                         "Horizontal Resolution = " & MyImage.HorizontalResolution.ToString & " dpi" & vbCr &
                                         "Verticall Resolution = " & MyImage.VerticalResolution.ToString & " dpi" & vbCr
+                            ' A Bitmap opened from a file keeps that file locked until disposed.
+                            MyImage.Dispose()
                         Catch
                             ' Files that cannot be opened as bitmaps end up here. The placeholder
                             ' gets no key and the tooltip stays Nothing.
@@ -111,8 +113,9 @@ Partial Public Class Form1
                         sr = Replace(sr, searchfor, replacewith)
                         get1change = True
                     End If
-                    ' The file is rewritten even when nothing matched.
-                    My.Computer.FileSystem.WriteAllText(filenamewithpath, sr, False)
+                    ' The file is rewritten only when something matched, so a file without the
+                    ' text keeps its bytes and encoding.
+                    If get1change Then My.Computer.FileSystem.WriteAllText(filenamewithpath, sr, False)
 
                 ElseIf replaceentireline = True Then
                     Dim readthefile As StreamReader = My.Computer.FileSystem.OpenTextFileReader(filenamewithpath)
@@ -128,15 +131,18 @@ Partial Public Class Form1
                             silindi.Add(lineofquestion)
                         End If
                     End While
-                    ' The reader must be closed before the same file is opened for writing.
+                    ' The reader must be closed before the same file is opened for writing. As
+                    ' above, a file without the text is not rewritten.
                     readthefile.Close()
-                    Dim noilk As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(filenamewithpath, False)
-                    For Each ss As String In silindi
-                        ' WriteLine ends every line, including the last, with the environment
-                        ' newline.
-                        noilk.WriteLine(ss)
-                    Next
-                    noilk.Close()
+                    If get1change Then
+                        Dim noilk As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(filenamewithpath, False)
+                        For Each ss As String In silindi
+                            ' WriteLine ends every line, including the last, with the environment
+                            ' newline.
+                            noilk.WriteLine(ss)
+                        Next
+                        noilk.Close()
+                    End If
                 End If
             End If
         Catch ex As Exception

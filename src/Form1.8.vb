@@ -258,6 +258,7 @@ Partial Public Class Form1
                     MsgBox(ex.Message)
                 End If
                 DisableRenameStart("Access to """ & ComboBox_Source_Dir.Text & """ was denied.")
+                usefilesinlistview1 = False
                 Return
             End Try
 
@@ -388,8 +389,8 @@ Partial Public Class Form1
             ListView2.Items.Clear()
             DisableRenameStart("Source directory does not exist.")
         End If
-        ' The restriction applies to one reload only. The early returns above leave the flag as it
-        ' was.
+        ' The restriction applies to one reload only, and the access-denied return above drops it
+        ' too.
         usefilesinlistview1 = False
     End Sub
 End Class

@@ -68,8 +68,8 @@ Partial Public Class Form1
 
             Try
                 ' The folder is listed once here so that a denied folder stops before the progress
-                ' bar is set up. ListView1 is already cleared by then. This exit also skips the
-                ' reset of usefilesinlistview1 at the end.
+                ' bar is set up. ListView1 is already cleared by then, so the remembered-name
+                ' restriction is dropped before this exit as at the end.
                 My.Computer.FileSystem.GetDirectories(ComboBox_Source_Dir.Text)
             Catch ex As Exception
 
@@ -80,6 +80,7 @@ Partial Public Class Form1
                     MsgBox(ex.Message)
                 End If
                 DisableRenameStart("Access to " & Chr(34) & ComboBox_Source_Dir.Text & Chr(34) & " was denied.")
+                usefilesinlistview1 = False
                 Exit Sub
             End Try
 
@@ -226,7 +227,7 @@ nextitemdir:
             DisableRenameStart("Source directory does not exist.")
         End If
         ' Resetting here makes the remembered-name restriction apply to a single call. The
-        ' access-denied exit above skips this line.
+        ' access-denied exit above resets it too.
         usefilesinlistview1 = False
 
     End Sub

@@ -340,13 +340,11 @@ Public Class Form2
 
         End Try
         ' A String compared with Nothing counts as "", so each pair of checks only requires that
-        ' the folder is non-empty.
-        If srcfolder <> Nothing And srcfolder <> String.Empty And destfolder <> Nothing And destfolder <> String.Empty Then
+        ' the folder is non-empty. A folder that is gone or unreachable leaves the lists empty.
+        If srcfolder <> Nothing And srcfolder <> String.Empty And destfolder <> Nothing And destfolder <> String.Empty And My.Computer.FileSystem.DirectoryExists(srcfolder) And My.Computer.FileSystem.DirectoryExists(destfolder) Then
             If srcfolder <> destfolder Then
                 Label_sourcefiles.Text = srcfolder
                 Label_destinationfiles.Text = destfolder
-                ' GetFiles is outside the Try, so a folder that no longer exists throws out of
-                ' this method.
                 For Each tempfile As String In My.Computer.FileSystem.GetFiles(srcfolder)
                     tempfileinfo = My.Computer.FileSystem.GetFileInfo(tempfile)
                     fileattributes = tempfileinfo.Attributes
@@ -474,10 +472,11 @@ Public Class Form2
             ' start the service..
             If ServiceController1.Status = ServiceProcess.ServiceControllerStatus.Stopped Then
                 Try
-                    ' CommandArgument is passed to the service's start arguments. WaitForStatus
-                    ' has no timeout here, so the UI waits until the service reports Running.
+                    ' CommandArgument is passed to the service's start arguments. The UI waits up
+                    ' to 30 seconds for Running; a service that stops again meanwhile ends the wait
+                    ' with a timeout, reported below.
                     ServiceController1.Start(CommandArgument)
-                    ServiceController1.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
+                    ServiceController1.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
                     ' The folders are stored only after the service reached Running. Service mode
                     ' in UpdateMonitorFoldersStatus reads them back.
                     My.Settings.sourcedirsenttoservice = Form1.ComboBox_Source_Dir.Text

@@ -354,6 +354,9 @@ Public Class AdvancedRenameTests
         UI.Run(Sub()
             Dim f = Open()
             IO.File.WriteAllText(dir & "a.txt", "one foo" & vbLf & "two" & vbLf)
+            ' A file without the text keeps its bytes, here a Latin-1 "cafe" with an accent.
+            Dim latin = New Byte() {&H63, &H61, &H66, &HE9}
+            IO.File.WriteAllBytes(dir & "b.txt", latin)
             f.ToolStripButton_matchsourcedir.PerformClick()
             f.buttonrefreshsourcefiles.PerformClick()
             f.TabControl1.SelectedTab = f.TabPage5
@@ -364,12 +367,14 @@ Public Class AdvancedRenameTests
             f.CheckBox_customendstring.Checked = True
             f.buttonstartrename.PerformClick()
             Assert.Equal("one bar" & vbLf & "two" & vbLf, IO.File.ReadAllText(dir & "a_x.txt"))
+            Assert.Equal(latin, IO.File.ReadAllBytes(dir & "b_x.txt"))
             f.buttonrefreshsourcefiles.PerformClick()
             f.TextBox_findinfile.Text = "tw"
             f.TextBox_replaceinfile.Text = "three"
             f.CheckBox_replaceentireline.Checked = True
             f.Button_runinternalfilechangesnow.PerformClick()
             Assert.Equal("one bar" & vbLf & "three" & vbLf, IO.File.ReadAllText(dir & "a_x.txt"))
+            Assert.Equal(latin, IO.File.ReadAllBytes(dir & "b_x.txt"))
             Dim other = UI.NewFolder("c.txt")
             UI.TypeAndEnter(f.ComboBox_Source_Dir, other)
             Assert.Equal({"c.txt"}, UI.Texts(f.ListView1))

@@ -88,6 +88,13 @@ Public Class ListRenameUndoTests
                    Assert.Equal({"copy.txt", "moved.txt"}, OnDisk(src))
                    Assert.Equal({"copy.txt"}, OnDisk(dst))
                    Assert.Contains("moved.txt", UI.Texts(f.ListView1))
+                   ' Outside expert mode a copy is deleted only when confirmed; Cancel keeps it and its record.
+                   Personal_Renamer.My.Settings.IMANEXPERT = False
+                   UI.Answer("Cancel")
+                   f.ButtonUndo.PerformClick()
+                   Assert.Equal({"copy.txt"}, OnDisk(dst))
+                   Assert.StartsWith("C>" & dst & "copy.txt>", Personal_Renamer.My.Settings.UNDOLIST)
+                   Personal_Renamer.My.Settings.IMANEXPERT = True
                    f.ButtonUndo.PerformClick()
                    Assert.Equal({"copy.txt", "moved.txt"}, OnDisk(src))
                    Assert.Empty(OnDisk(dst))

@@ -20,6 +20,13 @@ Public Class LogTests
                    Assert.StartsWith("[Personal Renamer] Log Created {", lines(0))
                    Assert.StartsWith("-----", lines(1))
                    Assert.Equal(logged, lines.Skip(2).ToArray())
+                   ' Save Log to File writes the whole log to the chosen file, also while the continuous log is off.
+                   Personal_Renamer.My.Settings.MAINTAINLOGFILE = False
+                   Dim saved = UI.NewFolder() & "saved.log"
+                   f.SaveFileDialog2.FileName = saved
+                   UI.Answer("Save")
+                   f.buttonsavelogtofile.PerformClick()
+                   Assert.Equal(logged, IO.File.ReadAllLines(saved).Skip(2).ToArray())
                    f.ClearLogFileToolStripMenuItem.PerformClick()
                    Assert.Empty(f.ListBox_log.Items)
                    Assert.Equal("0 Files Processed", f.labelstatuslistboxlog.Text)

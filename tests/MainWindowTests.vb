@@ -15,4 +15,17 @@ Public Class MainWindowTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub RandomDigitsAndLettersComeWithTheAskedLength()
+        UI.Run(Sub()
+                   Dim f = UI.Main()
+                   ' Leading zeros stay, and more digits than an Integer holds come back whole.
+                   Assert.True(Enumerable.Range(1, 20).All(Function(n) Len(f.rint(12)) = 12))
+                   ' Each letter is a new draw.
+                   Dim letters = f.rstring(12)
+                   Assert.Equal(12, letters.Length)
+                   Assert.True(letters.Distinct().Count() > 1)
+               End Sub)
+    End Sub
+
 End Class

@@ -156,6 +156,10 @@ Public Class MonitorTests
                    Assert.False(App.Settings.showmonitorfolderlists)
                    m.FolderStatusToolStripMenuItem.PerformClick()
                    Assert.False(m.SplitContainer_foldersandlogs.Panel1Collapsed)
+                   ' A folder removed between passes leaves the lists empty at the next status refresh.
+                   IO.Directory.Delete(dst, True)
+                   Tick(m.Timer_Servicemonitorinfoupdate)
+                   Assert.Empty(m.ListBox_dest.Items)
                    m.Close()
                End Sub)
     End Sub

@@ -105,6 +105,13 @@ Public Class SettingsTests
                    Assert.True(g.CheckBox_filenameuppercase.Checked)
                    Assert.False(g.CheckBox_removeallletters.Checked)
                    Assert.Equal({"A.txt"}, UI.Texts(g.ListView2))
+                   ' A file that ends inside its settings block, or right after its first line, is read to its end.
+                   IO.File.WriteAllLines(ini, {"[PRSAVEDATA]", "[Filter]", "FText=*.txt", "[Source Directory]", "SD=" & src, "[Destination Directory]",
+                                               "DD=" & src, "[FORM1SETTINGS]", "MOVEORCOPY=Copy to:", "NumericUpDownmonitorsourcedirtick=30",
+                                               "CheckBox_filenameuppercase=True"})
+                   Assert.Equal({"A.txt"}, UI.Texts(UI.NextStart().ListView2))
+                   IO.File.WriteAllLines(ini, {"[PRSAVEDATA]"})
+                   Assert.Equal("", UI.NextStart().ComboBox_Source_Dir.Text)
                End Sub)
     End Sub
 

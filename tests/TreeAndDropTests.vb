@@ -183,6 +183,9 @@ Public Class TreeAndDropTests
                                                           f.ExploreDestinationDirectoryToolStripMenuItem1.PerformClick()
                                                           f.buttonexploretreenode.PerformClick()
                                                           f.ExploreCurrentSelectionToolStripMenuItem.PerformClick()
+                                                          ' With no folder selected in the tree, nothing is opened.
+                                                          f.TreeView1.SelectedNode = Nothing
+                                                          f.ExploreCurrentSelectionToolStripMenuItem.PerformClick()
                                                       End Sub))
                End Sub)
     End Sub

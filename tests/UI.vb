@@ -94,6 +94,25 @@ Public Module UI
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' Clicks the button with the given text in the next modal window (a message box, or a file
+    ''' dialog whose file name was set beforehand), as a person would.
+    ''' </summary>
+    Public Sub Answer(button As String)
+        Dim t As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(w) w.Modal)
+                               If box Is Nothing Then Return
+                               t.Dispose()
+                               AllControls(box).OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
+    Private Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return {c}.Concat(c.Controls.Cast(Of Control)().SelectMany(AddressOf AllControls))
+    End Function
+
     ''' <summary>Raises an event through the object's own protected On... method, as the input behind it does.</summary>
     Public Sub Raise(target As Object, method As String, args As EventArgs)
         target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {args})

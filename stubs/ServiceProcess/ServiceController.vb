@@ -38,6 +38,10 @@ Namespace System.ServiceProcess
         Public Sub WaitForStatus(desiredStatus As ServiceControllerStatus)
             If _Status <> desiredStatus Then Throw New System.TimeoutException("Service " & ServiceName & " did not reach " & desiredStatus.ToString() & ".")
         End Sub
+
+        Public Sub WaitForStatus(desiredStatus As ServiceControllerStatus, timeout As TimeSpan)
+            WaitForStatus(desiredStatus)
+        End Sub
     End Class
 
 End Namespace
