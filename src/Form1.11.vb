@@ -713,13 +713,13 @@ skipint:
     End Sub
 
     Private Sub buttonexploresourcedir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExploreSourceDirectoryToolStripMenuItem.Click, buttonexploresourcedir.Click
-        If (ComboBox_Source_Dir.Text <> String.Empty) Or (ComboBox_Source_Dir.Text = Nothing) Then
+        If (ComboBox_Source_Dir.Text <> String.Empty) And Not (ComboBox_Source_Dir.Text = Nothing) Then
             Open_Explorer(ComboBox_Source_Dir.Text)
         End If
     End Sub
 
     Private Sub buttonexploredestinationdir2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExploreDestinationDirectoryToolStripMenuItem1.Click, buttonexploredestinationdir2.Click
-        If (ComboBox_Destination_dir.Text <> String.Empty) Or (ComboBox_Destination_dir.Text = Nothing) Then
+        If (ComboBox_Destination_dir.Text <> String.Empty) And Not (ComboBox_Destination_dir.Text = Nothing) Then
             Open_Explorer(ComboBox_Destination_dir.Text)
         End If
 

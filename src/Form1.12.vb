@@ -339,10 +339,10 @@ Partial Public Class Form1
         ' The spin box holds seconds and the entry is written in milliseconds, so 30 becomes
         ' "TIMER>30000".
         renamesettingslist.Add("TIMER>" & Form2.NumericUpDown_ServiceTick.Value * 1000)
-        ' The log folder is found by cutting the file name out of the path, so "C:\logs\run.txt"
+        ' The log folder is the path with the file name cut off its end, so "C:\logs\run.txt"
         ' is checked as "C:\logs\". A log path is written only when that folder exists and service
         ' logging is ticked.
-        If (Not Form2.TextBox_servicelogfile.Text = String.Empty) And FileIO.FileSystem.DirectoryExists((Replace(Form2.TextBox_servicelogfile.Text, FileIO.FileSystem.GetName(Form2.TextBox_servicelogfile.Text), ""))) And Form2.CheckBox_logservicemontitor.Checked And Not Form2.TextBox_servicelogfile.Text = String.Empty Then
+        If (Not Form2.TextBox_servicelogfile.Text = String.Empty) And FileIO.FileSystem.DirectoryExists(Mid(Form2.TextBox_servicelogfile.Text, 1, Len(Form2.TextBox_servicelogfile.Text) - Len(FileIO.FileSystem.GetName(Form2.TextBox_servicelogfile.Text)))) And Form2.CheckBox_logservicemontitor.Checked And Not Form2.TextBox_servicelogfile.Text = String.Empty Then
             renamesettingslist.Add("LOGFILE>" & Form2.TextBox_servicelogfile.Text)
         Else
             ' With no usable log path the entry is "LOGFILE> " with a trailing space, not an empty

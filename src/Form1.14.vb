@@ -13,8 +13,8 @@ Partial Public Class Form1
         Dim previoushashlist As New List(Of String)
         ' Any runtime error jumps straight to L0. Examples are a line without "=", a number CDec
         ' cannot convert, or a date CDate cannot parse. Settings applied before the error stay in
-        ' place, and L0 closes the file. Each search for a header also ends at the end of the
-        ' file.
+        ' place, and L0 closes the file and tells the user. Each search for a header also ends at
+        ' the end of the file.
         On Error GoTo L0
         If My.Computer.FileSystem.FileExists(filenametoopen) Then
             ' Every list is cleared first because the reading below only appends. Without this,
@@ -38,9 +38,9 @@ Partial Public Class Form1
                 Loop
                 getfiletext = loadfiletext.ReadLine()
                 If getfiletext Like "FText=*" Then
-                    ' Index (1) is only the text between the first and second "=". "FText=a=b"
-                    ' gives "a". A line with no "=" makes the index fail and jumps to L0.
-                    ComboBox_SourceDir_Wildcard.Text = Split(getfiletext, "=")(1)
+                    ' Index (1) is all the text after the first "=", so "FText=a=b" gives "a=b".
+                    ' A line with no "=" makes the index fail and jumps to L0.
+                    ComboBox_SourceDir_Wildcard.Text = Split(getfiletext, "=", 2)(1)
                 End If
                 'Source Dir------------------
                 Do Until getfiletext Like "*Source Dir*" Or getfiletext Is Nothing
@@ -51,7 +51,7 @@ Partial Public Class Form1
                 ' "=".
                 getfiletext = loadfiletext.ReadLine()
                 '-------------------------Initialize sourcedir as line after
-                Dim sourcedirisset As String = Split(getfiletext, "=")(1)
+                Dim sourcedirisset As String = Split(getfiletext, "=", 2)(1)
                 usefilesinlistview1 = True
                 ComboBox_Source_Dir.Text = sourcedirisset
                 'Has to be before populatelistbox1 or there will be no files to check
@@ -90,7 +90,7 @@ Partial Public Class Form1
                 ' The loop above stops on the "Destination Dir" header, so this line holds the
                 ' destination value.
                 getfiletext = loadfiletext.ReadLine()
-                Dim destinationdirsetting As String = Split(getfiletext, "=")(1)
+                Dim destinationdirsetting As String = Split(getfiletext, "=", 2)(1)
                 ComboBox_Destination_dir.Text = destinationdirsetting
 
                 'Start of Form1 settings------------------------------------------------------------------
@@ -268,11 +268,11 @@ Partial Public Class Form1
                                     CheckBox_splitfilename.Checked = False
                                 End If
                             Case Is = "TextBox_stringsplitchar"
-                                TextBox_stringsplitchar.Text = Split(getfiletext, "=")(1)
+                                TextBox_stringsplitchar.Text = Split(getfiletext, "=", 2)(1)
                             Case Is = "TextBox_splitstringitems"
                                 TextBox_splitstringitems.Text = Split(getfiletext, "=")(1)
                             Case Is = "TextBox_newdelimeter"
-                                TextBox_newdelimeter.Text = Split(getfiletext, "=")(1)
+                                TextBox_newdelimeter.Text = Split(getfiletext, "=", 2)(1)
                             Case Is = "CheckBox_internalfilechanges"
                                 If Split(getfiletext, "=")(1) = "True" Then
                                     CheckBox_internalfilechanges.Checked = True
@@ -280,9 +280,9 @@ Partial Public Class Form1
                                     CheckBox_internalfilechanges.Checked = False
                                 End If
                             Case Is = "TextBox_findinfile"
-                                TextBox_findinfile.Text = Split(getfiletext, "=")(1)
+                                TextBox_findinfile.Text = Split(getfiletext, "=", 2)(1)
                             Case Is = "TextBox_replaceinfile"
-                                TextBox_replaceinfile.Text = Split(getfiletext, "=")(1)
+                                TextBox_replaceinfile.Text = Split(getfiletext, "=", 2)(1)
                             ' The list header is a line on its own. Each following line is added
                             ' whole, "=" characters included, until a line holding the end marker.
                             ' These lines are read here, so the outer loop picks up after the end
@@ -396,8 +396,9 @@ Partial Public Class Form1
 
 L0:
         If loadfiletext IsNot Nothing Then loadfiletext.Close()
+        If Err.Number <> 0 Then Alert("Settings File Error", "Renamer could not read all of this file; the settings after the bad line were not loaded." & Chr(13) & filenametoopen)
         autopopulatelistbox2 = True
-        If ListView1.Items.Count < 0 Then
+        If ListView1.Items.Count < 1 Then
             Populate_listbox1()
         End If
         ' Runs on every path through L0, including after an error part way through the file.

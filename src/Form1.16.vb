@@ -79,11 +79,13 @@ Partial Public Class Form1
     End Sub
     Private Sub disable_enable_sourceattributebutton()
         button_applyfileattribues.Enabled = CheckBox_applyfileattributes.Checked Or CheckBox_filecreateddate.Checked Or CheckBox_filemodifieddate.Checked
-        If CheckBox_applyfileattributes.Checked = True Or CheckBox_filecreateddate.Checked = True Or CheckBox_filemodifieddate.Checked = True And ListView1.SelectedIndices.Count > 0 Then
+        If (CheckBox_applyfileattributes.Checked = True Or CheckBox_filecreateddate.Checked = True Or CheckBox_filemodifieddate.Checked = True) And ListView1.SelectedIndices.Count > 0 Then
             Button_applyattributestosrcfiles.Enabled = True
             ApplyAttributeSettingsToSourceFilesToolStripMenuItem.Enabled = True
         Else
-            Button_applyattributestosrcfiles.Enabled = False
+            ' The button applies to every source file, as the toolbar button does, so only the
+            ' options decide it; the menu item works on the selected files.
+            Button_applyattributestosrcfiles.Enabled = button_applyfileattribues.Enabled
             ApplyAttributeSettingsToSourceFilesToolStripMenuItem.Enabled = False
         End If
     End Sub
@@ -104,14 +106,18 @@ Partial Public Class Form1
                     My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text + i.text, filename + "_RENAME_ERROR_" + part_2)
                     ' RenameFile takes a bare name here, so the file stays in the source folder.
                     ' If this second step throws, the file keeps the intermediate name, the list
-                    ' text stays unchanged and nothing is reported.
+                    ' text stays unchanged and the error is reported.
                     My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text + filename + "_RENAME_ERROR_" + part_2, LCase(i.text))
                     ' The list text is updated only after both renames succeed, so on failure it
                     ' still shows the old name.
                     i.text = LCase(i.text)
 
                 Catch ex As Exception
-
+                    If My.Settings.IMANEXPERT = True Then
+                        logitem(ex.Message)
+                    Else
+                        MsgBox(ex.Message)
+                    End If
                 End Try
             Next
         End If
@@ -128,13 +134,18 @@ Partial Public Class Form1
 
                 Try
                     ' Same two-step rename as the lower-case version, so a case-only change takes
-                    ' effect and a failed second step leaves the intermediate name in place.
+                    ' effect and a failed second step leaves the intermediate name in place and is
+                    ' reported.
                     My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text + i.text, filename + "_RENAME_ERROR_" + part_2)
                     My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text + filename + "_RENAME_ERROR_" + part_2, UCase(i.text))
                     i.text = UCase(i.text)
 
                 Catch ex As Exception
-
+                    If My.Settings.IMANEXPERT = True Then
+                        logitem(ex.Message)
+                    Else
+                        MsgBox(ex.Message)
+                    End If
                 End Try
             Next
         End If

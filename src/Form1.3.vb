@@ -127,10 +127,10 @@ Partial Public Class Form1
         Dim filenoo = rint(6)
         Dim filename = ""
         While Len(filename) <> inttt
-            ' Digits three and four of the six-digit draw give 0 to 99. Values above 26 are
-            ' redrawn. For example, digits "12" become Chr(76), "L". Each letter takes a new
-            ' draw.
-            While Mid(filenoo, 3, 2) > 26
+            ' Digits three and four of the six-digit draw give 0 to 99. Values above 26, and 0,
+            ' are redrawn. For example, digits "12" become Chr(76), "L". Each letter takes a
+            ' new draw.
+            While Mid(filenoo, 3, 2) > 26 Or Mid(filenoo, 3, 2) = 0
                 filenoo = rint(6)
             End While
             filename &= Chr(Mid(filenoo, 3, 2) + 64)
@@ -139,13 +139,13 @@ Partial Public Class Form1
         Return filename.ToString()
     End Function
 
-    Public Function rstr(ByVal intt As Integer) As Integer
+    Public Function rstr(ByVal intt As Integer) As String
         Dim num = ""
+        Dim NewRandom = New Random()
         If intt > 0 Then
             While Len(num.ToString()) <> intt
-                ' Only a millisecond value of 100 or more has a third digit. Smaller values add
-                ' nothing, so the loop runs until the clock reaches one.
-                Dim x = Mid(Date.Now.Millisecond, 3, 1)
+                ' Each digit is a new draw of 0 to 9.
+                Dim x = NewRandom.Next(10)
                 num &= x
             End While
         End If
@@ -238,7 +238,7 @@ Partial Public Class Form1
         ' The path needs a colon, a backslash after the first character and a dot after the fourth
         ' character, e.g. "C:\a.txt".
         If InStr(pathname, ":", CompareMethod.Text) > 0 And InStr(pathname, "\", CompareMethod.Text) > 1 And InStr(pathname, ".", CompareMethod.Text) > 4 Then
-            strs.Add(Replace(pathname, My.Computer.FileSystem.GetName(pathname), ""))
+            strs.Add(Mid(pathname, 1, Len(pathname) - Len(My.Computer.FileSystem.GetName(pathname))))
             strs.Add(My.Computer.FileSystem.GetName(pathname))
 
             ' The result is returned only when the folder part exists and the name has a dot.

@@ -110,10 +110,10 @@ Partial Public Class Form1
 
     Private Sub logitemtofile(ByVal stringtolog As String, ByVal filename As String)
         If My.Settings.MAINTAINLOGFILE = True And filename <> String.Empty Then
-            ' The folder is found by removing the file name text from the path, e.g.
-            ' "C:\logs\run.txt" gives "C:\logs\". Here a missing folder means nothing is
-            ' written and no message is shown.
-            If My.Computer.FileSystem.DirectoryExists(Replace(filename, My.Computer.FileSystem.GetName(filename), "")) = True Then
+            ' The folder is the path with the file name cut off its end, e.g. "C:\logs\run.txt"
+            ' gives "C:\logs\". Here a missing folder means nothing is written and no message is
+            ' shown.
+            If My.Computer.FileSystem.DirectoryExists(Mid(filename, 1, Len(filename) - Len(My.Computer.FileSystem.GetName(filename)))) = True Then
 
                 Dim dateinfo As String = ""
 
@@ -155,7 +155,7 @@ Partial Public Class Form1
         ' The whole log is saved to the chosen file whatever the continuous log setting is; only
         ' an empty file name is skipped.
         If filename <> String.Empty Then
-            If My.Computer.FileSystem.DirectoryExists(Replace(filename, My.Computer.FileSystem.GetName(filename), "")) = True Then
+            If My.Computer.FileSystem.DirectoryExists(Mid(filename, 1, Len(filename) - Len(My.Computer.FileSystem.GetName(filename)))) = True Then
                 Dim dateinfo As String = ""
 
                 If My.Computer.FileSystem.FileExists(filename) = False Then
@@ -183,7 +183,7 @@ Partial Public Class Form1
                 objWrite.close()
             Else
                 ' Unlike logitemtofile, a missing folder is reported to the user here.
-                MsgBox("Directory for log file does not exist:" & Chr(10) & Replace(filename, My.Computer.FileSystem.GetName(filename), ""), MsgBoxStyle.OkOnly, "Directory Error")
+                MsgBox("Directory for log file does not exist:" & Chr(10) & Mid(filename, 1, Len(filename) - Len(My.Computer.FileSystem.GetName(filename))), MsgBoxStyle.OkOnly, "Directory Error")
             End If
         End If
     End Sub
@@ -322,8 +322,8 @@ Partial Public Class Form1
     Private Sub togglelistview1details(ByVal detailoption As Integer, ByVal sender As System.Windows.Forms.ToolStripMenuItem) ' listview1
         ' The setting holds the shown column indices as digits, e.g. "013". Toggling 1 gives
         ' "03" and sets width 0, which hides the column. Adding it back appends the digit and
-        ' sets width 100.
-        If My.Settings.listview1shownheaders <> Nothing Then
+        ' sets width 100. An empty string (every column hidden) is a valid state.
+        If My.Settings.listview1shownheaders IsNot Nothing Then
             Dim stringofheaderstoshow As String
             stringofheaderstoshow = My.Settings.listview1shownheaders
             If InStr(stringofheaderstoshow, detailoption.ToString, CompareMethod.Text) Then
@@ -340,7 +340,7 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub togglelistview2details(ByVal detailoption As Integer, ByVal sender As System.Windows.Forms.ToolStripMenuItem) ' listview2
-        If My.Settings.listview2shownheaders <> Nothing Then
+        If My.Settings.listview2shownheaders IsNot Nothing Then
             Dim stringofheaderstoshow As String
             stringofheaderstoshow = My.Settings.listview2shownheaders
             If InStr(stringofheaderstoshow, detailoption.ToString, CompareMethod.Text) Then
@@ -396,9 +396,9 @@ Partial Public Class Form1
                 ' Dirpath stays Nothing and the drop ends in the error branch below.
                 If My.Computer.FileSystem.FileExists(DropList(0)) Then
                     Filepath = My.Computer.FileSystem.GetName(DropList(0))
-                    ' Strip the file name to get its folder, e.g. "C:\docs\a.txt" becomes
-                    ' "C:\docs\".
-                    Dirpath = Replace(DropList(0), Filepath, "")
+                    ' Cut the file name off the end to get its folder, e.g. "C:\docs\a.txt"
+                    ' becomes "C:\docs\".
+                    Dirpath = Mid(DropList(0), 1, Len(DropList(0)) - Len(Filepath))
 
                     drophasfiles = False
                 ElseIf My.Computer.FileSystem.DirectoryExists(DropList(0)) Then

@@ -82,8 +82,8 @@ Partial Public Class Form1
         If My.Settings.showtips = True Then
             ShowTipsOnStartToolStripMenuItem.Checked = True
         End If
-        ' An empty saved string leaves the column widths and menu checks as they already are.
-        If My.Settings.listview1shownheaders <> String.Empty Then
+        ' An empty saved string hides every column but the first.
+        If My.Settings.listview1shownheaders IsNot Nothing Then
             Dim sh1 As String = My.Settings.listview1shownheaders
             For Each a As Object In ListView1.Columns
                 ' Column 0 is never hidden. Column n maps to drop-down item n-1. Width 0 hides a
@@ -107,7 +107,7 @@ Partial Public Class Form1
 
         End If
 
-        If My.Settings.listview2shownheaders <> String.Empty Then
+        If My.Settings.listview2shownheaders IsNot Nothing Then
             Dim sh1 As String = My.Settings.listview2shownheaders
             For Each a As Object In ListView2.Columns
                 If a.index > 0 Then

@@ -41,8 +41,8 @@ Partial Public Class Form1
                             MyImage.Dispose()
                         Catch
                             ' Files that cannot be opened as bitmaps end up here. The placeholder
-                            ' gets no key and the tooltip stays Nothing.
-                            ImageListfiles1.Images.Add(My.Resources.Question)
+                            ' gets the file's key and the tooltip stays Nothing.
+                            ImageListfiles1.Images.Add(My.Computer.FileSystem.GetName(fileInfo.Name), My.Resources.Question)
 
                         End Try
                         item.ToolTipText = toolt

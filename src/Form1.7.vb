@@ -28,6 +28,8 @@ Partial Public Class Form1
                     ' order.
                     Dim s As String = ListView2.Items(ListView1.Items.IndexOf(i)).Text
                     Dim txt As String = ComboBox_Destination_dir.Text & s
+                    ' Another file already at the target name is left as it is, attributes too.
+                    Dim targettaken As Boolean = exists(txt) And Not i.Text = s
 
                     ' Skips unchanged names and never overwrites an existing file at the target
                     ' name.
@@ -65,8 +67,9 @@ Partial Public Class Form1
                         If My.Settings("LOGFILEERRORS") = True Then logitem("**Skip file rename [" & ComboBox_Source_Dir.Text & i.Text & "] (No changes to filename)")
 
                     End If
-                    ' Runs for every item, whether it was renamed, skipped or failed.
-                    applyattributestofile(txt)
+                    ' Runs for every item, whether it was renamed, left unchanged or failed, but
+                    ' not on another file that held the target name.
+                    If Not targettaken Then applyattributestofile(txt)
                     ToolStripProgressBar1.Increment(1)
                     ' The counter is read from the label's leading number, so "12 Files Processed"
                     ' becomes "13 Files Processed". The label must start with a number followed by
@@ -80,6 +83,7 @@ Partial Public Class Form1
                 For Each i In ListView1.Items
                     Dim s As String = ListView2.Items(ListView1.Items.IndexOf(i)).Text
                     Dim txt As String = ComboBox_Destination_dir.Text & s
+                    Dim targettaken As Boolean = exists(txt)
                     ' The source must still exist and the target must be free. Existing files are
                     ' never replaced.
                     If exists(ComboBox_Source_Dir.Text & i.Text) And Not exists(txt) Then
@@ -139,7 +143,7 @@ Partial Public Class Form1
                     Else
                         If My.Settings("LOGFILEERRORS") = True Then logitem("**Skipped File [" & ComboBox_Source_Dir.Text & i.Text & "] (Destination file already exists or / Source File does not exist)")
                     End If
-                    applyattributestofile(txt)
+                    If Not targettaken Then applyattributestofile(txt)
                     ToolStripProgressBar1.Increment(1)
                     labelstatuslistboxlog.Text = CDbl(Split(labelstatuslistboxlog.Text, " ")(0) + 1) & " Files Processed"
                     If Timer2.Enabled Then Form2.labelmonitorlog.Text = CDbl(Split(Form2.labelmonitorlog.Text, " ")(0) + 1) & " Files Processed"

@@ -303,9 +303,9 @@ Partial Public Class Form1
                             ' which would block renaming it.
                             objBitmap.Dispose()
                         Catch
-                            ' Files that cannot be read as images get the question image, and
-                            ' their tooltip stays Nothing.
-                            ImageListfiles1.Images.Add(My.Resources.Question)
+                            ' Files that cannot be read as images get the question image under
+                            ' their own key, and their tooltip stays Nothing.
+                            ImageListfiles1.Images.Add(My.Computer.FileSystem.GetName(FilePath), My.Resources.Question)
                         End Try
                     End If
                     ' The item text, its key and its image key are all the bare file name,
@@ -362,9 +362,9 @@ Partial Public Class Form1
                 End If
             ElseIf linknummer > 0 Then
                 Dim tempstr As String = "0 out of " & linknummer.ToString & " Files loaded"
-                ' The hint is added whenever the first three characters of the filter, ignoring
-                ' case, are not "*.*".
-                If String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*.*", 0, 3, True) <> 0 Or String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*", 0, 0, True) <> 0 Then
+                ' The hint is added unless the first three characters of the filter, ignoring
+                ' case, are "*.*" or the filter is a plain "*".
+                If String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*.*", 0, 3, True) <> 0 And String.Compare(ComboBox_SourceDir_Wildcard.Text, "*", True) <> 0 Then
                     tempstr = tempstr & ", Check Source filter"
                 End If
                 If My.Settings.showhiddenitems = False Then

@@ -233,7 +233,7 @@ Partial Public Class Form1
 
                         Dim foldercounttext As String = "0 out of " & foldercount.ToString & " Folders loaded"
 
-                        If String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*.*", 0, 3, True) <> 0 Or String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*", 0, 0, True) <> 0 Then foldercounttext = foldercounttext & ", Check Source filter"
+                        If String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*.*", 0, 3, True) <> 0 And String.Compare(ComboBox_SourceDir_Wildcard.Text, "*", True) <> 0 Then foldercounttext = foldercounttext & ", Check Source filter"
                         If My.Settings.showhiddenitems = False Then foldercounttext = foldercounttext & ", Hidden folders not shown"
                         If My.Settings.showsystemitems = False Then foldercounttext = foldercounttext & ", System folders not shown"
                         StatusLabel.Text = foldercounttext

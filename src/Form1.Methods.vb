@@ -195,10 +195,9 @@ nextitemdir:
                 End If
             ElseIf comptogetfilecount > 0 Then
                 Dim statusstr As String = "0 out of " & comptogetfilecount.ToString & " Folders loaded"
-                ' Comparing zero characters always returns 0, so only the first test decides. The
-                ' filter note is added unless the filter starts with *.* (case ignored). For
-                ' example, a filter of "*" gets the note.
-                If String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*.*", 0, 3, True) <> 0 Or String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*", 0, 0, True) <> 0 Then
+                ' The filter note is added unless the filter starts with *.* (case ignored) or is a
+                ' plain "*".
+                If String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*.*", 0, 3, True) <> 0 And String.Compare(ComboBox_SourceDir_Wildcard.Text, "*", True) <> 0 Then
                     statusstr = statusstr & ", Check Source filter"
                 End If
                 If My.Settings.showhiddenitems = False Then
@@ -527,8 +526,8 @@ nextitemdir:
                         If comptogetfilecount > 0 Then
                             Dim statusstr As String = "0 out of " & comptogetfilecount.ToString & " Files loaded"
                             ' As above, the note is added unless the filter's first three
-                            ' characters are *.*, ignoring case.
-                            If String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*.*", 0, 3, True) <> 0 Or String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*", 0, 0, True) <> 0 Then
+                            ' characters are *.*, ignoring case, or it is a plain "*".
+                            If String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*.*", 0, 3, True) <> 0 And String.Compare(ComboBox_SourceDir_Wildcard.Text, "*", True) <> 0 Then
                                 statusstr = statusstr & ", Check Source filter"
                             End If
                             If My.Settings.showhiddenitems = False Then

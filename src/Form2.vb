@@ -55,7 +55,8 @@ Public Class Form2
         End If
         If seconds > 59 Then
             Dim secconv As Double = Math.Round(seconds / 60, 10)
-            minutes = Split(secconv.ToString, ".")(0)
+            ' Written with a period whatever the culture, so the split finds the whole minutes.
+            minutes = Split(secconv.ToString(Globalization.CultureInfo.InvariantCulture), ".")(0)
             ' The remainder is turned back into whole seconds, e.g. (1.5 - 1) * 60 = 30. minutes
             ' is a string here and is converted back to a number for the subtraction.
             seconds = Math.Round(Math.Round(secconv - minutes, 10) * 60, MidpointRounding.ToEven)
@@ -550,7 +551,7 @@ Public Class Form2
                 ' logserviceinfotofile.
                 CheckBox_logservicemontitor.Checked = False
                 MsgBox("Please set log filename before choosing this option.")
-            ElseIf My.Computer.FileSystem.DirectoryExists(Replace(TextBox_servicelogfile.Text, My.Computer.FileSystem.GetName(TextBox_servicelogfile.Text), "")) Then
+            ElseIf My.Computer.FileSystem.DirectoryExists(Mid(TextBox_servicelogfile.Text, 1, Len(TextBox_servicelogfile.Text) - Len(My.Computer.FileSystem.GetName(TextBox_servicelogfile.Text)))) Then
                 My.Settings.logserviceinfotofile = True
             Else
                 CheckBox_logservicemontitor.Checked = False

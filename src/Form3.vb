@@ -82,11 +82,12 @@ Public Class Form3
 
     Private Sub restorefactorysettings()
         ' Reset returns every setting to its default, and Save writes those defaults to the user
-        ' config before Form1 reloads them.
+        ' config before Form1 and this dialog reload them.
         My.Settings.Reset()
         My.Settings.Save()
         Form1.loadpreferences()
         Form1.loadallcolors()
+        loadpreferences()
     End Sub
 
     Private Sub CheckBox_log_renames_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_log_renames.CheckedChanged
@@ -326,10 +327,9 @@ Public Class Form3
                 CheckBox_loadsettingsfileatstartup.Checked = False
                 MsgBox("Please set filename before choosing this option.")
             Else
-                ' The directory part is derived by deleting the file name: "C:\cfg\a.ini" minus
-                ' "a.ini" gives "C:\cfg\". Only the folder has to exist; the file itself may be
-                ' new.
-                If My.Computer.FileSystem.DirectoryExists(Replace(TextBox_loadsettingsfileatstartup.Text, My.Computer.FileSystem.GetName(TextBox_loadsettingsfileatstartup.Text), "")) = True Then
+                ' The directory part is the path with the file name cut off its end: "C:\cfg\a.ini"
+                ' gives "C:\cfg\". Only the folder has to exist; the file itself may be new.
+                If My.Computer.FileSystem.DirectoryExists(Mid(TextBox_loadsettingsfileatstartup.Text, 1, Len(TextBox_loadsettingsfileatstartup.Text) - Len(My.Computer.FileSystem.GetName(TextBox_loadsettingsfileatstartup.Text)))) = True Then
                     My.Settings.loadsettingsfileatstartup = True
                     My.Settings.settingsfiletoloadatstartup = TextBox_loadsettingsfileatstartup.Text
                 Else
@@ -361,7 +361,7 @@ Public Class Form3
         If CheckBox_savesettinstofileatshutdown.Checked = True Then
             ' Shutdown saving uses the same path as startup loading, so both options point at one
             ' file.
-            If My.Computer.FileSystem.DirectoryExists(Replace(TextBox_loadsettingsfileatstartup.Text, My.Computer.FileSystem.GetName(TextBox_loadsettingsfileatstartup.Text), "")) = True Then
+            If My.Computer.FileSystem.DirectoryExists(Mid(TextBox_loadsettingsfileatstartup.Text, 1, Len(TextBox_loadsettingsfileatstartup.Text) - Len(My.Computer.FileSystem.GetName(TextBox_loadsettingsfileatstartup.Text)))) = True Then
                 My.Settings.savesettingstofileonshutdown = True
                 My.Settings.settingsfiletoloadatstartup = TextBox_loadsettingsfileatstartup.Text
             Else
