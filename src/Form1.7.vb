@@ -33,7 +33,7 @@ Partial Public Class Form1
 
                     ' Skips unchanged names and never overwrites an existing file at the target
                     ' name.
-                    If (Not i.Text = ListView2.Items(ListView1.Items.IndexOf(i)).Text) And (Not exists(txt)) Then
+                    If (Not i.Text = ListView2.Items(ListView1.Items.IndexOf(i)).Text) And (Not targettaken) Then
                         Try
                             ' RenameFile takes a bare file name, not a path, so ListView2 entries
                             ' must not contain folders.
@@ -86,7 +86,7 @@ Partial Public Class Form1
                     Dim targettaken As Boolean = exists(txt)
                     ' The source must still exist and the target must be free. Existing files are
                     ' never replaced.
-                    If exists(ComboBox_Source_Dir.Text & i.Text) And Not exists(txt) Then
+                    If exists(ComboBox_Source_Dir.Text & i.Text) And Not targettaken Then
 
 
                         ' While monitoring is active, files are always moved, whatever the button

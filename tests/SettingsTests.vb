@@ -19,7 +19,7 @@ Public Class SettingsTests
             f.TextBox_Beginning_String.Text, f.TextBox_End_String.Text, f.TextBox_stringsplitchar.Text, f.TextBox_splitstringitems.Text,
             f.TextBox_newdelimeter.Text, f.TextBox_findinfile.Text, f.TextBox_replaceinfile.Text,
             f.DateTimePicker_filecreated.Value.ToString("s"), f.DateTimePicker_filemodified.Value.ToString("s")}
-        For Each c In f.TabControl1.Controls.Cast(Of Control).SelectMany(Function(p) All(p)).OfType(Of CheckBox)()
+        For Each c In f.TabControl1.Controls.Cast(Of Control).SelectMany(AddressOf UI.AllControls).OfType(Of CheckBox)()
             s.Add(c.Name & "=" & c.Checked)
         Next
         For Each n In {f.NumericUpDown_trimleft, f.NumericUpDown_trimright, f.NumericUpDown_beginconsecwithnum1, f.NumericUpDown_padbeginningnums,
@@ -29,10 +29,6 @@ Public Class SettingsTests
         s.AddRange(f.ListBox_Replacechars1.Items.Cast(Of Object).Select(Function(o) "R1:" & CStr(o)))
         s.AddRange(f.ListBox_replacementextensions.Items.Cast(Of Object).Select(Function(o) "R2:" & CStr(o)))
         Return s.ToArray()
-    End Function
-
-    Private Shared Function All(c As Control) As IEnumerable(Of Control)
-        Return {c}.Concat(c.Controls.Cast(Of Control).SelectMany(Function(x) All(x)))
     End Function
 
     <Fact>

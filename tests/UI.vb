@@ -109,7 +109,8 @@ Public Module UI
         t.Start()
     End Sub
 
-    Private Function AllControls(c As Control) As IEnumerable(Of Control)
+    ''' <summary>The control and every control inside it, at any depth.</summary>
+    Public Function AllControls(c As Control) As IEnumerable(Of Control)
         Return {c}.Concat(c.Controls.Cast(Of Control)().SelectMany(AddressOf AllControls))
     End Function
 
