@@ -1,11 +1,3 @@
-Imports Personal_Renamer.gdata
-Imports Personal_Renamer.common
-Imports Personal_Renamer.functions_explorer
-Imports Personal_Renamer.functions_renamerengine
-Imports Personal_Renamer.functions_renamerengine_config
-Imports Personal_Renamer.functions_main
-Imports Personal_Renamer.common_controls
-Imports Personal_Renamer.ToolStripRenderer
 Imports System.IO
 Imports System.IO.Compression
 Imports Microsoft.VisualBasic.FileIO
