@@ -264,7 +264,7 @@ Partial Public Class Form1
         setsourcedir()
     End Sub
 
-    Private Sub ToolStripselectdestinationdir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeDestinationDirectoryToolStripMenuItem.Click, MenuToolStripButtonselectdestinationdir.Click, ToolStripButtonselectdestinationdir.Click
+    Private Sub ToolStripButtonselectdestinationdir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeDestinationDirectoryToolStripMenuItem.Click, MenuToolStripButtonselectdestinationdir.Click, ToolStripButtonselectdestinationdir.Click
         setdestinationdir()
     End Sub
 

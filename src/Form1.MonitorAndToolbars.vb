@@ -101,7 +101,7 @@ Partial Public Class Form1
     ''' selected counter clears it, and selecting this one clears letters, so at most one counter is
     ''' ever active.
     ''' </summary>
-    Private Sub SplitButton_consnumbers1_ButtonClick(sender As Object, e As System.EventArgs) Handles SplitButton_consnumbers1.Click
+    Private Sub SplitButton_consnumbers1_Click(sender As Object, e As System.EventArgs) Handles SplitButton_consnumbers1.Click
         If Me.SplitButton_consnumbers1.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText Then
             Me.SplitButton_consnumbers1.DisplayStyle = ToolStripItemDisplayStyle.Text
         Else

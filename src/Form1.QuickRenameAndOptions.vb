@@ -659,11 +659,11 @@ skipint:
     End Sub
 
 
-    Private Sub ToolStripMenuItem6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SizeToolStripMenuItem2.Click
+    Private Sub SizeToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SizeToolStripMenuItem2.Click
         togglelistview2details(1, sender)
     End Sub
 
-    Private Sub ToolStripMenuItem7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateToolStripMenuItem2.Click
+    Private Sub DateToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateToolStripMenuItem2.Click
         togglelistview2details(2, sender)
     End Sub
 
@@ -672,11 +672,11 @@ skipint:
     End Sub
 
 
-    Private Sub ToolStripMenuItem8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReadonlyToolStripMenuItem2.Click
+    Private Sub ReadonlyToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReadonlyToolStripMenuItem2.Click
         togglelistview2details(4, sender)
     End Sub
 
-    Private Sub ToolStripMenuItem9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HiddenToolStripMenuItem2.Click
+    Private Sub HiddenToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HiddenToolStripMenuItem2.Click
         togglelistview2details(5, sender)
     End Sub
 

@@ -318,7 +318,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Buttonquickrenamlcase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonquickrenamelcase.Click
+    Private Sub Buttonquickrenamelcase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonquickrenamelcase.Click
         ' A checked button can always be cleared. It can be turned on only while quick replace is
         ' off, and turning it on clears upper case, so the two case buttons are never both
         ' checked.

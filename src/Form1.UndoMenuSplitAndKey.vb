@@ -6,7 +6,7 @@ Partial Public Class Form1
 
 
 
-    Private Sub ComboboxUndo_Click(sender As System.Object, e As System.EventArgs) Handles MenuUndo.Click
+    Private Sub MenuUndo_Click(sender As System.Object, e As System.EventArgs) Handles MenuUndo.Click
         'when we click the undo tool icon, populate the context menu strip with list of undos
         If My.Settings.UNDOLIST <> String.Empty Then
             ' Cleared first so that opening the menu again does not stack old items.
@@ -236,7 +236,7 @@ Partial Public Class Form1
     End Sub
     Private Sub Form1_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs)
     End Sub
-    Private Sub Form1_Closed(sender As Object, e As System.EventArgs) Handles Me.FormClosed
+    Private Sub Form1_FormClosed(sender As Object, e As System.EventArgs) Handles Me.FormClosed
         ' The undo list is emptied on close, so undo history never survives a restart.
         My.Settings.UNDOLIST = Nothing
         My.Settings.Save()

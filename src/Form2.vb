@@ -254,7 +254,7 @@ Public Class Form2
         UpdateServiceStatus()
 
     End Sub
-    Private Sub Button_closeform2_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
+    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
         If buttonmonitorcontrol.Text Like "Stop*" Then
             Form1.stopmonitor()
         End If

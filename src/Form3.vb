@@ -169,7 +169,7 @@ Public Class Form3
         End If
     End Function
 
-    Private Sub Colors_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Form3_LoadOpacity(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The scrollbar accepts only 30 to 100, and a stored value outside that range throws.
         ' LargeChange is 1, so a user can still scroll up to 100.
         HScrollBar_Form1Opacity.Value = My.Settings("RenamerOpacity")
