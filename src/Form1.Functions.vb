@@ -57,12 +57,12 @@ Partial Public Class Form1
         Try
             For Each currentDirectory As System.String In My.Computer.FileSystem.GetDirectories(FolderPath)
                 Dim childnode As TreeNode
-                Dim subdirs As DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(currentDirectory)
+                Dim folderinfo As DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(currentDirectory)
                 ' The attribute flags are read as text such as "Hidden, System". The empty branch
                 ' skips an item that a setting hides.
-                If Not My.Settings.showsystemitems And LCase(subdirs.Attributes.ToString) Like "*system*" Then
+                If Not My.Settings.showsystemitems And LCase(folderinfo.Attributes.ToString) Like "*system*" Then
                 Else
-                    If Not My.Settings.showhiddenitems And LCase(subdirs.Attributes.ToString) Like "*hidden*" Then
+                    If Not My.Settings.showhiddenitems And LCase(folderinfo.Attributes.ToString) Like "*hidden*" Then
                     Else
                         childnode = TNode.Nodes.Add(currentDirectory.Substring(currentDirectory.LastIndexOf("\"c) + 1))
                         childnode.Tag = currentDirectory
@@ -98,58 +98,58 @@ Partial Public Class Form1
     ''' <summary>
     ''' generate random integer with the given number of digits
     ''' </summary>
-    Public Function rint(ByVal intt As Integer) As String
-        If intt < 1 Then
-            intt = 1
+    Public Function randomdigits(ByVal digitcount As Integer) As String
+        If digitcount < 1 Then
+            digitcount = 1
         End If
-        Dim filenoo = ""
+        Dim digits = ""
         ' One generator serves every call; a new one made within the same clock tick would repeat
         ' the last draw.
         Static NewRandom As New Random()
         Dim Buffer As Byte() = New Byte(2) {}
         NewRandom.NextBytes(Buffer)
-        While Len(filenoo) <> intt
+        While Len(digits) <> digitcount
             NewRandom.NextBytes(Buffer)
             ' Only the second digit of the byte's decimal text is kept. Bytes below 10 have no
             ' second digit, add nothing, and the loop draws again.
-            filenoo &= Mid(Buffer(1).ToString(), 2, 1)
+            digits &= Mid(Buffer(1).ToString(), 2, 1)
         End While
-        Return filenoo.ToString()
+        Return digits.ToString()
     End Function
 
     ''' <summary>
     '''  generate random string of the given length
     ''' </summary>
-    Public Function rstring(ByVal inttt As Integer) As String
-        If inttt < 1 Then
-            inttt = 1
+    Public Function randomletters(ByVal length As Integer) As String
+        If length < 1 Then
+            length = 1
         End If
-        Dim filenoo = rint(6)
-        Dim filename = ""
-        While Len(filename) <> inttt
+        Dim draw = randomdigits(6)
+        Dim letters = ""
+        While Len(letters) <> length
             ' Digits three and four of the six-digit draw give 0 to 99. Values above 26, and 0,
             ' are redrawn. For example, digits "12" become Chr(76), "L". Each letter takes a
             ' new draw.
-            While Mid(filenoo, 3, 2) > 26 Or Mid(filenoo, 3, 2) = 0
-                filenoo = rint(6)
+            While Mid(draw, 3, 2) > 26 Or Mid(draw, 3, 2) = 0
+                draw = randomdigits(6)
             End While
-            filename &= Chr(Mid(filenoo, 3, 2) + 64)
-            filenoo = rint(6)
+            letters &= Chr(Mid(draw, 3, 2) + 64)
+            draw = randomdigits(6)
         End While
-        Return filename.ToString()
+        Return letters.ToString()
     End Function
 
-    Public Function rstr(ByVal intt As Integer) As String
-        Dim num = ""
+    Public Function randomnumber(ByVal digitcount As Integer) As String
+        Dim digits = ""
         Dim NewRandom = New Random()
-        If intt > 0 Then
-            While Len(num.ToString()) <> intt
+        If digitcount > 0 Then
+            While Len(digits.ToString()) <> digitcount
                 ' Each digit is a new draw of 0 to 9.
-                Dim x = NewRandom.Next(10)
-                num &= x
+                Dim digit = NewRandom.Next(10)
+                digits &= digit
             End While
         End If
-        Return num.ToString()
+        Return digits.ToString()
     End Function
 
     ''' <summary>
@@ -208,15 +208,15 @@ Partial Public Class Form1
     ''' <summary>
     ''' convert int to letter
     ''' </summary>
-    Public Function itl(ByVal inttt As Integer)
+    Public Function itl(ByVal number As Integer)
         ' Values 1 to 26 map straight to A to Z. Zero or negatives give an empty string.
-        If inttt > 0 And inttt < 27 Then
-            Return Chr(inttt + 64)
-        ElseIf inttt > 26 Then
+        If number > 0 And number < 27 Then
+            Return Chr(number + 64)
+        ElseIf number > 26 Then
             ' The divisor sits just above 26 so exact multiples fall to the lower quotient and
             ' leave 26 ("Z") rather than 0. For example, 27 gives "AA", 52 gives "AZ" and 702
             ' gives "ZZ".
-            Return itl(Fix(inttt / 26.0000009)) & itl(Fix(inttt - (Fix(inttt / 26.0000009) * 26)))
+            Return itl(Fix(number / 26.0000009)) & itl(Fix(number - (Fix(number / 26.0000009) * 26)))
         Else
             Return ""
         End If
@@ -279,14 +279,14 @@ Partial Public Class Form1
     ''' match given list to source
     ''' </summary>
     Public Function matchesSourcetext(ByVal listtomatch As List(Of String))
-        Dim tfsource As Boolean
+        Dim found As Boolean
         For Each item In listtomatch
             ' The comparison ignores case, and any one match is enough.
             If UCase(item) = UCase(ComboBox_Source_Dir.Text) Then
-                tfsource = True
+                found = True
             End If
         Next
-        If tfsource = True Then
+        If found = True Then
             Return True
         Else
             Return False
@@ -298,13 +298,13 @@ Partial Public Class Form1
     ''' match given list to destination box
     ''' </summary>
     Public Function matchesDestinationtext(ByVal listtomatch As List(Of String))
-        Dim tfsource As Boolean
+        Dim found As Boolean
         For Each item In listtomatch
             If UCase(item) = UCase(ComboBox_Destination_dir.Text) Then
-                tfsource = True
+                found = True
             End If
         Next
-        If tfsource = True Then
+        If found = True Then
             Return True
         Else
             Return False
@@ -328,17 +328,17 @@ Partial Public Class Form1
     Private Function createquickrenamelabel()
 
         ' ".ext" is kept when neither numbering nor letters is active.
-        Dim sDocument = "" : Dim ftypee = ".ext"
+        Dim samplename = "" : Dim samplesuffix = ".ext"
 
         If button_quickreplacefilename.Checked = True Then
             ' The typed text is the new name; its before/after items are disabled meanwhile.
-            sDocument = textboxquickrename.Text
+            samplename = textboxquickrename.Text
         Else
-            sDocument = "Filename"
+            samplename = "Filename"
             If Buttonquickrenamelcase.Checked = True Then
-                sDocument = "filename"
+                samplename = "filename"
             ElseIf Buttonquickrenameucase.Checked = True Then
-                sDocument = "FILENAME"
+                samplename = "FILENAME"
             End If
         End If
 
@@ -346,9 +346,9 @@ Partial Public Class Form1
             ' Text is added only when the chosen position item is both enabled and checked. With
             ' neither, the label shows no typed text.
             If AfterExistingFilenameToolStripMenuItem.Enabled = True And AfterExistingFilenameToolStripMenuItem.Checked = True Then
-                sDocument &= textboxquickrename.Text
+                samplename &= textboxquickrename.Text
             ElseIf BeforeFilenameToolStripMenuItem.Enabled = True And BeforeFilenameToolStripMenuItem.Checked = True Then
-                sDocument = textboxquickrename.Text & sDocument
+                samplename = textboxquickrename.Text & samplename
             End If
 
         End If
@@ -356,16 +356,16 @@ Partial Public Class Form1
         If SplitButton_consnumbers1.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText Then
             ' Zeros pad the first number to the set width. For example, padding 3 shows
             ' "[Filename001.ext]".
-            ftypee = StrDup(CInt(textboxquickrenamepadding.Text - 1), "0") & "1" & ".ext"
+            samplesuffix = StrDup(CInt(textboxquickrenamepadding.Text - 1), "0") & "1" & ".ext"
         ElseIf SplitButton_consletters1.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText Then
             If UcaseToolStripMenuItem.Checked = True Then
-                ftypee = "A.ext"
+                samplesuffix = "A.ext"
             ElseIf LcaseToolStripMenuItem.Checked = True Then
-                ftypee = "a.ext"
+                samplesuffix = "a.ext"
             End If
         End If
 
-        Return "[" & sDocument & ftypee & "]"
+        Return "[" & samplename & samplesuffix & "]"
     End Function
 
 #End Region

@@ -20,9 +20,9 @@ Public Class MainWindowTests
         UI.Run(Sub()
                    Dim f = UI.Main()
                    ' Leading zeros stay, and more digits than an Integer holds come back whole.
-                   Assert.True(Enumerable.Range(1, 20).All(Function(n) Len(f.rint(12)) = 12))
+                   Assert.True(Enumerable.Range(1, 20).All(Function(n) Len(f.randomdigits(12)) = 12))
                    ' Each letter is a new draw.
-                   Dim letters = f.rstring(12)
+                   Dim letters = f.randomletters(12)
                    Assert.Equal(12, letters.Length)
                    Assert.True(letters.Distinct().Count() > 1)
                End Sub)
