@@ -84,7 +84,7 @@ Partial Public Class Form1
         End If
         ' An empty saved string hides every column but the first.
         If My.Settings.listview1shownheaders IsNot Nothing Then
-            Dim sh1 As String = My.Settings.listview1shownheaders
+            Dim shownheaders As String = My.Settings.listview1shownheaders
             For Each a As Object In ListView1.Columns
                 ' Column 0 is never hidden. Column n maps to drop-down item n-1. Width 0 hides a
                 ' column and 75 shows it.
@@ -93,7 +93,7 @@ Partial Public Class Form1
 
                     ' This is a substring test on the saved string, and any occurrence of the
                     ' index text counts. For index 1, both "1" and "10" contain it.
-                    If InStr(sh1, a.index.ToString, CompareMethod.Text) Then
+                    If InStr(shownheaders, a.index.ToString, CompareMethod.Text) Then
                         a.Width = 75
                         buttonviewdetailoptions1.DropDownItems(a.index - 1).checked = True
 
@@ -108,12 +108,12 @@ Partial Public Class Form1
         End If
 
         If My.Settings.listview2shownheaders IsNot Nothing Then
-            Dim sh1 As String = My.Settings.listview2shownheaders
+            Dim shownheaders As String = My.Settings.listview2shownheaders
             For Each a As Object In ListView2.Columns
                 If a.index > 0 Then
 
 
-                    If InStr(sh1, a.index.ToString, CompareMethod.Text) Then
+                    If InStr(shownheaders, a.index.ToString, CompareMethod.Text) Then
                         a.Width = 75
                         buttonviewdetailoptions2.DropDownItems(a.index - 1).checked = True
 
@@ -306,10 +306,10 @@ Partial Public Class Form1
         End If
 
     End Sub
-    Private Sub filereadonly(ByVal fname As String, ByVal trueorfalse As Boolean)
+    Private Sub filereadonly(ByVal fname As String, ByVal turnon As Boolean)
         If My.Computer.FileSystem.FileExists(fname) Then
             Dim fi As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(fname)
-            If trueorfalse = True Then
+            If turnon = True Then
                 ' The test reads the enum's name list, such as "ReadOnly, Archive", lowercased
                 ' before matching against a lowercase pattern.
                 If Not LCase(fi.Attributes.ToString) Like "*readonly*" Then
@@ -340,10 +340,10 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub filehidden(ByVal fname As String, ByVal trueorfalse As Boolean)
+    Private Sub filehidden(ByVal fname As String, ByVal turnon As Boolean)
         If My.Computer.FileSystem.FileExists(fname) Then
             Dim fi As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(fname)
-            If trueorfalse = True Then
+            If turnon = True Then
                 If Not LCase(fi.Attributes.ToString) Like "*hidden*" Then
                     ' Same add-only-when-absent rule as for read-only. Hidden is 2, so adding it
                     ' twice would carry into System (4).
@@ -366,10 +366,10 @@ Partial Public Class Form1
 
         End If
     End Sub
-    Private Sub filesystem(ByVal fname As String, ByVal trueorfalse As Boolean)
+    Private Sub filesystem(ByVal fname As String, ByVal turnon As Boolean)
         If My.Computer.FileSystem.FileExists(fname) Then
             Dim fi As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(fname)
-            If trueorfalse = True Then
+            If turnon = True Then
                 If Not LCase(fi.Attributes.ToString) Like "*system*" Then
                     ' Same add-only-when-absent rule. System is 4, and adding it twice would carry
                     ' into the next bit.

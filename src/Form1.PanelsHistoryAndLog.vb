@@ -45,65 +45,65 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Source_dir_location_save() ' history of directories save
-        Dim newDirstr As String
-        newDirstr = My.Settings.SDHISTORY
-        Dim newDirstrings As New List(Of String)
+        Dim history As String
+        history = My.Settings.SDHISTORY
+        Dim historyentries As New List(Of String)
         ' With no saved history, the history becomes just the current text.
-        If newDirstr = String.Empty Or newDirstr = Nothing Then
-            newDirstr = ComboBox_Source_Dir.Text
+        If history = String.Empty Or history = Nothing Then
+            history = ComboBox_Source_Dir.Text
         Else
             ' History is one string with entries joined by "?", newest first. "?" cannot occur
             ' in a Windows path, so splitting gives the entries back.
-            For Each Dirn As String In Split(newDirstr, "?")
-                newDirstrings.Add(Dirn.ToString)
+            For Each entry As String In Split(history, "?")
+                historyentries.Add(entry.ToString)
             Next
             ' A text already in the history is not added again, so the stored string is left
             ' as it was.
-            If Not matchesSourcetext(newDirstrings) Then
-                newDirstr = ComboBox_Source_Dir.Text & "?" & newDirstr
+            If Not matchesSourcetext(historyentries) Then
+                history = ComboBox_Source_Dir.Text & "?" & history
             Else
                 'its not a new entry 
-                newDirstr = newDirstr
+                history = history
 
             End If
 
             ' +1 for new item being added
-            If newDirstrings.Count + 1 > My.Settings.DirHL Then
-                'we need to remove the last item in DirstringsList because we have a new string and it needs to be added
+            If historyentries.Count + 1 > My.Settings.DirHL Then
+                'we need to remove the last item in historyentries because we have a new string and it needs to be added
 
-                newDirstrings.RemoveAt(newDirstrings.Count - 1)
+                historyentries.RemoveAt(historyentries.Count - 1)
 
             End If
         End If
-        My.Settings.SDHISTORY = newDirstr
+        My.Settings.SDHISTORY = history
     End Sub
     Private Sub Destination_dir_location_save() ' history of directories save
-        Dim newDirstr As String
-        newDirstr = My.Settings.DDHISTORY
-        Dim newDirstrings As New List(Of String)
-        If newDirstr = String.Empty Or newDirstr = Nothing Then
-            newDirstr = ComboBox_Destination_dir.Text
+        Dim history As String
+        history = My.Settings.DDHISTORY
+        Dim historyentries As New List(Of String)
+        If history = String.Empty Or history = Nothing Then
+            history = ComboBox_Destination_dir.Text
         Else
-            For Each Dirn As String In Split(newDirstr, "?")
-                newDirstrings.Add(Dirn.ToString)
+            For Each entry As String In Split(history, "?")
+                historyentries.Add(entry.ToString)
             Next
-            If Not matchesDestinationtext(newDirstrings) Then
-                newDirstr = ComboBox_Destination_dir.Text & "?" & newDirstr
+            If Not matchesDestinationtext(historyentries) Then
+                history = ComboBox_Destination_dir.Text & "?" & history
             Else
                 'its not a new entry 
-                newDirstr = newDirstr
+                history = history
 
             End If
 
             ' +1 for new item being added
-            If newDirstrings.Count + 1 > My.Settings.DirHL Then
-                'we need to remove the last item in DirstringsList because we have a new string and it needs to be added
+            If historyentries.Count + 1 > My.Settings.DirHL Then
+                'we need to remove the last item in historyentries because we have a new string and it needs to be added
 
-                newDirstrings.RemoveAt(newDirstrings.Count - 1)
+                historyentries.RemoveAt(historyentries.Count - 1)
 
             End If
         End If
-        My.Settings.DDHISTORY = newDirstr
+        My.Settings.DDHISTORY = history
     End Sub
 
     '_____________________________________Log file Handling_________________________________________
@@ -245,23 +245,23 @@ Partial Public Class Form1
     End Sub
 
     Private Sub filter_history_save() ' history of filters save
-        Dim newDirstr As Object
-        Dim yesItHasEntry As Boolean = True
-        ' yesItHasEntry ends True when the filter text is not in the history yet, and only
+        Dim filterentries As Object
+        Dim isnewentry As Boolean = True
+        ' isnewentry ends True when the filter text is not in the history yet, and only
         ' then is it put in front.
         If My.Settings.FILTERHISTORY = String.Empty Then
-            yesItHasEntry = True
+            isnewentry = True
         Else
-            newDirstr = Split(My.Settings.FILTERHISTORY, "?")
-            For Each Dirn In newDirstr
+            filterentries = Split(My.Settings.FILTERHISTORY, "?")
+            For Each entry In filterentries
 
-                If Dirn = ComboBox_SourceDir_Wildcard.Text Then
-                    yesItHasEntry = False
+                If entry = ComboBox_SourceDir_Wildcard.Text Then
+                    isnewentry = False
                 End If
             Next
         End If
 
-        If yesItHasEntry Then
+        If isnewentry Then
             My.Settings.FILTERHISTORY = ComboBox_SourceDir_Wildcard.Text & "?" + My.Settings.FILTERHISTORY
         End If
         ' The filter history is saved to disk at once; the directory history saves only set
@@ -270,14 +270,14 @@ Partial Public Class Form1
     End Sub
     Private Sub filter_history_load() ' history of filters load and set
         If My.Settings.FILTERHISTORY <> String.Empty Then
-            Dim newDirstrings As New List(Of String)
-            For Each Dirn As String In Split(My.Settings.FILTERHISTORY, "?")
-                newDirstrings.Add(Dirn)
+            Dim historyentries As New List(Of String)
+            For Each entry As String In Split(My.Settings.FILTERHISTORY, "?")
+                historyentries.Add(entry)
             Next 'first add it to a list of text  to see if its already added
 
             ComboBox_SourceDir_Wildcard.Items.Clear()
-            For Each dirtextitem As String In newDirstrings 'now add the text list items to the combobox
-                If (newDirstrings.IndexOf(dirtextitem) < My.Settings.DirHL) Then
+            For Each dirtextitem As String In historyentries 'now add the text list items to the combobox
+                If (historyentries.IndexOf(dirtextitem) < My.Settings.DirHL) Then
                     ComboBox_SourceDir_Wildcard.Items.Add(dirtextitem)
                 End If
             Next
@@ -289,14 +289,14 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Source_dir_cache_locations_load() ' history of directories load and set
         If My.Settings.SDHISTORY <> String.Empty Then
-            Dim newDirstrings As New List(Of String)
-            For Each Dirn As String In Split(My.Settings.SDHISTORY, "?")
-                newDirstrings.Add(Dirn)
+            Dim historyentries As New List(Of String)
+            For Each entry As String In Split(My.Settings.SDHISTORY, "?")
+                historyentries.Add(entry)
             Next 'first add it to a list of text  to see if its already added
 
             ComboBox_Source_Dir.Items.Clear()
-            For Each dirtextitem As String In newDirstrings 'now add the text list items to the combobox
-                If (newDirstrings.IndexOf(dirtextitem) < My.Settings.DirHL) Then
+            For Each dirtextitem As String In historyentries 'now add the text list items to the combobox
+                If (historyentries.IndexOf(dirtextitem) < My.Settings.DirHL) Then
                     ComboBox_Source_Dir.Items.Add(dirtextitem)
                 End If
             Next
@@ -304,14 +304,14 @@ Partial Public Class Form1
     End Sub
     Private Sub Destination_dir_cache_locations_load() ' history of directories load and set
         If My.Settings.DDHISTORY <> String.Empty Then
-            Dim newDirstrings As New List(Of String)
-            For Each Dirn As String In Split(My.Settings.DDHISTORY, "?")
-                newDirstrings.Add(Dirn)
+            Dim historyentries As New List(Of String)
+            For Each entry As String In Split(My.Settings.DDHISTORY, "?")
+                historyentries.Add(entry)
             Next 'first add it to a list of text  to see if its already added
 
             ComboBox_Destination_dir.Items.Clear()
-            For Each dirtextitem As String In newDirstrings 'now add the text list items to the combobox
-                If (newDirstrings.IndexOf(dirtextitem) < My.Settings.DirHL) Then
+            For Each dirtextitem As String In historyentries 'now add the text list items to the combobox
+                If (historyentries.IndexOf(dirtextitem) < My.Settings.DirHL) Then
                     ComboBox_Destination_dir.Items.Add(dirtextitem)
                 End If
             Next
@@ -319,40 +319,40 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub togglelistview1details(ByVal detailoption As Integer, ByVal sender As System.Windows.Forms.ToolStripMenuItem) ' listview1
+    Private Sub togglelistview1details(ByVal columnindex As Integer, ByVal menuitem As System.Windows.Forms.ToolStripMenuItem) ' listview1
         ' The setting holds the shown column indices as digits, e.g. "013". Toggling 1 gives
         ' "03" and sets width 0, which hides the column. Adding it back appends the digit and
         ' sets width 100. An empty string (every column hidden) is a valid state.
         If My.Settings.listview1shownheaders IsNot Nothing Then
             Dim stringofheaderstoshow As String
             stringofheaderstoshow = My.Settings.listview1shownheaders
-            If InStr(stringofheaderstoshow, detailoption.ToString, CompareMethod.Text) Then
-                stringofheaderstoshow = Replace(stringofheaderstoshow, detailoption.ToString, "")
+            If InStr(stringofheaderstoshow, columnindex.ToString, CompareMethod.Text) Then
+                stringofheaderstoshow = Replace(stringofheaderstoshow, columnindex.ToString, "")
                 My.Settings.listview1shownheaders = stringofheaderstoshow
-                ListView1.Columns.Item(detailoption).Width = 0
-                sender.Checked = False
+                ListView1.Columns.Item(columnindex).Width = 0
+                menuitem.Checked = False
             Else
-                stringofheaderstoshow = stringofheaderstoshow & detailoption.ToString
+                stringofheaderstoshow = stringofheaderstoshow & columnindex.ToString
                 My.Settings.listview1shownheaders = stringofheaderstoshow
-                ListView1.Columns.Item(detailoption).Width = 100
-                sender.Checked = True
+                ListView1.Columns.Item(columnindex).Width = 100
+                menuitem.Checked = True
             End If
         End If
     End Sub
-    Private Sub togglelistview2details(ByVal detailoption As Integer, ByVal sender As System.Windows.Forms.ToolStripMenuItem) ' listview2
+    Private Sub togglelistview2details(ByVal columnindex As Integer, ByVal menuitem As System.Windows.Forms.ToolStripMenuItem) ' listview2
         If My.Settings.listview2shownheaders IsNot Nothing Then
             Dim stringofheaderstoshow As String
             stringofheaderstoshow = My.Settings.listview2shownheaders
-            If InStr(stringofheaderstoshow, detailoption.ToString, CompareMethod.Text) Then
-                stringofheaderstoshow = Replace(stringofheaderstoshow, detailoption.ToString, "")
+            If InStr(stringofheaderstoshow, columnindex.ToString, CompareMethod.Text) Then
+                stringofheaderstoshow = Replace(stringofheaderstoshow, columnindex.ToString, "")
                 My.Settings.listview2shownheaders = stringofheaderstoshow
-                ListView2.Columns.Item(detailoption).Width = 0
-                sender.Checked = False
+                ListView2.Columns.Item(columnindex).Width = 0
+                menuitem.Checked = False
             Else
-                stringofheaderstoshow = stringofheaderstoshow & detailoption.ToString
+                stringofheaderstoshow = stringofheaderstoshow & columnindex.ToString
                 My.Settings.listview2shownheaders = stringofheaderstoshow
-                ListView2.Columns.Item(detailoption).Width = 100
-                sender.Checked = True
+                ListView2.Columns.Item(columnindex).Width = 100
+                menuitem.Checked = True
             End If
         End If
     End Sub
@@ -388,7 +388,7 @@ Partial Public Class Form1
 
                 Dirpath = Nothing
                 Filepath = Nothing
-                Dim drophasfiles As Boolean = True
+                Dim droppedfolder As Boolean = True
                 DropList = e.Data.GetData(DataFormats.FileDrop)
 
                 ' Only the first dropped item decides the folder. If it is a file, its parent
@@ -400,11 +400,11 @@ Partial Public Class Form1
                     ' becomes "C:\docs\".
                     Dirpath = Mid(DropList(0), 1, Len(DropList(0)) - Len(Filepath))
 
-                    drophasfiles = False
+                    droppedfolder = False
                 ElseIf My.Computer.FileSystem.DirectoryExists(DropList(0)) Then
 
                     Dirpath = DropList(0)
-                    drophasfiles = True
+                    droppedfolder = True
 
                 End If
                 ' Keep a trailing backslash so "Dirpath & Filepath" below forms a full path
@@ -435,9 +435,9 @@ Partial Public Class Form1
                         End If
                     Next
 
-                    ' drophasfiles is False when the first item was a file: then only the
+                    ' droppedfolder is False when the first item was a file: then only the
                     ' dropped files are listed. A dropped folder lists all its files.
-                    If drophasfiles Then
+                    If droppedfolder Then
                         usefilesinlistview1 = False
                         Populate_listbox1()
                     Else
