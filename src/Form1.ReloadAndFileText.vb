@@ -6,7 +6,7 @@ Partial Public Class Form1
 #Region " Reload listview1 selected files"
     Private Sub reloadlistview1selectedfiles()
         ' Kept so the status text can be put back once every selected item has been handled.
-        Dim name As String = StatusLabel.Text
+        Dim savedstatustext As String = StatusLabel.Text
         For Each item As ListViewItem In ListView1.SelectedItems
             ' No separator is added, so the source directory text must already end with one.
             Dim fileInfo As FileInfo = My.Computer.FileSystem.GetFileInfo(ComboBox_Source_Dir.Text & item.Text)
@@ -21,17 +21,17 @@ Partial Public Class Form1
                 Else
                     StatusLabel.Text = "Loading < " & My.Computer.FileSystem.GetName(fileInfo.Name) & " >"
                     StatusStrip1.Refresh()
-                    Dim toolt As Object = Nothing
+                    Dim tooltiptext As Object = Nothing
                     ' Thumbnails are only built in view 0, and only while Timer2 is not running.
                     If comboboxlistviewtype.SelectedIndex = 0 And Timer2.Enabled = False Then
-                        Dim cb As Image.GetThumbnailImageAbort = New Image.GetThumbnailImageAbort(AddressOf Me.ThumbnailCallback)
+                        Dim abortcallback As Image.GetThumbnailImageAbort = New Image.GetThumbnailImageAbort(AddressOf Me.ThumbnailCallback)
                         Dim imagesize As Size = My.Settings.fileimagesize
                         Try
                             Dim MyImage As Bitmap = New Bitmap(fileInfo.FullName)
-                            Dim i As Image = MyImage.GetThumbnailImage(imagesize.Width, imagesize.Height, cb, IntPtr.Zero)
-                            ImageListfiles1.Images.Add(My.Computer.FileSystem.GetName(fileInfo.Name), i)
+                            Dim thumbnail As Image = MyImage.GetThumbnailImage(imagesize.Width, imagesize.Height, abortcallback, IntPtr.Zero)
+                            ImageListfiles1.Images.Add(My.Computer.FileSystem.GetName(fileInfo.Name), thumbnail)
                             ' Sizes use 1000 bytes per KB, so 2,560 bytes shows as 2.56KB.
-                            toolt = "File size = " & Math.Round(fileInfo.Length / 1000, 2).ToString & "KB" & vbCr & vbCr &
+                            tooltiptext = "File size = " & Math.Round(fileInfo.Length / 1000, 2).ToString & "KB" & vbCr & vbCr &
                                         "Image Properties:" & vbCr &
                                         "Width = " & MyImage.Width.ToString & vbCr &
                                         "Height = " & MyImage.Height.ToString & vbCr &
@@ -45,7 +45,7 @@ Partial Public Class Form1
                             ImageListfiles1.Images.Add(My.Computer.FileSystem.GetName(fileInfo.Name), My.Resources.Question)
 
                         End Try
-                        item.ToolTipText = toolt
+                        item.ToolTipText = tooltiptext
                     ElseIf comboboxlistviewtype.SelectedIndex = 1 Then
                         ' Columns are matched by header text, so renaming a header stops its cell
                         ' from updating. Each item needs a subitem at every matched column index.
@@ -87,7 +87,7 @@ Partial Public Class Form1
             ' exist.
             ToolStripProgressBar1.Increment(1)
         Next
-        StatusLabel.Text = name
+        StatusLabel.Text = savedstatustext
     End Sub
 #End Region
 
@@ -103,52 +103,52 @@ Partial Public Class Form1
     ''' an empty search string or any exception.
     ''' </summary>
     Private Function changeinternalfileitems(ByVal filenamewithpath As String, ByVal searchfor As String, ByVal replacewith As String, Optional ByVal replaceentireline As Boolean = False)
-        Dim get1change As Boolean = False
+        Dim changed As Boolean = False
         Try
             If My.Computer.FileSystem.FileExists(filenamewithpath) = True And searchfor <> String.Empty Then
                 If replaceentireline = False Then
-                    Dim sr As String = My.Computer.FileSystem.ReadAllText(filenamewithpath)
-                    If sr.Contains(searchfor) Then
+                    Dim filetext As String = My.Computer.FileSystem.ReadAllText(filenamewithpath)
+                    If filetext.Contains(searchfor) Then
                         ' Contains and Replace both compare case-sensitively here.
-                        sr = Replace(sr, searchfor, replacewith)
-                        get1change = True
+                        filetext = Replace(filetext, searchfor, replacewith)
+                        changed = True
                     End If
                     ' The file is rewritten only when something matched, so a file without the
                     ' text keeps its bytes and encoding.
-                    If get1change Then My.Computer.FileSystem.WriteAllText(filenamewithpath, sr, False)
+                    If changed Then My.Computer.FileSystem.WriteAllText(filenamewithpath, filetext, False)
 
                 ElseIf replaceentireline = True Then
                     Dim readthefile As StreamReader = My.Computer.FileSystem.OpenTextFileReader(filenamewithpath)
                     Dim lineofquestion As String = String.Empty
-                    Dim silindi As List(Of String) = New List(Of String)
+                    Dim outputlines As List(Of String) = New List(Of String)
                     While Not readthefile.EndOfStream
                         lineofquestion = readthefile.ReadLine()
                         ' Every line containing the text is replaced as a whole by replacewith.
                         If lineofquestion.Contains(searchfor) = True Then
-                            silindi.Add(replacewith)
-                            get1change = True
+                            outputlines.Add(replacewith)
+                            changed = True
                         Else
-                            silindi.Add(lineofquestion)
+                            outputlines.Add(lineofquestion)
                         End If
                     End While
                     ' The reader must be closed before the same file is opened for writing. As
                     ' above, a file without the text is not rewritten.
                     readthefile.Close()
-                    If get1change Then
-                        Dim noilk As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(filenamewithpath, False)
-                        For Each ss As String In silindi
+                    If changed Then
+                        Dim writer As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(filenamewithpath, False)
+                        For Each outputline As String In outputlines
                             ' WriteLine ends every line, including the last, with the environment
                             ' newline.
-                            noilk.WriteLine(ss)
+                            writer.WriteLine(outputline)
                         Next
-                        noilk.Close()
+                        writer.Close()
                     End If
                 End If
             End If
         Catch ex As Exception
-            get1change = False
+            changed = False
             Return False
         End Try
-        Return get1change
+        Return changed
     End Function
 End Class

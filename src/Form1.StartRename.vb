@@ -16,60 +16,60 @@ Partial Public Class Form1
             ToolStripProgressBar1.Maximum = ListView2.Items.Count
             ' The count is taken before the lists are cleared, because the numbering step after
             ' the loop needs it.
-            Dim ct As Integer = ListView2.Items.Count
+            Dim batchcount As Integer = ListView2.Items.Count
             ' In folder mode the listed items are folders, so the folder calls are made instead.
             Dim folders As Boolean = My.Settings.FOLDERMODE
             Dim exists As Func(Of String, Boolean) = Function(p) If(folders, My.Computer.FileSystem.DirectoryExists(p), My.Computer.FileSystem.FileExists(p))
             If aresourceanddestinationequal() Then
 
-                For Each i In ListView1.Items
+                For Each item In ListView1.Items
 
                     ' Pairing is by position only, so both lists must have the same length and
                     ' order.
-                    Dim s As String = ListView2.Items(ListView1.Items.IndexOf(i)).Text
-                    Dim txt As String = ComboBox_Destination_dir.Text & s
+                    Dim newname As String = ListView2.Items(ListView1.Items.IndexOf(item)).Text
+                    Dim targetpath As String = ComboBox_Destination_dir.Text & newname
                     ' Another file already at the target name is left as it is, attributes too.
-                    Dim targettaken As Boolean = exists(txt) And Not i.Text = s
+                    Dim targettaken As Boolean = exists(targetpath) And Not item.Text = newname
 
                     ' Skips unchanged names and never overwrites an existing file at the target
                     ' name.
-                    If (Not i.Text = ListView2.Items(ListView1.Items.IndexOf(i)).Text) And (Not targettaken) Then
+                    If (Not item.Text = ListView2.Items(ListView1.Items.IndexOf(item)).Text) And (Not targettaken) Then
                         Try
                             ' RenameFile takes a bare file name, not a path, so ListView2 entries
                             ' must not contain folders.
-                            If folders Then My.Computer.FileSystem.RenameDirectory(ComboBox_Source_Dir.Text & i.Text, s) Else My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text & i.Text, ListView2.Items(ListView1.Items.IndexOf(i)).Text)
+                            If folders Then My.Computer.FileSystem.RenameDirectory(ComboBox_Source_Dir.Text & item.Text, newname) Else My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text & item.Text, ListView2.Items(ListView1.Items.IndexOf(item)).Text)
                             ' The undo entry is written only after the rename returns without
                             ' throwing. Folder changes are not recorded, as undo knows only files.
-                            If Not folders Then SAVERENAMETOUNDOLIST("R", ComboBox_Source_Dir.Text & i.Text, ComboBox_Destination_dir.Text & ListView2.Items(ListView1.Items.IndexOf(i)).Text)
+                            If Not folders Then SAVERENAMETOUNDOLIST("R", ComboBox_Source_Dir.Text & item.Text, ComboBox_Destination_dir.Text & ListView2.Items(ListView1.Items.IndexOf(item)).Text)
 
-                            If My.Settings("LOGFILERENAMES") = True Then logitem("Renamed File [" & ComboBox_Source_Dir.Text & i.Text & "]" & "      -      [" & ComboBox_Destination_dir.Text & ListView2.Items(ListView1.Items.IndexOf(i)).Text & "]")
+                            If My.Settings("LOGFILERENAMES") = True Then logitem("Renamed File [" & ComboBox_Source_Dir.Text & item.Text & "]" & "      -      [" & ComboBox_Destination_dir.Text & ListView2.Items(ListView1.Items.IndexOf(item)).Text & "]")
 
 
                             ' Text replacement works on the file under its new name.
                             If CheckBox_internalfilechanges.Checked Then
-                                Dim IntFileChanges As Boolean = changeinternalfileitems(txt, TextBox_findinfile.Text, TextBox_replaceinfile.Text, CheckBox_replaceentireline.Checked)
+                                Dim textreplaced As Boolean = changeinternalfileitems(targetpath, TextBox_findinfile.Text, TextBox_replaceinfile.Text, CheckBox_replaceentireline.Checked)
                                 If My.Settings.LOGINTERNALCHANGES = True Then
-                                    If IntFileChanges Then
-                                        logitem("Internal file change [" & ComboBox_Source_Dir.Text & i.Text & "]" & "      -      [Replaced ''" & TextBox_findinfile.Text & "'' with ''" & TextBox_replaceinfile.Text & "] " & If(CheckBox_replaceentireline.Checked, "(Entire line)", "(Replace matched text only)"))
+                                    If textreplaced Then
+                                        logitem("Internal file change [" & ComboBox_Source_Dir.Text & item.Text & "]" & "      -      [Replaced ''" & TextBox_findinfile.Text & "'' with ''" & TextBox_replaceinfile.Text & "] " & If(CheckBox_replaceentireline.Checked, "(Entire line)", "(Replace matched text only)"))
                                     Else
-                                        logitem("Internal file change [" & ComboBox_Source_Dir.Text & i.Text & "]" & "      -      [''" & TextBox_findinfile.Text & "'' not found, (no internal changes made)")
+                                        logitem("Internal file change [" & ComboBox_Source_Dir.Text & item.Text & "]" & "      -      [''" & TextBox_findinfile.Text & "'' not found, (no internal changes made)")
                                     End If
                                 End If
 
                             End If
                         Catch ex As Exception
                             ' A failure is logged and the loop carries on with the next file.
-                            If My.Settings.LOGFILEERRORS = True Then logitem("Error: Cannot rename [" & ComboBox_Source_Dir.Text & i.Text & "] to [" & txt & "] ->>" & ex.Message)
+                            If My.Settings.LOGFILEERRORS = True Then logitem("Error: Cannot rename [" & ComboBox_Source_Dir.Text & item.Text & "] to [" & targetpath & "] ->>" & ex.Message)
                         End Try
-                        StatusLabel.Text = "Renaming < " & i.Text & " >"
+                        StatusLabel.Text = "Renaming < " & item.Text & " >"
                         StatusStrip1.Refresh()
                     Else
-                        If My.Settings("LOGFILEERRORS") = True Then logitem("**Skip file rename [" & ComboBox_Source_Dir.Text & i.Text & "] (No changes to filename)")
+                        If My.Settings("LOGFILEERRORS") = True Then logitem("**Skip file rename [" & ComboBox_Source_Dir.Text & item.Text & "] (No changes to filename)")
 
                     End If
                     ' Runs for every item, whether it was renamed, left unchanged or failed, but
                     ' not on another file that held the target name.
-                    If Not targettaken Then applyattributestofile(txt)
+                    If Not targettaken Then applyattributestofile(targetpath)
                     ToolStripProgressBar1.Increment(1)
                     ' The counter is read from the label's leading number, so "12 Files Processed"
                     ' becomes "13 Files Processed". The label must start with a number followed by
@@ -80,70 +80,70 @@ Partial Public Class Form1
                     If Timer2.Enabled Then Form2.labelmonitorlog.Text = CDbl(Split(Form2.labelmonitorlog.Text, " ")(0) + 1) & " Files Processed"
                 Next
             Else
-                For Each i In ListView1.Items
-                    Dim s As String = ListView2.Items(ListView1.Items.IndexOf(i)).Text
-                    Dim txt As String = ComboBox_Destination_dir.Text & s
-                    Dim targettaken As Boolean = exists(txt)
+                For Each item In ListView1.Items
+                    Dim newname As String = ListView2.Items(ListView1.Items.IndexOf(item)).Text
+                    Dim targetpath As String = ComboBox_Destination_dir.Text & newname
+                    Dim targettaken As Boolean = exists(targetpath)
                     ' The source must still exist and the target must be free. Existing files are
                     ' never replaced.
-                    If exists(ComboBox_Source_Dir.Text & i.Text) And Not targettaken Then
+                    If exists(ComboBox_Source_Dir.Text & item.Text) And Not targettaken Then
 
 
                         ' While monitoring is active, files are always moved, whatever the button
                         ' says.
                         If buttoncopyormove.Text Like "Move*" Or Timer2.Enabled Then
-                            StatusLabel.Text = "Moving & Renaming < " & i.Text & " >"
+                            StatusLabel.Text = "Moving & Renaming < " & item.Text & " >"
                             StatusStrip1.Refresh()
                             Try
-                                If folders Then My.Computer.FileSystem.MoveDirectory(ComboBox_Source_Dir.Text & i.Text, txt) Else My.Computer.FileSystem.MoveFile(ComboBox_Source_Dir.Text & i.Text, txt)
+                                If folders Then My.Computer.FileSystem.MoveDirectory(ComboBox_Source_Dir.Text & item.Text, targetpath) Else My.Computer.FileSystem.MoveFile(ComboBox_Source_Dir.Text & item.Text, targetpath)
                                 ' Move entries are recorded as "M" and copies as "C", with full
                                 ' source and target paths, so undo can tell them apart.
-                                If Not folders Then SAVERENAMETOUNDOLIST("M", ComboBox_Source_Dir.Text & i.Text, txt)
-                                If My.Settings("LOGFILERENAMES") = True Then logitem("Moved File [" & ComboBox_Source_Dir.Text & i.Text & "]" & "      -      [" & txt & "]")
+                                If Not folders Then SAVERENAMETOUNDOLIST("M", ComboBox_Source_Dir.Text & item.Text, targetpath)
+                                If My.Settings("LOGFILERENAMES") = True Then logitem("Moved File [" & ComboBox_Source_Dir.Text & item.Text & "]" & "      -      [" & targetpath & "]")
                                 If CheckBox_internalfilechanges.Checked Then
-                                    Dim IntFileChanges As Boolean = changeinternalfileitems(txt, TextBox_findinfile.Text, TextBox_replaceinfile.Text, CheckBox_replaceentireline.Checked)
+                                    Dim textreplaced As Boolean = changeinternalfileitems(targetpath, TextBox_findinfile.Text, TextBox_replaceinfile.Text, CheckBox_replaceentireline.Checked)
                                     If My.Settings.LOGINTERNALCHANGES = True Then
-                                        If IntFileChanges Then
-                                            logitem("Internal file change [" & txt & "]" & "      -      [Replaced ''" & TextBox_findinfile.Text & "'' with ''" & TextBox_replaceinfile.Text & "] " & If(CheckBox_replaceentireline.Checked, "(Entire line)", "(Replace matched text only)"))
+                                        If textreplaced Then
+                                            logitem("Internal file change [" & targetpath & "]" & "      -      [Replaced ''" & TextBox_findinfile.Text & "'' with ''" & TextBox_replaceinfile.Text & "] " & If(CheckBox_replaceentireline.Checked, "(Entire line)", "(Replace matched text only)"))
                                         Else
-                                            logitem("Internal file change [" & txt & "]" & "      -      [''" & TextBox_findinfile.Text & "'' not found, (no internal changes made)")
+                                            logitem("Internal file change [" & targetpath & "]" & "      -      [''" & TextBox_findinfile.Text & "'' not found, (no internal changes made)")
                                         End If
                                     End If
 
                                 End If
                             Catch ex As Exception
-                                If My.Settings.LOGFILEERRORS = True Then logitem("Error: Cannot rename [" & ComboBox_Source_Dir.Text & i.Text & "] to [" & txt & "] ->>" & ex.Message)
+                                If My.Settings.LOGFILEERRORS = True Then logitem("Error: Cannot rename [" & ComboBox_Source_Dir.Text & item.Text & "] to [" & targetpath & "] ->>" & ex.Message)
                             End Try
                         Else
 
 
-                            StatusLabel.Text = "Copying & Renaming < " & i.Text & " >"
+                            StatusLabel.Text = "Copying & Renaming < " & item.Text & " >"
                             StatusStrip1.Refresh()
                             Try
-                                If folders Then My.Computer.FileSystem.CopyDirectory(ComboBox_Source_Dir.Text & i.Text, txt) Else My.Computer.FileSystem.CopyFile(ComboBox_Source_Dir.Text & i.Text, txt)
-                                If Not folders Then SAVERENAMETOUNDOLIST("C", ComboBox_Source_Dir.Text & i.Text, txt)
-                                If My.Settings("LOGFILERENAMES") = True Then logitem("Copied File [" & ComboBox_Source_Dir.Text & i.Text & "]" & "      -      [" & txt & "]")
+                                If folders Then My.Computer.FileSystem.CopyDirectory(ComboBox_Source_Dir.Text & item.Text, targetpath) Else My.Computer.FileSystem.CopyFile(ComboBox_Source_Dir.Text & item.Text, targetpath)
+                                If Not folders Then SAVERENAMETOUNDOLIST("C", ComboBox_Source_Dir.Text & item.Text, targetpath)
+                                If My.Settings("LOGFILERENAMES") = True Then logitem("Copied File [" & ComboBox_Source_Dir.Text & item.Text & "]" & "      -      [" & targetpath & "]")
                                 If CheckBox_internalfilechanges.Checked Then
-                                    Dim IntFileChanges As Boolean = changeinternalfileitems(txt, TextBox_findinfile.Text, TextBox_replaceinfile.Text, CheckBox_replaceentireline.Checked)
+                                    Dim textreplaced As Boolean = changeinternalfileitems(targetpath, TextBox_findinfile.Text, TextBox_replaceinfile.Text, CheckBox_replaceentireline.Checked)
                                     If My.Settings.LOGINTERNALCHANGES = True Then
 
-                                        If IntFileChanges Then
-                                            logitem("Internal file change [" & txt & "]" & "      -      [Replaced ''" & TextBox_findinfile.Text & "'' with ''" & TextBox_replaceinfile.Text & "] " & If(CheckBox_replaceentireline.Checked, "(Entire line)", "(Replace matched text only)"))
+                                        If textreplaced Then
+                                            logitem("Internal file change [" & targetpath & "]" & "      -      [Replaced ''" & TextBox_findinfile.Text & "'' with ''" & TextBox_replaceinfile.Text & "] " & If(CheckBox_replaceentireline.Checked, "(Entire line)", "(Replace matched text only)"))
                                         Else
-                                            logitem("Internal file change [" & txt & "]" & "      -      [''" & TextBox_findinfile.Text & "'' not found, (no internal changes made)")
+                                            logitem("Internal file change [" & targetpath & "]" & "      -      [''" & TextBox_findinfile.Text & "'' not found, (no internal changes made)")
                                         End If
                                     End If
 
                                 End If
                             Catch ex As Exception
-                                If My.Settings.LOGFILEERRORS = True Then logitem("Error: Cannot rename [" & ComboBox_Source_Dir.Text & i.Text & "] to [" & txt & "] ->>" & ex.Message)
+                                If My.Settings.LOGFILEERRORS = True Then logitem("Error: Cannot rename [" & ComboBox_Source_Dir.Text & item.Text & "] to [" & targetpath & "] ->>" & ex.Message)
                             End Try
 
                         End If
                     Else
-                        If My.Settings("LOGFILEERRORS") = True Then logitem("**Skipped File [" & ComboBox_Source_Dir.Text & i.Text & "] (Destination file already exists or / Source File does not exist)")
+                        If My.Settings("LOGFILEERRORS") = True Then logitem("**Skipped File [" & ComboBox_Source_Dir.Text & item.Text & "] (Destination file already exists or / Source File does not exist)")
                     End If
-                    If Not targettaken Then applyattributestofile(txt)
+                    If Not targettaken Then applyattributestofile(targetpath)
                     ToolStripProgressBar1.Increment(1)
                     labelstatuslistboxlog.Text = CDbl(Split(labelstatuslistboxlog.Text, " ")(0) + 1) & " Files Processed"
                     If Timer2.Enabled Then Form2.labelmonitorlog.Text = CDbl(Split(Form2.labelmonitorlog.Text, " ")(0) + 1) & " Files Processed"
@@ -154,8 +154,8 @@ Partial Public Class Form1
             ' example, with a start of 1 and a batch of 5, the next batch starts at 6. The step
             ' counts every listed item, including skipped ones.
             If Form2.buttonmonitorcontrol.Text Like "*Stop*" Then
-                If (CheckBox_useconsnumsb4file.Checked = True Or CheckBox_useconslettersb4file.Checked = True) Then NumericUpDown_beginconsecwithnum1.Value = NumericUpDown_beginconsecwithnum1.Value + ct
-                If (CheckBox_useconsnumsafterfile.Checked = True Or CheckBox_useconslettersafterfile.Checked = True) Then NumericUpDown_beginconsecwithnum2.Value = NumericUpDown_beginconsecwithnum2.Value + ct
+                If (CheckBox_useconsnumsb4file.Checked = True Or CheckBox_useconslettersb4file.Checked = True) Then NumericUpDown_beginconsecwithnum1.Value = NumericUpDown_beginconsecwithnum1.Value + batchcount
+                If (CheckBox_useconsnumsafterfile.Checked = True Or CheckBox_useconslettersafterfile.Checked = True) Then NumericUpDown_beginconsecwithnum2.Value = NumericUpDown_beginconsecwithnum2.Value + batchcount
 
             End If
             ' Clearing both lists keeps the next batch from pairing against stale names.
