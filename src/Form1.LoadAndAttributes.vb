@@ -132,7 +132,7 @@ Partial Public Class Form1
 
 
             If My.Settings.loadsettingsfileatstartup = True And My.Computer.FileSystem.FileExists(My.Settings.settingsfiletoloadatstartup) Then
-                loadallrenamsettings(My.Settings.settingsfiletoloadatstartup)
+                loadallrenamesettings(My.Settings.settingsfiletoloadatstartup)
 
 
             End If

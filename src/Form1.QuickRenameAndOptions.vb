@@ -23,7 +23,7 @@ Partial Public Class Form1
         If ListView1.SelectedItems.Count > 0 Then
 
             Dim backup As New List(Of String), listofextensions As New List(Of String)
-            Dim selectedfin As String, selectedfilenameprefinal As String, selectedfilename As String, selectedfilenameext As String, selectedfilenameextwhole As List(Of String)
+            Dim selectedfilepath As String, newfilenamesuffix As String, newfilename As String, selectedfilenameext As String, selectedfilenameparts As List(Of String)
             Dim failedcount As Integer = 0, somefailed As Boolean = False, selectedfilecount As Integer = 1
 
 
@@ -31,9 +31,9 @@ Partial Public Class Form1
             ' mode never asks. An empty answer keeps the name empty, so only the counter and the
             ' kept part remain.
             If (textboxquickrename.Text = String.Empty) And button_quickreplacefilename.Checked And (My.Settings.IMANEXPERT = False) Then
-                Dim iexpintoquickrename = InputBox("You have removed the filename and have no" & vbCr & "custom/common new name, this is fine but if" & vbCr & "you meant to have one you may do so here.", "Name for new files")
-                If iexpintoquickrename <> String.Empty Then
-                    textboxquickrename.Text = iexpintoquickrename
+                Dim typedname = InputBox("You have removed the filename and have no" & vbCr & "custom/common new name, this is fine but if" & vbCr & "you meant to have one you may do so here.", "Name for new files")
+                If typedname <> String.Empty Then
+                    textboxquickrename.Text = typedname
                     Label_quickrenamesample.Text = createquickrenamelabel()
                 End If
             End If
@@ -44,23 +44,23 @@ Partial Public Class Form1
             Dim jjj As Integer = ListView1.SelectedItems.Count
 
 
-            For Each removefileext In ListView1.SelectedItems
+            For Each selecteditem In ListView1.SelectedItems
 ' A retry jumps back here and rebuilds the whole new name from the untouched item text. Only the
 ' raised selectedfilecount changes the result.
 retryrename:
                 ' The source folder text is joined straight onto the file name, so it has to end
                 ' with a path separator.
-                selectedfin = ComboBox_Source_Dir.Text & removefileext.text '<---current i
-                selectedfilenameextwhole = split_filename(removefileext.text)
-                selectedfilenameprefinal = selectedfilenameextwhole.Item(1)
+                selectedfilepath = ComboBox_Source_Dir.Text & selecteditem.text '<---current i
+                selectedfilenameparts = split_filename(selecteditem.text)
+                newfilenamesuffix = selectedfilenameparts.Item(1)
                 If button_quickreplacefilename.Checked Then
-                    selectedfilename = textboxquickrename.Text
+                    newfilename = textboxquickrename.Text
                 Else
-                    selectedfilename = selectedfilenameextwhole.Item(0)
+                    newfilename = selectedfilenameparts.Item(0)
                     If Buttonquickrenamelcase.Checked Then
-                        selectedfilename = LCase(selectedfilenameextwhole.Item(0))
+                        newfilename = LCase(selectedfilenameparts.Item(0))
                     ElseIf Buttonquickrenameucase.Checked Then
-                        selectedfilename = UCase(selectedfilenameextwhole.Item(0))
+                        newfilename = UCase(selectedfilenameparts.Item(0))
                     End If
                 End If
 
@@ -68,10 +68,10 @@ retryrename:
                     ' After wins when both positions are checked, and a disabled menu item counts
                     ' as unchecked.
                     If AfterExistingFilenameToolStripMenuItem.Enabled And AfterExistingFilenameToolStripMenuItem.Checked Then
-                        selectedfilename += textboxquickrename.Text
+                        newfilename += textboxquickrename.Text
                     Else
                         If BeforeFilenameToolStripMenuItem.Enabled And BeforeFilenameToolStripMenuItem.Checked Then
-                            selectedfilename = textboxquickrename.Text + selectedfilename
+                            newfilename = textboxquickrename.Text + newfilename
                         End If
                     End If
                 End If
@@ -81,37 +81,37 @@ retryrename:
                 If SplitButton_consnumbers1.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText Then
                     ' The padding box must hold a whole number, because CInt raises an exception
                     ' on empty or non-numeric text.
-                    Dim quickrenamecount As Integer = CInt(textboxquickrenamepadding.Text)
-                    If quickrenamecount > Len(selectedfilecount.ToString) Then
+                    Dim padwidth As Integer = CInt(textboxquickrenamepadding.Text)
+                    If padwidth > Len(selectedfilecount.ToString) Then
                         ' This zero pads the counter to the width in textboxquickrenamepadding,
                         ' e.g. width 3 turns count 7 into "007" and count 12 into "012". A count
                         ' longer than the width, like 1234 at width 3, is used whole.
-                        selectedfilenameprefinal = StrDup(quickrenamecount - Len(selectedfilecount.ToString), "0") + selectedfilecount.ToString + selectedfilenameprefinal
+                        newfilenamesuffix = StrDup(padwidth - Len(selectedfilecount.ToString), "0") + selectedfilecount.ToString + newfilenamesuffix
                     Else
-                        selectedfilenameprefinal = selectedfilecount.ToString() + selectedfilenameprefinal
+                        newfilenamesuffix = selectedfilecount.ToString() + newfilenamesuffix
                     End If
                 ElseIf SplitButton_consletters1.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText Then
                     If UcaseToolStripMenuItem.Checked Then
-                        selectedfilenameprefinal = UCase(itl(selectedfilecount)) + selectedfilenameprefinal
+                        newfilenamesuffix = UCase(itl(selectedfilecount)) + newfilenamesuffix
                     ElseIf LcaseToolStripMenuItem.Checked Then
-                        selectedfilenameprefinal = LCase(itl(selectedfilecount)) + selectedfilenameprefinal
+                        newfilenamesuffix = LCase(itl(selectedfilecount)) + newfilenamesuffix
                     End If
 
                 Else
                     ' Without numbers or letters, the marker is added only when the plain name is
                     ' taken, e.g. item 2 named "report" becomes "report (2) " before the kept
                     ' part. The number is the item's place in the run, not a count of copies.
-                    If My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & selectedfilename & selectedfilenameprefinal) = True Then
-                        selectedfilenameprefinal = " (" & selectedfilecount.ToString & ") " & selectedfilenameprefinal
+                    If My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & newfilename & newfilenamesuffix) = True Then
+                        newfilenamesuffix = " (" & selectedfilecount.ToString & ") " & newfilenamesuffix
                     End If
 
                 End If
 
                 ' The counter or marker always lands between the new base and Item(1), the part
                 ' kept at the end of every name.
-                selectedfilename += selectedfilenameprefinal
+                newfilename += newfilenamesuffix
 
-                If My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & selectedfilename) Then
+                If My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & newfilename) Then
 
                     ' selectedfilecount is shared by all the selected files, so each retry here
                     ' also shifts the number that every later file gets. With
@@ -120,31 +120,31 @@ retryrename:
 
                 Else
                     ' rename and dontrename sit inside this Else, but dontrename is reached only
-                    ' by the GoTo above. For a failed file, skipint then skips the rename.
+                    ' by the GoTo above. For a failed file, nextfile then skips the rename.
                     GoTo rename
 dontrename:
                     somefailed = True
                     failedcount = failedcount + 1
-                    removefileext.backcolor = My.Settings.ERRORCOLOR
+                    selecteditem.backcolor = My.Settings.ERRORCOLOR
                     logitem("*Quick Rename Error:")
                     logitem("File Already exists!")
-                    logitem("[" & selectedfin & "]      -      [" & selectedfilename & "]")
+                    logitem("[" & selectedfilepath & "]      -      [" & newfilename & "]")
                     logitem("---------------------------------------------")
-                    GoTo skipint
+                    GoTo nextfile
 
 ' This clears an error colour left by an earlier run before trying again.
-rename:             removefileext.backcolor = Color.FromKnownColor(KnownColor.Window)
+rename:             selecteditem.backcolor = Color.FromKnownColor(KnownColor.Window)
                     Try
-                        ' RenameFile takes a bare new name, not a path, so selectedfilename must
+                        ' RenameFile takes a bare new name, not a path, so newfilename must
                         ' never hold a directory part. The file stays in its own folder.
-                        My.Computer.FileSystem.RenameFile(selectedfin, selectedfilename)
+                        My.Computer.FileSystem.RenameFile(selectedfilepath, newfilename)
                         ' The undo entry is written only once the rename has gone through, and it
                         ' stores the full new path.
-                        SAVERENAMETOUNDOLIST("R", selectedfin, ComboBox_Source_Dir.Text & selectedfilename)
+                        SAVERENAMETOUNDOLIST("R", selectedfilepath, ComboBox_Source_Dir.Text & newfilename)
                         ' The item text follows the file so that later runs build on the current
                         ' name.
-                        removefileext.Text = selectedfilename
-                        If My.Settings("LOGFILERENAMES") = True Then logitem("QuickRename: [" & selectedfin & "]      -      [" & selectedfilename & "]")
+                        selecteditem.Text = newfilename
+                        If My.Settings("LOGFILERENAMES") = True Then logitem("QuickRename: [" & selectedfilepath & "]      -      [" & newfilename & "]")
                         ' The counter is read back from the label text, so the part before the
                         ' first space must be a number, e.g. "4 Files Processed" becomes "5 Files
                         ' Processed". This sits inside the Try, so a parse error goes to the same
@@ -161,7 +161,7 @@ rename:             removefileext.backcolor = Color.FromKnownColor(KnownColor.Wi
                     End Try
 
                 End If
-skipint:
+nextfile:
                 ' The count rises for every selected file, whether it was renamed, failed or
                 ' raised an error, so numbering follows each file's position in the selection.
                 selectedfilecount += 1

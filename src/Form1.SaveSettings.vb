@@ -20,18 +20,18 @@ Partial Public Class Form1
 
         ' Opening with append set to False replaces any existing file at this path rather than
         ' adding to it.
-        Dim FSloopsaveform1writer = My.Computer.FileSystem.OpenTextFileWriter(savefilename, False)
+        Dim settingswriter = My.Computer.FileSystem.OpenTextFileWriter(savefilename, False)
         ' The header marker goes on the first line, followed by three blank lines, before any
         ' section.
-        FSloopsaveform1writer.writeline("[PRSAVEDATA]")
-        FSloopsaveform1writer.writeline("")
-        FSloopsaveform1writer.writeline("")
-        FSloopsaveform1writer.writeline("")
+        settingswriter.writeline("[PRSAVEDATA]")
+        settingswriter.writeline("")
+        settingswriter.writeline("")
+        settingswriter.writeline("")
 
-        FSloopsaveform1writer.writeline("[Filter]")
-        FSloopsaveform1writer.writeline("FText=" & ComboBox_SourceDir_Wildcard.Text)
-        FSloopsaveform1writer.writeline("[Source Directory]")
-        FSloopsaveform1writer.writeline("SD=" & ComboBox_Source_Dir.Text)
+        settingswriter.writeline("[Filter]")
+        settingswriter.writeline("FText=" & ComboBox_SourceDir_Wildcard.Text)
+        settingswriter.writeline("[Source Directory]")
+        settingswriter.writeline("SD=" & ComboBox_Source_Dir.Text)
         ' The listed files are written inside the source directory section, after the SD line and
         ' before the destination section. They are written only when the list has items and the
         ' user setting asks for them. With an empty list or the setting off, nothing extra appears
@@ -40,113 +40,113 @@ Partial Public Class Form1
             For Each item As Object In ListView1.Items
                 ' Each listed file's text becomes a key with the fixed value "Existing", giving
                 ' one line per item.
-                FSloopsaveform1writer.writeline(item.text & "=Existing")
+                settingswriter.writeline(item.text & "=Existing")
             Next
         End If
-        FSloopsaveform1writer.writeline("[Destination Directory]")
-        FSloopsaveform1writer.writeline("DD=" & ComboBox_Destination_dir.Text)
-        FSloopsaveform1writer.writeline("[FORM1SETTINGS]")
+        settingswriter.writeline("[Destination Directory]")
+        settingswriter.writeline("DD=" & ComboBox_Destination_dir.Text)
+        settingswriter.writeline("[FORM1SETTINGS]")
         ' The menu item's caption is stored rather than a flag, so changing that caption also
         ' changes the value written here.
-        FSloopsaveform1writer.writeline("MOVEORCOPY=" & buttoncopyormove.Text)
+        settingswriter.writeline("MOVEORCOPY=" & buttoncopyormove.Text)
         ' This value comes from Form2, not from this form's controls.
-        FSloopsaveform1writer.writeline("NumericUpDownmonitorsourcedirtick=" & CStr(Form2.NumericUpDownmonitorsourcedirtick.Value))
+        settingswriter.writeline("NumericUpDownmonitorsourcedirtick=" & CStr(Form2.NumericUpDownmonitorsourcedirtick.Value))
 
 
         ' Boolean.ToString writes "True" or "False".
-        FSloopsaveform1writer.writeline("CheckBox_filenamelowercase=" & CheckBox_filenamelowercase.Checked.ToString)
-        FSloopsaveform1writer.writeline("CheckBox_filenameuppercase=" & CheckBox_filenameuppercase.Checked.ToString)
+        settingswriter.writeline("CheckBox_filenamelowercase=" & CheckBox_filenamelowercase.Checked.ToString)
+        settingswriter.writeline("CheckBox_filenameuppercase=" & CheckBox_filenameuppercase.Checked.ToString)
 
-        FSloopsaveform1writer.writeline("CheckBox_replaceentirefilename=" & CheckBox_replaceentirefilename.Checked.ToString)
+        settingswriter.writeline("CheckBox_replaceentirefilename=" & CheckBox_replaceentirefilename.Checked.ToString)
 
-        FSloopsaveform1writer.writeline("CheckBox_removeallletters=" & CheckBox_removeallletters.Checked.ToString)
-        FSloopsaveform1writer.writeline("CheckBox_removeallnumbers=" & CheckBox_removeallnumbers.Checked.ToString)
-        FSloopsaveform1writer.writeline("CheckBox_removeallspaces=" & CheckBox_removeallspaces.Checked.ToString)
-        FSloopsaveform1writer.writeline("CheckBox_removeallsymbols=" & CheckBox_removeallsymbols.Checked.ToString)
-        FSloopsaveform1writer.writeline("CheckBox_conslettercase=" & CheckBox_conslettercase.Checked.ToString)
-        FSloopsaveform1writer.writeline("CheckBox_conslettercase2=" & CheckBox_conslettercase2.Checked.ToString)
-        FSloopsaveform1writer.writeline("CheckBox_addspace1=" & CheckBox_addspace1.Checked.ToString)
-        FSloopsaveform1writer.writeline("CheckBox_addspace2=" & CheckBox_addspace2.Checked.ToString)
-        FSloopsaveform1writer.writeline("Checkbox_filetrimleft=" & Checkbox_filetrimleft.Checked.ToString)
-        FSloopsaveform1writer.writeline("Checkbox_filetrimleft2=" & Checkbox_filetrimleft2.Checked.ToString)
-        FSloopsaveform1writer.writeline("Checkbox_filetrimright=" & Checkbox_filetrimright.Checked.ToString)
-        FSloopsaveform1writer.writeline("Checkbox_filetrimright2=" & Checkbox_filetrimright2.Checked.ToString)
+        settingswriter.writeline("CheckBox_removeallletters=" & CheckBox_removeallletters.Checked.ToString)
+        settingswriter.writeline("CheckBox_removeallnumbers=" & CheckBox_removeallnumbers.Checked.ToString)
+        settingswriter.writeline("CheckBox_removeallspaces=" & CheckBox_removeallspaces.Checked.ToString)
+        settingswriter.writeline("CheckBox_removeallsymbols=" & CheckBox_removeallsymbols.Checked.ToString)
+        settingswriter.writeline("CheckBox_conslettercase=" & CheckBox_conslettercase.Checked.ToString)
+        settingswriter.writeline("CheckBox_conslettercase2=" & CheckBox_conslettercase2.Checked.ToString)
+        settingswriter.writeline("CheckBox_addspace1=" & CheckBox_addspace1.Checked.ToString)
+        settingswriter.writeline("CheckBox_addspace2=" & CheckBox_addspace2.Checked.ToString)
+        settingswriter.writeline("Checkbox_filetrimleft=" & Checkbox_filetrimleft.Checked.ToString)
+        settingswriter.writeline("Checkbox_filetrimleft2=" & Checkbox_filetrimleft2.Checked.ToString)
+        settingswriter.writeline("Checkbox_filetrimright=" & Checkbox_filetrimright.Checked.ToString)
+        settingswriter.writeline("Checkbox_filetrimright2=" & Checkbox_filetrimright2.Checked.ToString)
 
         ' NumericUpDown.Value is a Decimal, and concatenating it formats it with the current
         ' culture. A value of 3 is written as "3", but fractional values use the culture's decimal
         ' separator.
-        FSloopsaveform1writer.writeline("NumericUpDown_trimleft=" & NumericUpDown_trimleft.Value)
-        FSloopsaveform1writer.writeline("NumericUpDown_trimright=" & NumericUpDown_trimright.Value)
+        settingswriter.writeline("NumericUpDown_trimleft=" & NumericUpDown_trimleft.Value)
+        settingswriter.writeline("NumericUpDown_trimright=" & NumericUpDown_trimright.Value)
 
-        FSloopsaveform1writer.writeline("CheckBox_custombeginningstring=" & CheckBox_custombeginningstring.Checked.ToString)
+        settingswriter.writeline("CheckBox_custombeginningstring=" & CheckBox_custombeginningstring.Checked.ToString)
         ' Text is written exactly as typed. A value containing a line break would continue onto
         ' the following line, and any "=" in the value follows the key's own "=".
-        FSloopsaveform1writer.writeline("TextBox_Beginning_String=" & TextBox_Beginning_String.Text)
-        FSloopsaveform1writer.writeline("CheckBox_useconsnumsb4file=" & CheckBox_useconsnumsb4file.Checked.ToString)
-        FSloopsaveform1writer.writeline("CheckBox_useconslettersb4file=" & CheckBox_useconslettersb4file.Checked.ToString)
-        FSloopsaveform1writer.writeline("NumericUpDown_beginconsecwithnum1=" & NumericUpDown_beginconsecwithnum1.Value)
-        FSloopsaveform1writer.writeline("NumericUpDown_padbeginningnums=" & NumericUpDown_padbeginningnums.Value)
-        FSloopsaveform1writer.writeline("CheckBox_customendstring=" & CheckBox_customendstring.Checked.ToString)
-        FSloopsaveform1writer.writeline("TextBox_End_String=" & TextBox_End_String.Text)
-        FSloopsaveform1writer.writeline("CheckBox_useconsnumsafterfile=" & CheckBox_useconsnumsafterfile.Checked.ToString)
-        FSloopsaveform1writer.writeline("CheckBox_useconslettersafterfile=" & CheckBox_useconslettersafterfile.Checked.ToString)
-        FSloopsaveform1writer.writeline("NumericUpDown_beginconsecwithnum2=" & NumericUpDown_beginconsecwithnum2.Value)
-        FSloopsaveform1writer.writeline("NumericUpDown_padendingnums=" & NumericUpDown_padendingnums.Value)
+        settingswriter.writeline("TextBox_Beginning_String=" & TextBox_Beginning_String.Text)
+        settingswriter.writeline("CheckBox_useconsnumsb4file=" & CheckBox_useconsnumsb4file.Checked.ToString)
+        settingswriter.writeline("CheckBox_useconslettersb4file=" & CheckBox_useconslettersb4file.Checked.ToString)
+        settingswriter.writeline("NumericUpDown_beginconsecwithnum1=" & NumericUpDown_beginconsecwithnum1.Value)
+        settingswriter.writeline("NumericUpDown_padbeginningnums=" & NumericUpDown_padbeginningnums.Value)
+        settingswriter.writeline("CheckBox_customendstring=" & CheckBox_customendstring.Checked.ToString)
+        settingswriter.writeline("TextBox_End_String=" & TextBox_End_String.Text)
+        settingswriter.writeline("CheckBox_useconsnumsafterfile=" & CheckBox_useconsnumsafterfile.Checked.ToString)
+        settingswriter.writeline("CheckBox_useconslettersafterfile=" & CheckBox_useconslettersafterfile.Checked.ToString)
+        settingswriter.writeline("NumericUpDown_beginconsecwithnum2=" & NumericUpDown_beginconsecwithnum2.Value)
+        settingswriter.writeline("NumericUpDown_padendingnums=" & NumericUpDown_padendingnums.Value)
 
-        FSloopsaveform1writer.writeline("CheckBox_splitfilename=" & CheckBox_splitfilename.Checked.ToString)
-        FSloopsaveform1writer.writeline("TextBox_stringsplitchar=" & TextBox_stringsplitchar.Text)
-        FSloopsaveform1writer.writeline("TextBox_splitstringitems=" & TextBox_splitstringitems.Text)
-        FSloopsaveform1writer.writeline("TextBox_newdelimeter=" & TextBox_newdelimeter.Text)
+        settingswriter.writeline("CheckBox_splitfilename=" & CheckBox_splitfilename.Checked.ToString)
+        settingswriter.writeline("TextBox_stringsplitchar=" & TextBox_stringsplitchar.Text)
+        settingswriter.writeline("TextBox_splitstringitems=" & TextBox_splitstringitems.Text)
+        settingswriter.writeline("TextBox_newdelimeter=" & TextBox_newdelimeter.Text)
 
 
-        FSloopsaveform1writer.writeline("CheckBox_internalfilechanges=" & CheckBox_internalfilechanges.Checked.ToString)
-        FSloopsaveform1writer.writeline("TextBox_findinfile=" & TextBox_findinfile.Text)
-        FSloopsaveform1writer.writeline("TextBox_replaceinfile=" & TextBox_replaceinfile.Text)
+        settingswriter.writeline("CheckBox_internalfilechanges=" & CheckBox_internalfilechanges.Checked.ToString)
+        settingswriter.writeline("TextBox_findinfile=" & TextBox_findinfile.Text)
+        settingswriter.writeline("TextBox_replaceinfile=" & TextBox_replaceinfile.Text)
 
         ' This section is written only when the list has items, so an empty list leaves no markers
         ' at all. Each item goes on its own line between the start and end markers.
         If ListBox_Replacechars1.Items.Count > 0 Then
-            FSloopsaveform1writer.writeline("[LISTBOXREPLACE1]")
+            settingswriter.writeline("[LISTBOXREPLACE1]")
             For Each itm As Object In ListBox_Replacechars1.Items
-                FSloopsaveform1writer.writeline(itm)
+                settingswriter.writeline(itm)
             Next
-            FSloopsaveform1writer.writeline("[ENDLISTBOXREPLACE1]")
+            settingswriter.writeline("[ENDLISTBOXREPLACE1]")
         End If
 
         ' Same layout as the list above: an empty extensions list writes no section.
         If ListBox_replacementextensions.Items.Count > 0 Then
-            FSloopsaveform1writer.writeline("[LISTBOXREPLACE2]")
+            settingswriter.writeline("[LISTBOXREPLACE2]")
             For Each itm As Object In ListBox_replacementextensions.Items
-                FSloopsaveform1writer.writeline(itm)
+                settingswriter.writeline(itm)
             Next
-            FSloopsaveform1writer.writeline("[ENDLISTBOXREPLACE2]")
+            settingswriter.writeline("[ENDLISTBOXREPLACE2]")
         End If
 
         ' The trim checkboxes and counts are written a second time here, next to the trim start
         ' values. Both copies read the same controls, so their values match.
-        FSloopsaveform1writer.writeline("Checkbox_filetrimleft=" & Checkbox_filetrimleft.Checked.ToString)
-        FSloopsaveform1writer.writeline("Checkbox_filetrimleft2=" & Checkbox_filetrimleft2.Checked.ToString)
-        FSloopsaveform1writer.writeline("Checkbox_filetrimright=" & Checkbox_filetrimright.Checked.ToString)
-        FSloopsaveform1writer.writeline("Checkbox_filetrimright2=" & Checkbox_filetrimright2.Checked.ToString)
-        FSloopsaveform1writer.writeline("NumericUpDown_trimleft=" & NumericUpDown_trimleft.Value)
-        FSloopsaveform1writer.writeline("NumericUpDown_trimright=" & NumericUpDown_trimright.Value)
-        FSloopsaveform1writer.writeline("NumericUpDown_trimstart=" & NumericUpDown_trimstart.Value)
-        FSloopsaveform1writer.writeline("NumericUpDown_trimstart2=" & NumericUpDown_trimstart2.Value)
-        FSloopsaveform1writer.writeline("CheckBox_applyfileattributes=" & CheckBox_applyfileattributes.Checked.ToString)
-        FSloopsaveform1writer.writeline("CheckBox_fileattributereadonly=" & CheckBox_fileattributereadonly.Checked.ToString)
-        FSloopsaveform1writer.writeline("CheckBox_fileattributehide=" & CheckBox_fileattributehide.Checked.ToString)
+        settingswriter.writeline("Checkbox_filetrimleft=" & Checkbox_filetrimleft.Checked.ToString)
+        settingswriter.writeline("Checkbox_filetrimleft2=" & Checkbox_filetrimleft2.Checked.ToString)
+        settingswriter.writeline("Checkbox_filetrimright=" & Checkbox_filetrimright.Checked.ToString)
+        settingswriter.writeline("Checkbox_filetrimright2=" & Checkbox_filetrimright2.Checked.ToString)
+        settingswriter.writeline("NumericUpDown_trimleft=" & NumericUpDown_trimleft.Value)
+        settingswriter.writeline("NumericUpDown_trimright=" & NumericUpDown_trimright.Value)
+        settingswriter.writeline("NumericUpDown_trimstart=" & NumericUpDown_trimstart.Value)
+        settingswriter.writeline("NumericUpDown_trimstart2=" & NumericUpDown_trimstart2.Value)
+        settingswriter.writeline("CheckBox_applyfileattributes=" & CheckBox_applyfileattributes.Checked.ToString)
+        settingswriter.writeline("CheckBox_fileattributereadonly=" & CheckBox_fileattributereadonly.Checked.ToString)
+        settingswriter.writeline("CheckBox_fileattributehide=" & CheckBox_fileattributehide.Checked.ToString)
         ' DateTime concatenation uses the current culture's date and time format, so the text
         ' depends on the machine's regional settings when saving.
-        FSloopsaveform1writer.writeline("DateTimePicker_filecreated=" & DateTimePicker_filecreated.Value)
-        FSloopsaveform1writer.writeline("DateTimePicker_filemodified=" & DateTimePicker_filemodified.Value)
-        FSloopsaveform1writer.writeline("CheckBox_filecreateddate=" & CheckBox_filecreateddate.Checked.ToString)
-        FSloopsaveform1writer.writeline("CheckBox_filemodifieddate=" & CheckBox_filemodifieddate.Checked.ToString)
+        settingswriter.writeline("DateTimePicker_filecreated=" & DateTimePicker_filecreated.Value)
+        settingswriter.writeline("DateTimePicker_filemodified=" & DateTimePicker_filemodified.Value)
+        settingswriter.writeline("CheckBox_filecreateddate=" & CheckBox_filecreateddate.Checked.ToString)
+        settingswriter.writeline("CheckBox_filemodifieddate=" & CheckBox_filemodifieddate.Checked.ToString)
 
         ' Closes the settings section that starts at the FORM1SETTINGS marker.
-        FSloopsaveform1writer.writeline("[EndForm1]")
+        settingswriter.writeline("[EndForm1]")
 
         ' Buffered lines reach the file when the writer is closed here.
-        FSloopsaveform1writer.close()
+        settingswriter.close()
 
         ' The confirmation appears only when expert mode is off. In expert mode the save finishes
         ' without any message.
