@@ -81,9 +81,9 @@ Partial Public Class Form1
     ''' True removes the selected items. False keeps the selected items and removes all others. With
     ''' nothing selected neither runs, so "keep selected" never empties the list.
     ''' </summary>
-    Public Sub removelistbox1selecteditems(ByVal selected As Boolean)
+    Public Sub removelistbox1selecteditems(ByVal removeselected As Boolean)
         If ListView1.SelectedItems.Count > 0 Then
-            If selected = True Then
+            If removeselected = True Then
                 For Each item As ListViewItem In ListView1.SelectedItems
                     item.Remove()
                     If comboboxlistviewtype.SelectedIndex = 2 Then
@@ -112,9 +112,9 @@ Partial Public Class Form1
     ''' Works like the ListView1 routine, but each removal is mirrored into ListView1 so both lists
     ''' keep the same length and order.
     ''' </summary>
-    Public Sub removelistbox2selecteditems(ByVal selected As Boolean)
+    Public Sub removelistbox2selecteditems(ByVal removeselected As Boolean)
         If ListView2.SelectedItems.Count > 0 Then
-            If selected = True Then
+            If removeselected = True Then
                 For Each item As ListViewItem In ListView2.SelectedItems
                     If comboboxlistviewtype.SelectedIndex = 2 Then
                         ImageListfiles1.Images.RemoveByKey(item.ImageKey)
@@ -483,9 +483,9 @@ Partial Public Class Form1
         ' This is true when a node is selected.
         If TreeView1.SelectedNode Is Nothing = False Then
             ' A node without a Tag (the "Loading..." placeholder) gives Nothing, which fails the test below.
-            Dim currentnode As String = CStr(TreeView1.SelectedNode.Tag)
+            Dim selectedpath As String = CStr(TreeView1.SelectedNode.Tag)
             ' Only a folder that exists on disk becomes the source.
-            If currentnode <> String.Empty And My.Computer.FileSystem.DirectoryExists(currentnode) = True Then
+            If selectedpath <> String.Empty And My.Computer.FileSystem.DirectoryExists(selectedpath) = True Then
                 ComboBox_Source_Dir.Text = TreeView1.SelectedNode.Tag.ToString
                 Populate_listbox1()
             End If

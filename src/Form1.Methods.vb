@@ -97,33 +97,33 @@ Partial Public Class Form1
             End If
             Dim SourceDirectory1 As DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(ComboBox_Source_Dir.Text)
             Dim lvwitem As ListViewItem
-            For Each Name As String In My.Computer.FileSystem.GetDirectories(ComboBox_Source_Dir.Text)
-                Dim regdir1 As DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(Name)
+            For Each folderpath As String In My.Computer.FileSystem.GetDirectories(ComboBox_Source_Dir.Text)
+                Dim folderinfo As DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(folderpath)
                 ' The empty branch skips folders that are not in the remembered list when
                 ' reloading from the last listing. Skipped folders do not advance the progress
                 ' bar. Contains compares case-sensitively.
-                If usefilesinlistview1 = True And loadfromlastlistinglistview1.Contains(regdir1.Name) = False Then
+                If usefilesinlistview1 = True And loadfromlastlistinglistview1.Contains(folderinfo.Name) = False Then
                 Else
                     ' The folder name is matched, as file mode matches the file name. SelectedItem
                     ' is matched as is, while Text is matched with both sides upper-cased, so that
                     ' test ignores case. Like treats a dot literally, so *.* passes only if the
                     ' name contains a dot.
-                    If regdir1.Name Like ComboBox_SourceDir_Wildcard.SelectedItem Or UCase(regdir1.Name) Like UCase(ComboBox_SourceDir_Wildcard.Text) Then
+                    If folderinfo.Name Like ComboBox_SourceDir_Wildcard.SelectedItem Or UCase(folderinfo.Name) Like UCase(ComboBox_SourceDir_Wildcard.Text) Then
                         'This line will check if the file is a system file. if "system" matches in the file attributes then we will take action upon the outcome of the checkbox in youroptions form
-                        If LCase(regdir1.Attributes.ToString) Like "*system*" And My.Settings.showsystemitems = False Then
+                        If LCase(folderinfo.Attributes.ToString) Like "*system*" And My.Settings.showsystemitems = False Then
                             ' Attributes.ToString lists flag names such as "Hidden, System,
                             ' Directory", so a substring match finds each flag.
                             GoTo nextitemdir
                         End If
-                        If LCase(regdir1.Attributes.ToString) Like "*hidden*" And My.Settings.showhiddenitems = False Then
+                        If LCase(folderinfo.Attributes.ToString) Like "*hidden*" And My.Settings.showhiddenitems = False Then
                             GoTo nextitemdir
                         End If
 
-                        StatusLabel.Text = "Loading < " & Name & " >"
+                        StatusLabel.Text = "Loading < " & folderpath & " >"
                         ' The loop runs on the UI thread, so the strip must be repainted by hand
                         ' to show progress.
                         StatusStrip1.Refresh()
-                        ListView1.Items.Add(regdir1.Name)
+                        ListView1.Items.Add(folderinfo.Name)
                         ' Add appends, so the last item is the one just added.
                         lvwitem = ListView1.Items.Item(ListView1.Items.Count - 1)
 
@@ -134,8 +134,8 @@ Partial Public Class Form1
                                 ' Only files directly inside the folder are counted; subfolders
                                 ' are not summed. If reading fails midway, the size shown is what
                                 ' was summed up to that point.
-                                For Each Name2 In My.Computer.FileSystem.GetFiles(Name)
-                                    totalSize += My.Computer.FileSystem.GetFileInfo(Name2).Length
+                                For Each filepath In My.Computer.FileSystem.GetFiles(folderpath)
+                                    totalSize += My.Computer.FileSystem.GetFileInfo(filepath).Length
                                 Next
                             Catch ex As Exception
 
@@ -151,23 +151,23 @@ Partial Public Class Form1
                                     Case "Size"
                                         lvwitem.SubItems.Add(roundandreturnfilesize(totalSize))
                                     Case "Created"
-                                        lvwitem.SubItems.Add(regdir1.CreationTime.ToString)
+                                        lvwitem.SubItems.Add(folderinfo.CreationTime.ToString)
                                     Case "Modified"
-                                        lvwitem.SubItems.Add(regdir1.LastWriteTime.ToString)
+                                        lvwitem.SubItems.Add(folderinfo.LastWriteTime.ToString)
                                     Case "ReadOnly"
-                                        If LCase(regdir1.Attributes.ToString) Like "*readonly*" Then
+                                        If LCase(folderinfo.Attributes.ToString) Like "*readonly*" Then
                                             lvwitem.SubItems.Add("Yes")
                                         Else
                                             lvwitem.SubItems.Add("No")
                                         End If
                                     Case "Hidden"
-                                        If LCase(regdir1.Attributes.ToString) Like "*hidden*" Then
+                                        If LCase(folderinfo.Attributes.ToString) Like "*hidden*" Then
                                             lvwitem.SubItems.Add("Yes")
                                         Else
                                             lvwitem.SubItems.Add("No")
                                         End If
                                     Case "System"
-                                        If LCase(regdir1.Attributes.ToString) Like "*system*" Then
+                                        If LCase(folderinfo.Attributes.ToString) Like "*system*" Then
                                             lvwitem.SubItems.Add("Yes")
                                         Else
                                             lvwitem.SubItems.Add("No")
@@ -186,15 +186,15 @@ nextitemdir:
             StatusLabel.ForeColor = Color.FromKnownColor(KnownColor.ControlText)
             ' This counts all subfolders, ignoring the filter and attribute settings, for the "0
             ' out of N" message.
-            Dim comptogetfilecount As Integer = My.Computer.FileSystem.GetDirectories(ComboBox_Source_Dir.Text).Count
+            Dim foldercount As Integer = My.Computer.FileSystem.GetDirectories(ComboBox_Source_Dir.Text).Count
             If ListView1.Items.Count > 0 Then
                 If ListView1.Items.Count > 1 Then
                     StatusLabel.Text = ListView1.Items.Count & " Folders loaded."
                 Else
                     StatusLabel.Text = ListView1.Items.Count & " Folders loaded."
                 End If
-            ElseIf comptogetfilecount > 0 Then
-                Dim statusstr As String = "0 out of " & comptogetfilecount.ToString & " Folders loaded"
+            ElseIf foldercount > 0 Then
+                Dim statusstr As String = "0 out of " & foldercount.ToString & " Folders loaded"
                 ' The filter note is added unless the filter starts with *.* (case ignored) or is a
                 ' plain "*".
                 If String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*.*", 0, 3, True) <> 0 And String.Compare(ComboBox_SourceDir_Wildcard.Text, "*", True) <> 0 Then
@@ -207,7 +207,7 @@ nextitemdir:
                     statusstr = statusstr & ", System folders not shown"
                 End If
                 StatusLabel.Text = statusstr
-            ElseIf comptogetfilecount = 0 Then
+            ElseIf foldercount = 0 Then
                 StatusLabel.Text = "0 folders in " & Chr(34) & ComboBox_Source_Dir.Text & Chr(34)
             End If
 
@@ -358,8 +358,8 @@ nextitemdir:
                         Dim lvwitem As ListViewItem
                         StatusLabel.Text = "Generating sample filenames < " & item.text & " >"
                         StatusStrip1.Refresh()
-                        Dim simpleactionfilename As Object
-                        simpleactionfilename = Rename_File_string(item.text)
+                        Dim renamedname As Object
+                        renamedname = Rename_File_string(item.text)
 
                         Dim extensionname As Object
                         Dim filenametoadd As Object
@@ -368,12 +368,12 @@ nextitemdir:
                             ' added back when the row is made. For example, "photo.jpg" with
                             ' suffix 2, a pad of 2 and a space becomes "photo 02.jpg". If the name
                             ' can't be read as a path, the whole name is kept as the base.
-                            extensionname = My.Computer.FileSystem.GetFileInfo(simpleactionfilename).Extension
+                            extensionname = My.Computer.FileSystem.GetFileInfo(renamedname).Extension
                         Catch ex As Exception
                             extensionname = ""
                         End Try
 
-                        filenametoadd = Microsoft.VisualBasic.Left(simpleactionfilename, Microsoft.VisualBasic.Len(simpleactionfilename) - Microsoft.VisualBasic.Len(extensionname))
+                        filenametoadd = Microsoft.VisualBasic.Left(renamedname, Microsoft.VisualBasic.Len(renamedname) - Microsoft.VisualBasic.Len(extensionname))
 
                         ' Numbers and letters before the name share startpoint1. With both on,
                         ' each item takes two values: the number uses n, and the letter, placed in
@@ -522,9 +522,9 @@ nextitemdir:
                     Try
                         ' This counts every file in the source, ignoring the filter, for the "0
                         ' out of N" message. A read failure is reported the same way as elsewhere.
-                        Dim comptogetfilecount As Integer = My.Computer.FileSystem.GetFiles(ComboBox_Source_Dir.Text).Count
-                        If comptogetfilecount > 0 Then
-                            Dim statusstr As String = "0 out of " & comptogetfilecount.ToString & " Files loaded"
+                        Dim filecount As Integer = My.Computer.FileSystem.GetFiles(ComboBox_Source_Dir.Text).Count
+                        If filecount > 0 Then
+                            Dim statusstr As String = "0 out of " & filecount.ToString & " Files loaded"
                             ' As above, the note is added unless the filter's first three
                             ' characters are *.*, ignoring case, or it is a plain "*".
                             If String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*.*", 0, 3, True) <> 0 And String.Compare(ComboBox_SourceDir_Wildcard.Text, "*", True) <> 0 Then
@@ -537,7 +537,7 @@ nextitemdir:
                                 statusstr = statusstr & ", System files not shown"
                             End If
                             StatusLabel.Text = statusstr
-                        ElseIf comptogetfilecount = 0 Then
+                        ElseIf filecount = 0 Then
                             StatusLabel.Text = "0 files in " & Chr(34) & ComboBox_Source_Dir.Text & Chr(34)
                         End If
                     Catch ex As Exception

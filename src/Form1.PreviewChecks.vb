@@ -42,21 +42,21 @@ Partial Public Class Form1
             ' separator.
             Call Destination_dir_location_save()
 
-            Dim bems As String
+            Dim addchar1 As String
             ListView2.Focus()
 
-            If CheckBox_addspace1.Checked = True Then bems = " " Else bems = ""
-            Dim aems As String
-            If CheckBox_addspace2.Checked = True Then aems = " " Else aems = ""
+            If CheckBox_addspace1.Checked = True Then addchar1 = " " Else addchar1 = ""
+            Dim addchar2 As String
+            If CheckBox_addspace2.Checked = True Then addchar2 = " " Else addchar2 = ""
 
-            Dim bepadnums As Integer = CType(NumericUpDown_padbeginningnums.Value, Integer)
-            Dim endpadnums As Integer = CType(NumericUpDown_padendingnums.Value, Integer)
+            Dim beginpad As Integer = CType(NumericUpDown_padbeginningnums.Value, Integer)
+            Dim endpad As Integer = CType(NumericUpDown_padendingnums.Value, Integer)
 
-            Dim bnum = NumericUpDown_beginconsecwithnum1.Value
-            Dim enum1 = NumericUpDown_beginconsecwithnum2.Value
+            Dim startpoint1 = NumericUpDown_beginconsecwithnum1.Value
+            Dim startpoint2 = NumericUpDown_beginconsecwithnum2.Value
 
-            If bnum = Nothing Then bnum = 0
-            If enum1 = Nothing Then enum1 = 0
+            If startpoint1 = Nothing Then startpoint1 = 0
+            If startpoint2 = Nothing Then startpoint2 = 0
 
             If ComboBox_Source_Dir.Text <> Nothing And ComboBox_Destination_dir.Text <> Nothing And My.Computer.FileSystem.DirectoryExists(ComboBox_Source_Dir.Text) And My.Computer.FileSystem.DirectoryExists(ComboBox_Destination_dir.Text) Then
 
@@ -79,79 +79,81 @@ Partial Public Class Form1
                     ToolStripProgressBar1.Value = 0
                     ToolStripProgressBar1.Visible = True
                     ToolStripProgressBar1.Maximum = ListView1.Items.Count
-                    For Each x In ListView1.Items
+                    For Each item In ListView1.Items
 
-                        StatusLabel.Text = "Generating sample foldernames < " & x.text & " >"
+                        StatusLabel.Text = "Generating sample foldernames < " & item.text & " >"
                         StatusStrip1.Refresh()
 
-                        Dim newitent = Rename_File_string(x.text)
+                        Dim newname = Rename_File_string(item.text)
 
                         If CheckBox_useconsnumsb4file.Checked = True Or CheckBox_useconslettersb4file.Checked = True Then
 
 
                             ' When both number and letter prefixes are on, they share the counter
-                            ' bnum and each adds 1, so one item uses two values. The letters are
-                            ' prepended last, so they end up leftmost. Example: bnum 1 and name
-                            ' "x" give "1x", then itl(2) is put in front of that.
+                            ' startpoint1 and each adds 1, so one item uses two values. The letters
+                            ' are prepended last, so they end up leftmost. Example: startpoint1 1
+                            ' and name "x" give "1x", then itl(2) is put in front of that.
                             If CheckBox_useconsnumsb4file.Checked = True Then
-                                ' Numbers are left-padded with zeros to bepadnums digits. Example:
-                                ' bnum 7 and pad 3 give StrDup(2, "0") & "7" = "007". A number
-                                ' already that long or longer is left as is, with no truncation.
-                                If bepadnums > Len(bnum.ToString) Then
-                                    newitent = StrDup(bepadnums - Len(bnum.ToString), "0") & bnum.ToString & bems & newitent
+                                ' Numbers are left-padded with zeros to beginpad digits. Example:
+                                ' startpoint1 7 and pad 3 give StrDup(2, "0") & "7" = "007". A
+                                ' number already that long or longer is left as is, with no
+                                ' truncation.
+                                If beginpad > Len(startpoint1.ToString) Then
+                                    newname = StrDup(beginpad - Len(startpoint1.ToString), "0") & startpoint1.ToString & addchar1 & newname
                                 Else
-                                    newitent = bnum.ToString & bems & newitent
+                                    newname = startpoint1.ToString & addchar1 & newname
                                 End If
-                                bnum = bnum + 1
+                                startpoint1 = startpoint1 + 1
                             End If
                             If CheckBox_useconslettersb4file.Checked = True Then
                                 ' The letter sequence starts at 1, so itl never gets 0.
-                                If bnum = 0 Then bnum = 1
+                                If startpoint1 = 0 Then startpoint1 = 1
                                 If CheckBox_conslettercase.Checked = False Then
 
-                                    newitent = itl(bnum) & bems & newitent
+                                    newname = itl(startpoint1) & addchar1 & newname
                                 Else
-                                    newitent = LCase(itl(bnum)) & bems & newitent
+                                    newname = LCase(itl(startpoint1)) & addchar1 & newname
                                 End If
-                                bnum = bnum + 1
+                                startpoint1 = startpoint1 + 1
                             End If
 
 
                         End If
 
-                        ' The suffix works like the prefix but with the counter enum1. Numbers are
-                        ' appended first and letters after them, so letters end up rightmost.
+                        ' The suffix works like the prefix but with the counter startpoint2.
+                        ' Numbers are appended first and letters after them, so letters end up
+                        ' rightmost.
                         If CheckBox_useconsnumsafterfile.Checked = True Or CheckBox_useconslettersafterfile.Checked = True Then
                             If CheckBox_useconsnumsafterfile.Checked = True Then
-                                If endpadnums > Len(enum1.ToString) Then
-                                    newitent = newitent & aems & StrDup(endpadnums - Len(enum1.ToString), "0") & enum1.ToString
+                                If endpad > Len(startpoint2.ToString) Then
+                                    newname = newname & addchar2 & StrDup(endpad - Len(startpoint2.ToString), "0") & startpoint2.ToString
                                 Else
-                                    newitent = newitent & aems & enum1.ToString
+                                    newname = newname & addchar2 & startpoint2.ToString
                                 End If
 
-                                enum1 = enum1 + 1
+                                startpoint2 = startpoint2 + 1
                             End If
 
                             If CheckBox_useconslettersafterfile.Checked = True Then
 
-                                If enum1 = 0 Then enum1 = 1
+                                If startpoint2 = 0 Then startpoint2 = 1
                                 If CheckBox_conslettercase2.Checked = False Then
-                                    newitent = newitent & aems & itl(enum1)
+                                    newname = newname & addchar2 & itl(startpoint2)
                                 Else
-                                    newitent = newitent & aems & LCase(itl(enum1))
+                                    newname = newname & addchar2 & LCase(itl(startpoint2))
                                 End If
 
-                                enum1 = enum1 + 1
+                                startpoint2 = startpoint2 + 1
                             End If
                         End If
 
-                        ListView2.Items.Add(newitent)
+                        ListView2.Items.Add(newname)
 
                         ' ListView2 was cleared above and gets exactly one item per ListView1
-                        ' item, in the same order. So itemy.Index also addresses the matching
+                        ' item, in the same order. So lvwitem.Index also addresses the matching
                         ' source row.
-                        Dim itemy As System.Windows.Forms.ListViewItem = ListView2.Items.Item(ListView2.Items.Count - 1)
-                        itemy.ImageKey = ListView1.Items.Item(itemy.Index).ImageKey
+                        Dim lvwitem As System.Windows.Forms.ListViewItem = ListView2.Items.Item(ListView2.Items.Count - 1)
+                        lvwitem.ImageKey = ListView1.Items.Item(lvwitem.Index).ImageKey
                         If comboboxlistviewtype.SelectedIndex = 1 Then
                             For Each col As ColumnHeader In ListView2.Columns
 
@@ -160,51 +162,51 @@ Partial Public Class Form1
                                         ' SubItems(col.Index) reads the source row by this
                                         ' column's position, so ListView1 and ListView2 must keep
                                         ' the same column order.
-                                        itemy.SubItems.Add(ListView1.Items.Item(itemy.Index).SubItems(col.Index).Text)
+                                        lvwitem.SubItems.Add(ListView1.Items.Item(lvwitem.Index).SubItems(col.Index).Text)
                                     Case "Created"
                                         If CheckBox_filecreateddate.Checked = True Then
                                             ' When a date override is on, the preview shows the
                                             ' picked date in UTC instead of the source value.
-                                            itemy.SubItems.Add(DateTimePicker_filecreated.Value.ToUniversalTime)
+                                            lvwitem.SubItems.Add(DateTimePicker_filecreated.Value.ToUniversalTime)
                                         Else
-                                            itemy.SubItems.Add(ListView1.Items.Item(itemy.Index).SubItems(col.Index).Text)
+                                            lvwitem.SubItems.Add(ListView1.Items.Item(lvwitem.Index).SubItems(col.Index).Text)
                                         End If
                                     Case "Modified"
                                         If CheckBox_filemodifieddate.Checked = True Then
-                                            itemy.SubItems.Add(DateTimePicker_filemodified.Value.ToUniversalTime)
+                                            lvwitem.SubItems.Add(DateTimePicker_filemodified.Value.ToUniversalTime)
 
                                         Else
-                                            itemy.SubItems.Add(ListView1.Items.Item(itemy.Index).SubItems(col.Index).Text)
+                                            lvwitem.SubItems.Add(ListView1.Items.Item(lvwitem.Index).SubItems(col.Index).Text)
                                         End If
                                     Case "ReadOnly"
                                         If CheckBox_applyfileattributes.Checked = True Then
                                             If CheckBox_fileattributereadonly.Checked = True Then
-                                                itemy.SubItems.Add("Yes")
+                                                lvwitem.SubItems.Add("Yes")
                                             Else
-                                                itemy.SubItems.Add("No")
+                                                lvwitem.SubItems.Add("No")
                                             End If
                                         Else
-                                            itemy.SubItems.Add(ListView1.Items.Item(itemy.Index).SubItems(col.Index).Text)
+                                            lvwitem.SubItems.Add(ListView1.Items.Item(lvwitem.Index).SubItems(col.Index).Text)
                                         End If
                                     Case "Hidden"
                                         If CheckBox_applyfileattributes.Checked = True Then
                                             If CheckBox_fileattributehide.Checked = True Then
-                                                itemy.SubItems.Add("Yes")
+                                                lvwitem.SubItems.Add("Yes")
                                             Else
-                                                itemy.SubItems.Add("No")
+                                                lvwitem.SubItems.Add("No")
                                             End If
                                         Else
-                                            itemy.SubItems.Add(ListView1.Items.Item(itemy.Index).SubItems(col.Index).Text)
+                                            lvwitem.SubItems.Add(ListView1.Items.Item(lvwitem.Index).SubItems(col.Index).Text)
                                         End If
                                     Case "System"
                                         If CheckBox_applyfileattributes.Checked = True Then
                                             If CheckBox_fileattributesystem.Checked = True Then
-                                                itemy.SubItems.Add("Yes")
+                                                lvwitem.SubItems.Add("Yes")
                                             Else
-                                                itemy.SubItems.Add("No")
+                                                lvwitem.SubItems.Add("No")
                                             End If
                                         Else
-                                            itemy.SubItems.Add(ListView1.Items.Item(itemy.Index).SubItems(col.Index).Text)
+                                            lvwitem.SubItems.Add(ListView1.Items.Item(lvwitem.Index).SubItems(col.Index).Text)
                                         End If
                                 End Select
                             Next
@@ -282,24 +284,24 @@ Partial Public Class Form1
         ' counted in each message part.
         If alreadyexists.count > 0 Then
             errorsfound = True
-            For Each Item In alreadyexists
-                ListView2.Items.Item(Item).backcolor = My.Settings.ERRORCOLOR
+            For Each index In alreadyexists
+                ListView2.Items.Item(index).backcolor = My.Settings.ERRORCOLOR
             Next
 
             message = message & alreadyexists.count.ToString & " names already exist, "
         End If
         If thesame.count > 0 Then
             errorsfound = True
-            For Each Item In thesame
-                ListView2.Items.Item(Item).backcolor = My.Settings.ERRORCOLOR
+            For Each index In thesame
+                ListView2.Items.Item(index).backcolor = My.Settings.ERRORCOLOR
             Next
 
             message = message & thesame.count.ToString & " names are the same, "
         End If
         If empties.count > 0 Then
             errorsfound = True
-            For Each Item In empties
-                ListView2.Items.Item(Item).backcolor = My.Settings.ERRORCOLOR
+            For Each index In empties
+                ListView2.Items.Item(index).backcolor = My.Settings.ERRORCOLOR
             Next
 
             message = message & empties.count.ToString & " names are empty"
@@ -400,7 +402,7 @@ Partial Public Class Form1
         ToolStripProgressBar1.Maximum = ListView2.Items.Count
         StatusLabel.Text = "Testing for same filenames."
         StatusStrip1.Refresh()
-        Dim samelist = New List(Of String)
+        Dim seennames = New List(Of String)
 
         For Each Item As ListViewItem In ListView2.Items
             ' Empty names are skipped here because testforemptyfilenames reports them.
@@ -408,13 +410,13 @@ Partial Public Class Form1
                 ' List(Of String).Contains uses the default case-sensitive string equality, so "A"
                 ' and "a" are not reported as the same. Every occurrence of a repeated name is
                 ' flagged once. Example: names a, b, a, a give indices 0, 2, 3.
-                If samelist.Contains(Item.Text) Then
-                    ' samelist holds every name in ListView2 order, so IndexOf gives the first row.
-                    If Not thesame.Contains(samelist.IndexOf(Item.Text)) Then thesame.Add(samelist.IndexOf(Item.Text))
+                If seennames.Contains(Item.Text) Then
+                    ' seennames holds every name in ListView2 order, so IndexOf gives the first row.
+                    If Not thesame.Contains(seennames.IndexOf(Item.Text)) Then thesame.Add(seennames.IndexOf(Item.Text))
                     If Not thesame.Contains(Item.Index) Then thesame.Add(Item.Index)
                 End If
             End If
-            samelist.Add(Item.Text)
+            seennames.Add(Item.Text)
             ToolStripProgressBar1.Increment(1)
         Next
 

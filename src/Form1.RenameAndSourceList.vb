@@ -84,14 +84,14 @@ Partial Public Class Form1
                 End If
 
                 'Trimming
-                Dim trimmedstring = Nothing
+                Dim protectedpart = Nothing
                 If Checkbox_filetrimleft.Checked Or Checkbox_filetrimleft2.Checked Or Checkbox_filetrimright.Checked Or Checkbox_filetrimright2.Checked Then
                     If NumericUpDown_trimleft.Value > 0 Then
                         If NumericUpDown_trimstart.Value > 0 Then 'Don't bother with this if the trim start value is 0
                             ' The first trim start characters are cut off here and rejoined after
                             ' trimming, so they are never trimmed. For example "IMG_0001" with
                             ' start 4 and trim left 1 gives "IMG_" + "001" = "IMG_001".
-                            trimmedstring = Mid(stringtorename_no_extension, 1, NumericUpDown_trimstart.Value) 'set trimmedstring Save characters on the left
+                            protectedpart = Mid(stringtorename_no_extension, 1, NumericUpDown_trimstart.Value) 'set protectedpart Save characters on the left
                             stringtorename_no_extension = Mid(stringtorename_no_extension, NumericUpDown_trimstart.Value + 1) 'reset starting string to start trimming after the saved chars
                         End If
                         If Checkbox_filetrimleft.Checked Then
@@ -106,16 +106,16 @@ Partial Public Class Form1
                         End If
                         ' An empty protected part compares equal to Nothing and is skipped. The
                         ' reset lets the right-side block start with nothing saved.
-                        If Not trimmedstring = Nothing Then
-                            stringtorename_no_extension = trimmedstring & stringtorename_no_extension 'return chars on left back to string
-                            trimmedstring = Nothing
+                        If Not protectedpart = Nothing Then
+                            stringtorename_no_extension = protectedpart & stringtorename_no_extension 'return chars on left back to string
+                            protectedpart = Nothing
                         End If
                     End If
                     If NumericUpDown_trimright.Value > 0 Then
                         If NumericUpDown_trimstart2.Value > 0 Then 'Don't bother with this if the trim start value is 0
                             ' The last trim start 2 characters are protected the same way and
                             ' appended again after the right trim.
-                            trimmedstring = StrReverse(Mid(StrReverse(stringtorename_no_extension), 1, NumericUpDown_trimstart2.Value)) 'reverse string and set trimmedstring Save characters on the right
+                            protectedpart = StrReverse(Mid(StrReverse(stringtorename_no_extension), 1, NumericUpDown_trimstart2.Value)) 'reverse string and set protectedpart Save characters on the right
                             stringtorename_no_extension = StrReverse(Mid(StrReverse(stringtorename_no_extension), NumericUpDown_trimstart2.Value + 1)) 'reverse string and delete saved items on right
                         End If
                         If Checkbox_filetrimright.Checked Then
@@ -130,9 +130,9 @@ Partial Public Class Form1
                                 stringtorename_no_extension = Mid(stringtorename_no_extension, Len(stringtorename_no_extension) - NumericUpDown_trimright.Value + 1)  'make string smaller
                             End If
                         End If
-                        If Not trimmedstring = Nothing Then 'add back to string
-                            stringtorename_no_extension = stringtorename_no_extension & trimmedstring
-                            trimmedstring = Nothing
+                        If Not protectedpart = Nothing Then 'add back to string
+                            stringtorename_no_extension = stringtorename_no_extension & protectedpart
+                            protectedpart = Nothing
                         End If
                     End If
                 End If
@@ -353,15 +353,15 @@ Partial Public Class Form1
             Next
             StatusLabel.ForeColor = Color.FromKnownColor(KnownColor.ControlText) 'color of status text in foldermode
             ' This is the unfiltered count, used below to explain why no files were loaded.
-            Dim linknummer As Integer = My.Computer.FileSystem.GetFiles(ComboBox_Source_Dir.Text).Count
+            Dim filecount As Integer = My.Computer.FileSystem.GetFiles(ComboBox_Source_Dir.Text).Count
             If ListView1.Items.Count > 0 Then
                 If ListView1.Items.Count > 1 Then
                     StatusLabel.Text = ListView1.Items.Count & " Files loaded."
                 Else
                     StatusLabel.Text = ListView1.Items.Count & " File loaded."
                 End If
-            ElseIf linknummer > 0 Then
-                Dim tempstr As String = "0 out of " & linknummer.ToString & " Files loaded"
+            ElseIf filecount > 0 Then
+                Dim tempstr As String = "0 out of " & filecount.ToString & " Files loaded"
                 ' The hint is added unless the first three characters of the filter, ignoring
                 ' case, are "*.*" or the filter is a plain "*".
                 If String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*.*", 0, 3, True) <> 0 And String.Compare(ComboBox_SourceDir_Wildcard.Text, "*", True) <> 0 Then
@@ -374,7 +374,7 @@ Partial Public Class Form1
                     tempstr = tempstr & ", System files not shown"
                 End If
                 StatusLabel.Text = tempstr
-            ElseIf linknummer = 0 Then
+            ElseIf filecount = 0 Then
                 StatusLabel.Text = "0 files in """ & ComboBox_Source_Dir.Text & """"
             End If
             If My.Settings.showdestinationpanel = True Then
