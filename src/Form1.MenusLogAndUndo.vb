@@ -66,10 +66,10 @@ Partial Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' The number is a zero-based index into the "?"-split list, where index 0 is the newest
+    ''' undoindex is a zero-based index into the "?"-split list, where index 0 is the newest
     ''' record. An index past the end throws before anything is changed.
     ''' </summary>
-    Public Sub UNDOARENAME(ByVal number As Integer)
+    Public Sub UNDOARENAME(ByVal undoindex As Integer)
         ' In Visual Basic a Nothing string compares equal to String.Empty, so an unset list also
         ' goes to the "Nothing was found" branch.
         If My.Settings.UNDOLIST <> String.Empty Then
@@ -77,9 +77,9 @@ Partial Public Class Form1
             Dim arrayforundo() As String
             Dim newundolist As String = String.Empty
             arrayforundo = Split(My.Settings.UNDOLIST, "?")
-            Dim item As String = arrayforundo(number)
+            Dim item As String = arrayforundo(undoindex)
             Dim splitstring() As String
-            splitstring = Split(arrayforundo(number), ">")
+            splitstring = Split(arrayforundo(undoindex), ">")
             For Each it As String In arrayforundo
                 ' Every item equal to the selected record is dropped, along with empty items left
                 ' by a trailing "?". The others keep their order, newest first.
@@ -446,18 +446,18 @@ Partial Public Class Form1
             ' is typed.
             selectednode.Expand()
 
-            Dim newdir As String = InputBox("Please enter folder name", "Create New Folder", "")
+            Dim newfoldername As String = InputBox("Please enter folder name", "Create New Folder", "")
             ' InputBox returns an empty string on Cancel, so a cancel and a blank name are handled
             ' the same way.
-            If newdir <> String.Empty Then
-                Dim sourcedirstring = selectednode.Tag
+            If newfoldername <> String.Empty Then
+                Dim parentfolderpath = selectednode.Tag
                 ' Both kinds of slash are removed so the folder is created directly under the
                 ' selected one and not as a nested path. For example, "a\b" becomes "ab".
-                Dim destinationstring = sourcedirstring & "\" & Replace(Replace(newdir, "\", ""), "/", "")
-                If (My.Computer.FileSystem.DirectoryExists(destinationstring)) = False Then
+                Dim newfolderpath = parentfolderpath & "\" & Replace(Replace(newfoldername, "\", ""), "/", "")
+                If (My.Computer.FileSystem.DirectoryExists(newfolderpath)) = False Then
                     Try
-                        My.Computer.FileSystem.CreateDirectory(destinationstring)
-                        selectednode.Nodes.Add(newdir).Tag = destinationstring
+                        My.Computer.FileSystem.CreateDirectory(newfolderpath)
+                        selectednode.Nodes.Add(newfoldername).Tag = newfolderpath
                         selectednode.Expand()
                     Catch ex As Exception
                         ' Expert mode sends errors to the log and not to a message box.
@@ -469,7 +469,7 @@ Partial Public Class Form1
                     End Try
 
                 Else
-                    MsgBox("This folder already exists:" & vbCr & Replace(Replace(newdir, "\", ""), "/", ""))
+                    MsgBox("This folder already exists:" & vbCr & Replace(Replace(newfoldername, "\", ""), "/", ""))
                 End If
             ElseIf My.Settings.IMANEXPERT = False Then
                 MsgBox("Create New Folder canceled")
@@ -497,8 +497,8 @@ Partial Public Class Form1
     Private Sub DeleteThisFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteThisFolderToolStripMenuItem.Click
         Dim selectednode As TreeNode = TreeView1.SelectedNode
         If selectednode IsNot Nothing AndAlso Not (selectednode.Tag = Nothing) Then
-            Dim folder_to_delete_name As String = selectednode.Tag
-            Dim dInfo As IO.DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(folder_to_delete_name)
+            Dim folder_to_delete_path As String = selectednode.Tag
+            Dim dInfo As IO.DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(folder_to_delete_path)
 
             Dim messagetogo As String = "Are you sure you want to delete the directory:" & vbCr & dInfo.Name & vbCr & "This can not be undone!"
             ' GetDirectories and GetFiles count only direct children, so nested contents are not
@@ -524,7 +524,7 @@ Partial Public Class Form1
                         Next
                         ' DeleteAllContents removes the whole tree under the folder, including
                         ' subfolders and files that were not counted above.
-                        My.Computer.FileSystem.DeleteDirectory(folder_to_delete_name, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                        My.Computer.FileSystem.DeleteDirectory(folder_to_delete_path, FileIO.DeleteDirectoryOption.DeleteAllContents)
                         selectednode.Remove()
                     Catch ex As Exception
                         If My.Settings.IMANEXPERT = True Then
@@ -545,7 +545,7 @@ Partial Public Class Form1
                             node.Remove()
 
                         Next
-                        My.Computer.FileSystem.DeleteDirectory(folder_to_delete_name, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                        My.Computer.FileSystem.DeleteDirectory(folder_to_delete_path, FileIO.DeleteDirectoryOption.DeleteAllContents)
                         selectednode.Remove()
                     Catch ex As Exception
                         If My.Settings.IMANEXPERT = True Then

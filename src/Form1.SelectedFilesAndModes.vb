@@ -9,7 +9,7 @@ Partial Public Class Form1
 #Region "principles"
     Private Sub DeleteSelectedFilesFromMyComputerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteSelectedFilesFromMyComputerToolStripMenuItem.Click
         Dim erroroccured As Boolean = False
-        Dim ranonce As Boolean = False
+        Dim deletedany As Boolean = False
 
         If ListView1.SelectedItems.Count > 0 Then
             ' Expert mode asks only yes/no and writes errors to the log. Otherwise the user must
@@ -22,7 +22,7 @@ Partial Public Class Form1
                             ' the directory text must already end with a separator.
                             My.Computer.FileSystem.DeleteFile(ComboBox_Source_Dir.Text + i.text)
                             removelistbox1selecteditems(True)
-                            ranonce = True
+                            deletedany = True
                         Catch ex As Exception
                             If My.Settings.IMANEXPERT = True Then
                                 logitem(ex.Message)
@@ -43,7 +43,7 @@ Partial Public Class Form1
                         Try
                             My.Computer.FileSystem.DeleteFile(ComboBox_Source_Dir.Text + i.text)
                             removelistbox1selecteditems(True)
-                            ranonce = True
+                            deletedany = True
                         Catch ex As Exception
                             If My.Settings.IMANEXPERT = True Then
                                 logitem(ex.Message)
@@ -64,7 +64,7 @@ Partial Public Class Form1
             End If
 
             ' ListView2 is refreshed only if at least one delete succeeded.
-            If ranonce = True Then
+            If deletedany = True Then
                 Populate_listbox2()
             End If
         End If
@@ -82,24 +82,24 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub changeselectedsourcefilestolcase()
-        Dim filename, parts, part_2 As Object
+        Dim basename, parts, extension As Object
 
         If ListView1.SelectedItems.Count > 0 Then
             For Each i In ListView1.SelectedItems
                 parts = split_filename(i.text)
-                filename = parts(0)
-                part_2 = parts(1)
+                basename = parts(0)
+                extension = parts(1)
 
                 Try
                     ' Renaming through an intermediate name lets a case-only change take effect:
                     ' on a case-insensitive file system the lower-case name is the same file, so a
                     ' direct rename would not change the stored case. The intermediate name is
                     ' parts(0) + "_RENAME_ERROR_" + parts(1).
-                    My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text + i.text, filename + "_RENAME_ERROR_" + part_2)
+                    My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text + i.text, basename + "_RENAME_ERROR_" + extension)
                     ' RenameFile takes a bare name here, so the file stays in the source folder.
                     ' If this second step throws, the file keeps the intermediate name, the list
                     ' text stays unchanged and the error is reported.
-                    My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text + filename + "_RENAME_ERROR_" + part_2, LCase(i.text))
+                    My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text + basename + "_RENAME_ERROR_" + extension, LCase(i.text))
                     ' The list text is updated only after both renames succeed, so on failure it
                     ' still shows the old name.
                     i.text = LCase(i.text)
@@ -116,20 +116,20 @@ Partial Public Class Form1
     End Sub
 
     Private Sub changeselectedsourcefilestoucase()
-        Dim filename, parts, part_2 As Object
+        Dim basename, parts, extension As Object
 
         If ListView1.SelectedItems.Count > 0 Then
             For Each i In ListView1.SelectedItems
                 parts = split_filename(i.text)
-                filename = parts(0)
-                part_2 = parts(1)
+                basename = parts(0)
+                extension = parts(1)
 
                 Try
                     ' Same two-step rename as the lower-case version, so a case-only change takes
                     ' effect and a failed second step leaves the intermediate name in place and is
                     ' reported.
-                    My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text + i.text, filename + "_RENAME_ERROR_" + part_2)
-                    My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text + filename + "_RENAME_ERROR_" + part_2, UCase(i.text))
+                    My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text + i.text, basename + "_RENAME_ERROR_" + extension)
+                    My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text + basename + "_RENAME_ERROR_" + extension, UCase(i.text))
                     i.text = UCase(i.text)
 
                 Catch ex As Exception

@@ -18,8 +18,8 @@ Partial Public Class Form1
             For Each item In undoitems
                 If Len(item.ToString) > 4 Then
                     Dim splititem = Split(CStr(item), ">")
-                    Dim newbefore = splititem(2)
-                    Dim newafter = splititem(1)
+                    Dim beforepath = splititem(2)
+                    Dim afterpath = splititem(1)
                     Dim typeofundo = splititem(0)
                     ' Types other than R, C and M add no menu item.
                     Select Case typeofundo
@@ -27,11 +27,11 @@ Partial Public Class Form1
                             ' The name carries the entry's index in the full split array, counting
                             ' skipped pieces, so the click handler can hand it to UNDOARENAME. A
                             ' duplicate entry gets the index of its first occurrence.
-                            ContextMenuStripUNDO.Items.Add("Renamed: " + My.Computer.FileSystem.GetName(newbefore) + " to " + My.Computer.FileSystem.GetName(newafter)).Name = "UNDOITEM" + "-" + undoitems.indexof(undoitems, item).ToString
+                            ContextMenuStripUNDO.Items.Add("Renamed: " + My.Computer.FileSystem.GetName(beforepath) + " to " + My.Computer.FileSystem.GetName(afterpath)).Name = "UNDOITEM" + "-" + undoitems.indexof(undoitems, item).ToString
                         Case "C"
-                            ContextMenuStripUNDO.Items.Add("Copied: " + My.Computer.FileSystem.GetName(newbefore) + " to " + My.Computer.FileSystem.GetName(newafter)).Name = "UNDOITEM" + "-" + undoitems.indexof(undoitems, item).ToString
+                            ContextMenuStripUNDO.Items.Add("Copied: " + My.Computer.FileSystem.GetName(beforepath) + " to " + My.Computer.FileSystem.GetName(afterpath)).Name = "UNDOITEM" + "-" + undoitems.indexof(undoitems, item).ToString
                         Case "M"
-                            ContextMenuStripUNDO.Items.Add("Moved: " + My.Computer.FileSystem.GetName(newbefore) + " to " + My.Computer.FileSystem.GetName(newafter)).Name = "UNDOITEM" + "-" + undoitems.indexof(undoitems, item).ToString
+                            ContextMenuStripUNDO.Items.Add("Moved: " + My.Computer.FileSystem.GetName(beforepath) + " to " + My.Computer.FileSystem.GetName(afterpath)).Name = "UNDOITEM" + "-" + undoitems.indexof(undoitems, item).ToString
                     End Select
                     ContextMenuStripUNDO.Show()
                     ContextMenuStripUNDO.SetBounds(MousePosition.X, MousePosition.Y, ContextMenuStripUNDO.Width, ContextMenuStripUNDO.Height)
@@ -91,12 +91,12 @@ Partial Public Class Form1
 
         ' Needs listed files and find text. The replace text may be empty.
         If ListView1.Items.Count > 0 And TextBox_findinfile.Text <> String.Empty Then
-            Dim cook = TextBox_findinfile.Text
-            Dim tobecooked = TextBox_replaceinfile.Text
+            Dim findtext = TextBox_findinfile.Text
+            Dim replacetext = TextBox_replaceinfile.Text
             For Each item In ListView1.Items
                 ' The directory text and file name are joined with no separator added, so the
                 ' directory text must end with one to form a full path.
-                changeinternalfileitems(ComboBox_Source_Dir.Text & item.text, cook, tobecooked, CheckBox_replaceentireline.Checked)
+                changeinternalfileitems(ComboBox_Source_Dir.Text & item.text, findtext, replacetext, CheckBox_replaceentireline.Checked)
             Next
             usefilesinlistview1 = True
             Populate_listbox1()

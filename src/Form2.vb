@@ -44,9 +44,9 @@ Public Class Form2
         Return convertedseconds
     End Function
     ''' <summary>
-    ''' Worked example: 90 gives secconv 1.5, minutes "01" and 30 seconds left, then the recursive
-    ''' call with minwasfound adds ":30" for "01:30". 45 gives "00:45", 0 gives "00:00", and the
-    ''' 1800 maximum gives "30:00".
+    ''' Worked example: 90 gives fractionalminutes 1.5, minutes "01" and 30 seconds left, then the
+    ''' recursive call with minwasfound adds ":30" for "01:30". 45 gives "00:45", 0 gives "00:00",
+    ''' and the 1800 maximum gives "30:00".
     ''' </summary>
     Public Function secondstominstring(seconds As Integer, Optional minwasfound As Boolean = False)
         Dim minutes As String = "00"
@@ -54,12 +54,12 @@ Public Class Form2
             minutes = ""
         End If
         If seconds > 59 Then
-            Dim secconv As Double = Math.Round(seconds / 60, 10)
+            Dim fractionalminutes As Double = Math.Round(seconds / 60, 10)
             ' Written with a period whatever the culture, so the split finds the whole minutes.
-            minutes = Split(secconv.ToString(Globalization.CultureInfo.InvariantCulture), ".")(0)
+            minutes = Split(fractionalminutes.ToString(Globalization.CultureInfo.InvariantCulture), ".")(0)
             ' The remainder is turned back into whole seconds, e.g. (1.5 - 1) * 60 = 30. minutes
             ' is a string here and is converted back to a number for the subtraction.
-            seconds = Math.Round(Math.Round(secconv - minutes, 10) * 60, MidpointRounding.ToEven)
+            seconds = Math.Round(Math.Round(fractionalminutes - minutes, 10) * 60, MidpointRounding.ToEven)
             If minutes < 10 Then
                 minutes = "0" & minutes
             End If
