@@ -114,7 +114,7 @@ Partial Public Class Form1
             ' second digit, add nothing, and the loop draws again.
             digits &= Mid(Buffer(1).ToString(), 2, 1)
         End While
-        Return digits.ToString()
+        Return digits
     End Function
 
     ''' <summary>
@@ -136,20 +136,20 @@ Partial Public Class Form1
             letters &= Chr(Mid(draw, 3, 2) + 64)
             draw = randomdigits(6)
         End While
-        Return letters.ToString()
+        Return letters
     End Function
 
     Public Function randomnumber(ByVal digitcount As Integer) As String
         Dim digits = ""
         Dim NewRandom = New Random()
         If digitcount > 0 Then
-            While Len(digits.ToString()) <> digitcount
+            While Len(digits) <> digitcount
                 ' Each digit is a new draw of 0 to 9.
                 Dim digit = NewRandom.Next(10)
                 digits &= digit
             End While
         End If
-        Return digits.ToString()
+        Return digits
     End Function
 
     ''' <summary>

@@ -162,7 +162,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ExploreCurrentSelectionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExploreCurrentSelectionToolStripMenuItem.Click
-        Dim currentnode As TreeNode = CType(TreeView1.SelectedNode, TreeNode)
+        Dim currentnode As TreeNode = TreeView1.SelectedNode
         If currentnode IsNot Nothing AndAlso Not currentnode.Tag = Nothing Then
             Open_Explorer(currentnode.Tag)
         Else

@@ -9,16 +9,14 @@ Partial Public Class Form1
     Sub loadallcolors()
         ListView1.ForeColor = My.Settings.Listview1forecolor
         ListView2.ForeColor = My.Settings.Listview2forecolor
-        Dim af As Double = 0
         ' Opacity is stored as a percentage, so 85 becomes 0.85.
-        af = CDbl(My.Settings("RenamerOpacity") / 100)
-        Me.Opacity = af
+        Me.Opacity = My.Settings("RenamerOpacity") / 100
 
     End Sub
     Sub loadpreferences()
         loadfonts()
         loadallcolors()
-        If CBool(My.Settings("IMANEXPERT")) = True Then
+        If My.Settings("IMANEXPERT") = True Then
             ExpertModeToolStripMenuItem.Checked = True
         Else
             ExpertModeToolStripMenuItem.Checked = False
@@ -138,7 +136,7 @@ Partial Public Class Form1
             End If
         End If
         If My.Settings("LOGFILENAME") <> String.Empty Or My.Settings("LOGFILENAME") <> Nothing Then
-            Textbox_logfilename.Text = CStr(My.Settings("LOGFILENAME"))
+            Textbox_logfilename.Text = My.Settings("LOGFILENAME")
 
 
         End If

@@ -99,7 +99,7 @@ Partial Public Class Form1
                 ' marker, the remaining lines are never read.
                 If currentline Like "*FORM1SETTINGS*" Then
                     currentline = settingsreader.ReadLine()
-                    buttoncopyormove.Text = (Split(currentline, "=")(1))
+                    buttoncopyormove.Text = Split(currentline, "=")(1)
                     currentline = settingsreader.ReadLine()
                     ' These two lines are read by position, not by key. The copy or move text
                     ' comes first, then the interval. NumericUpDown.Value throws when the number
@@ -289,18 +289,18 @@ Partial Public Class Form1
                             ' marker.
                             Case Is = "[LISTBOXREPLACE1]"
                                 'Create loop for listbox here
-                                Dim listitemline As String = CStr(settingsreader.ReadLine)
+                                Dim listitemline As String = settingsreader.ReadLine
                                 Do Until listitemline Like "*ENDLISTBOXREPLACE1*" 'Until the end contanier is found
                                     ' Items are added without checking for duplicates, so repeated
                                     ' lines in the file appear more than once.
                                     ListBox_Replacechars1.Items.Add(listitemline)
-                                    listitemline = CStr(settingsreader.ReadLine)
+                                    listitemline = settingsreader.ReadLine
                                 Loop
                             Case Is = "[LISTBOXREPLACE2]"
-                                Dim listitemline As String = CStr(settingsreader.ReadLine)
+                                Dim listitemline As String = settingsreader.ReadLine
                                 Do Until listitemline Like "*ENDLISTBOXREPLACE2*" 'Until the end contanier is found
                                     ListBox_replacementextensions.Items.Add(listitemline)
-                                    listitemline = CStr(settingsreader.ReadLine)
+                                    listitemline = settingsreader.ReadLine
                                 Loop
 
                             Case Is = "Checkbox_filetrimleft"

@@ -22,8 +22,7 @@ Partial Public Class Form1
 
     Private Sub LoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadToolStripMenuItem.Click
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim selectedfile = OpenFileDialog1.FileName
-            loadallrenamesettings(selectedfile)
+            loadallrenamesettings(OpenFileDialog1.FileName)
 
         End If
     End Sub

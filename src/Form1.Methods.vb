@@ -95,7 +95,6 @@ Partial Public Class Form1
             Else
                 ToolStripProgressBar1.Maximum = My.Computer.FileSystem.GetDirectories(ComboBox_Source_Dir.Text).Count
             End If
-            Dim SourceDirectory1 As DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(ComboBox_Source_Dir.Text)
             Dim lvwitem As ListViewItem
             For Each folderpath As String In My.Computer.FileSystem.GetDirectories(ComboBox_Source_Dir.Text)
                 Dim folderinfo As DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(folderpath)
@@ -128,7 +127,6 @@ Partial Public Class Form1
                         lvwitem = ListView1.Items.Item(ListView1.Items.Count - 1)
 
                         If comboboxlistviewtype.SelectedIndex = 1 Then
-                            Dim lvcl1 As System.Windows.Forms.ListView.ColumnHeaderCollection = ListView1.Columns
                             Dim totalSize As Double = 0
                             Try
                                 ' Only files directly inside the folder are counted; subfolders
@@ -145,9 +143,8 @@ Partial Public Class Form1
                             ' column. SubItems(i) lines up with column i only while every later
                             ' header matches one of these cases exactly. An unmatched header gets
                             ' no subitem and shifts the later ones.
-                            For Each Column As ColumnHeader In lvcl1
-                                Dim ColName As String = Column.Text
-                                Select Case ColName
+                            For Each Column As ColumnHeader In ListView1.Columns
+                                Select Case Column.Text
                                     Case "Size"
                                         lvwitem.SubItems.Add(roundandreturnfilesize(totalSize))
                                     Case "Created"
@@ -438,13 +435,10 @@ nextitemdir:
                         lvwitem.ImageKey = ListView1.Items(lvwitem.Index).ImageKey
 
                         If comboboxlistviewtype.SelectedIndex = 1 Then
-                            Dim lvcl2 As System.Windows.Forms.ListView.ColumnHeaderCollection = ListView2.Columns
                             Dim cm2 As ColumnHeader = Nothing
 
-                            For Each cm2 In lvcl2
-                                Dim chead2 As String = cm2.Text
-
-                                Select Case chead2
+                            For Each cm2 In ListView2.Columns
+                                Select Case cm2.Text
                                     Case "Size"
                                         ' Subitems are copied by column index. ListView1 and
                                         ' ListView2 must have the same columns in the same order,

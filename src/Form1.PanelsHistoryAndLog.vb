@@ -55,7 +55,7 @@ Partial Public Class Form1
             ' History is one string with entries joined by "?", newest first. "?" cannot occur
             ' in a Windows path, so splitting gives the entries back.
             For Each entry As String In Split(history, "?")
-                historyentries.Add(entry.ToString)
+                historyentries.Add(entry)
             Next
             ' A text already in the history is not added again, so the stored string is left
             ' as it was.
@@ -85,7 +85,7 @@ Partial Public Class Form1
             history = ComboBox_Destination_dir.Text
         Else
             For Each entry As String In Split(history, "?")
-                historyentries.Add(entry.ToString)
+                historyentries.Add(entry)
             Next
             If Not matchesDestinationtext(historyentries) Then
                 history = ComboBox_Destination_dir.Text & "?" & history
@@ -239,7 +239,7 @@ Partial Public Class Form1
 
             ' Tag keeps its own copy of the chosen path, apart from the text the user may
             ' edit.
-            ComboBox_Destination_dir.Tag = ComboBox_Destination_dir.Text.ToString
+            ComboBox_Destination_dir.Tag = ComboBox_Destination_dir.Text
             Populate_listbox2()
         End If
     End Sub

@@ -22,8 +22,7 @@ Partial Public Class Form1
 
         If ListView1.SelectedItems.Count > 0 Then
 
-            Dim backup As New List(Of String), listofextensions As New List(Of String)
-            Dim selectedfilepath As String, newfilenamesuffix As String, newfilename As String, selectedfilenameext As String, selectedfilenameparts As List(Of String)
+            Dim selectedfilepath As String, newfilenamesuffix As String, newfilename As String, selectedfilenameparts As List(Of String)
             Dim failedcount As Integer = 0, somefailed As Boolean = False, selectedfilecount As Integer = 1
 
 
@@ -40,8 +39,7 @@ Partial Public Class Form1
 
 
             ToolStripProgressBar1.Visible = True
-            ToolStripProgressBar1.Maximum = (ListView1.SelectedItems.Count)
-            Dim jjj As Integer = ListView1.SelectedItems.Count
+            ToolStripProgressBar1.Maximum = ListView1.SelectedItems.Count
 
 
             For Each selecteditem In ListView1.SelectedItems

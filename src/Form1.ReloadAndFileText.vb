@@ -146,7 +146,6 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
-            changed = False
             Return False
         End Try
         Return changed

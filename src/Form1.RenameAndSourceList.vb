@@ -73,7 +73,7 @@ Partial Public Class Form1
                                 If tempstring = String.Empty Then
                                     tempstring &= splitstring(splititem - 1)
                                 Else
-                                    tempstring &= If(TextBox_newdelimeter.Text <> String.Empty, TextBox_newdelimeter.Text, "") & splitstring(splititem - 1)
+                                    tempstring &= TextBox_newdelimeter.Text & splitstring(splititem - 1)
                                 End If
 
                             End If
@@ -185,7 +185,7 @@ Partial Public Class Form1
                 If size > 0 Then
                     Return Math.Round(size, 2).ToString & " B"
                 Else
-                    Return Math.Round(size, 2).ToString & ""
+                    Return Math.Round(size, 2).ToString
                 End If
             Case Is < 1000000
                 Return Math.Round(size / 1000, 2).ToString & " KB"
@@ -292,7 +292,7 @@ Partial Public Class Form1
                         Dim callBack As System.Drawing.Image.GetThumbnailImageAbort = New System.Drawing.Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
                         Dim objSize As Size = My.Settings.fileimagesize
                         Try
-                            Dim objBitmap As Bitmap = New Bitmap(FilePath.ToString)
+                            Dim objBitmap As Bitmap = New Bitmap(FilePath)
                             Dim objThumbnail As Image = objBitmap.GetThumbnailImage(objSize.Width, objSize.Height, callBack, IntPtr.Zero)
                             ImageListfiles1.Images.Add(My.Computer.FileSystem.GetName(FilePath), objThumbnail)
                             fileimagetooltip = "File size = " & Math.Round(fileinfo.Length / 1000, 2).ToString & "KB" &

@@ -50,7 +50,7 @@ Partial Public Class Form1
         ' changes the value written here.
         settingswriter.writeline("MOVEORCOPY=" & buttoncopyormove.Text)
         ' This value comes from Form2, not from this form's controls.
-        settingswriter.writeline("NumericUpDownmonitorsourcedirtick=" & CStr(Form2.NumericUpDownmonitorsourcedirtick.Value))
+        settingswriter.writeline("NumericUpDownmonitorsourcedirtick=" & Form2.NumericUpDownmonitorsourcedirtick.Value)
 
 
         ' Boolean.ToString writes "True" or "False".

@@ -71,7 +71,7 @@ Partial Public Class Form1
     End Sub
     Private Sub ContextMenuStripUNDO_ItemClicked(sender As System.Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ContextMenuStripUNDO.ItemClicked
         'the below converts undoitem- to the index number of the item being undone and undoes it.
-        UNDOARENAME(CInt(Convert.ToSingle(Split(CStr(e.ClickedItem.Name), "-")(1))))
+        UNDOARENAME(CInt(Convert.ToSingle(Split(e.ClickedItem.Name, "-")(1))))
     End Sub
     Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
 

@@ -40,8 +40,7 @@ Public Class Form2
     '----------------------------------------------------------------
     Public Function Monitorsectomin(ByVal seconds As Integer)
         ' Returns decimal minutes, not a 00:00 string, e.g. 90 gives 1.5.
-        Dim convertedseconds As Double = Math.Round(seconds / 60, 2)
-        Return convertedseconds
+        Return Math.Round(seconds / 60, 2)
     End Function
     ''' <summary>
     ''' Worked example: 90 gives fractionalminutes 1.5, minutes "01" and 30 seconds left, then the

@@ -115,9 +115,7 @@ Public Class Form3
     End Sub
 
     Private Sub Button_clearhistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_clearhistory.Click
-        Dim result As MsgBoxResult
-        result = MsgBox("Are you sure you wan to remove all directory history?", vbYesNo)
-        If result = vbYes Then
+        If MsgBox("Are you sure you wan to remove all directory history?", vbYesNo) = vbYes Then
             ' History is held as strings in these two settings. The Form1 combo boxes are cleared
             ' too, so the lists shown match the emptied settings.
             My.Settings("SDHISTORY") = ""
@@ -128,9 +126,7 @@ Public Class Form3
     End Sub
 
     Private Sub Button_restorefactorysettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_restorefactorysettings.Click
-        Dim Answer As DialogResult
-        Answer = MsgBox("This will reset all your settings back to when you first installed this program" & vbCr & "Are you Sure you want to continue?", vbYesNo, "Reset all original settings?")
-        If Answer = DialogResult.Yes Then
+        If MsgBox("This will reset all your settings back to when you first installed this program" & vbCr & "Are you Sure you want to continue?", vbYesNo, "Reset all original settings?") = MsgBoxResult.Yes Then
             restorefactorysettings()
         End If
     End Sub
@@ -232,13 +228,11 @@ Public Class Form3
     ''' Form1's opacity.
     ''' </summary>
     Private Sub HScrollBar_Form1Opacity_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles HScrollBar_Form1Opacity.Scroll
-        Dim opacity As Double
         My.Settings("RenamerOpacity") = HScrollBar_Form1Opacity.Value
         Label_Opacity.Text = HScrollBar_Form1Opacity.Value & "%"
         ' Form.Opacity takes 0 to 1, so a percent value is scaled: 75 becomes 0.75, and the
         ' minimum of 30 becomes 0.3.
-        opacity = My.Settings("RenamerOpacity") / 100
-        Form1.Opacity = opacity
+        Form1.Opacity = My.Settings("RenamerOpacity") / 100
     End Sub
 
     Private Sub Button_restorecurrentcolor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_restorecurrentcolor.Click
