@@ -388,15 +388,15 @@ Partial Public Class Form1
             Else 'This is for checking to see if this file is formated correctly if not tell the user of this fact and dont try to laod the file
                 ' The reader is closed here as well, because this path stops after the first line.
                 settingsreader.Close()
-                MsgBox("File Format is incorrect Renamer Cannot read this file." & Chr(13) & filenametoopen, MsgBoxStyle.Critical)
+                MsgBox("File Format is incorrect Renamer Cannot read this file." & vbCr & filenametoopen, MsgBoxStyle.Critical)
             End If
         Else
-            MsgBox("File not found." & Chr(13) & filenametoopen, MsgBoxStyle.Critical)
+            MsgBox("File not found." & vbCr & filenametoopen, MsgBoxStyle.Critical)
         End If
 
 finishload:
         If settingsreader IsNot Nothing Then settingsreader.Close()
-        If Err.Number <> 0 Then Alert("Settings File Error", "Renamer could not read all of this file; the settings after the bad line were not loaded." & Chr(13) & filenametoopen)
+        If Err.Number <> 0 Then Alert("Settings File Error", "Renamer could not read all of this file; the settings after the bad line were not loaded." & vbCr & filenametoopen)
         autopopulatelistbox2 = True
         If ListView1.Items.Count < 1 Then
             Populate_listbox1()

@@ -79,7 +79,7 @@ Partial Public Class Form1
                 Else
                     MsgBox(ex.Message)
                 End If
-                DisableRenameStart("Access to " & Chr(34) & ComboBox_Source_Dir.Text & Chr(34) & " was denied.")
+                DisableRenameStart("Access to " & ControlChars.Quote & ComboBox_Source_Dir.Text & ControlChars.Quote & " was denied.")
                 usefilesinlistview1 = False
                 Exit Sub
             End Try
@@ -205,7 +205,7 @@ nextitemdir:
                 End If
                 StatusLabel.Text = statusstr
             ElseIf foldercount = 0 Then
-                StatusLabel.Text = "0 folders in " & Chr(34) & ComboBox_Source_Dir.Text & Chr(34)
+                StatusLabel.Text = "0 folders in " & ControlChars.Quote & ComboBox_Source_Dir.Text & ControlChars.Quote
             End If
 
             ' Keeps the preview in step with the new listing while the panel is visible.
@@ -532,7 +532,7 @@ nextitemdir:
                             End If
                             StatusLabel.Text = statusstr
                         ElseIf filecount = 0 Then
-                            StatusLabel.Text = "0 files in " & Chr(34) & ComboBox_Source_Dir.Text & Chr(34)
+                            StatusLabel.Text = "0 files in " & ControlChars.Quote & ComboBox_Source_Dir.Text & ControlChars.Quote
                         End If
                     Catch ex As Exception
                         If My.Settings.IMANEXPERT = True Then

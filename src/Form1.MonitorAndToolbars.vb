@@ -185,8 +185,8 @@ Partial Public Class Form1
         ' The sample is refreshed before validation, so it updates even while the text is invalid.
         Label_quickrenamesample.Text = createquickrenamelabel()
         ' Rejects the characters Windows forbids in file names (" \ / : * ? | < >) and "=" as
-        ' well. Chr(34) is the double quote and Chr(62) is ">".
-        If Me.textboxquickrename.Text.Contains(Chr(34)) Or Me.textboxquickrename.Text.Contains("\") Or Me.textboxquickrename.Text.Contains("/") Or Me.textboxquickrename.Text.Contains(":") Or Me.textboxquickrename.Text.Contains("*") Or Me.textboxquickrename.Text.Contains("?") Or Me.textboxquickrename.Text.Contains("|") Or Me.textboxquickrename.Text.Contains("=") Or Me.textboxquickrename.Text.Contains(Chr(62)) Or Me.textboxquickrename.Text.Contains("<") Then
+        ' well.
+        If Me.textboxquickrename.Text.Contains(ControlChars.Quote) Or Me.textboxquickrename.Text.Contains("\") Or Me.textboxquickrename.Text.Contains("/") Or Me.textboxquickrename.Text.Contains(":") Or Me.textboxquickrename.Text.Contains("*") Or Me.textboxquickrename.Text.Contains("?") Or Me.textboxquickrename.Text.Contains("|") Or Me.textboxquickrename.Text.Contains("=") Or Me.textboxquickrename.Text.Contains(">") Or Me.textboxquickrename.Text.Contains("<") Then
             Me.textboxquickrename.BackColor = My.Settings.ERRORCOLOR
             disablequickrename()
         Else
@@ -266,8 +266,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TextBox_Beginning_String_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox_Beginning_String.KeyPress
-        ' Chr(13) is Enter, which rebuilds the rename preview without waiting for another trigger.
-        If e.KeyChar = Chr(13) Then
+        ' Enter rebuilds the rename preview without waiting for another trigger.
+        If e.KeyChar = ChrW(Keys.Enter) Then
             Populate_listbox2()
         End If
     End Sub
@@ -277,7 +277,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TextBox_End_String_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox_End_String.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             Populate_listbox2()
         End If
     End Sub

@@ -183,7 +183,7 @@ Partial Public Class Form1
                 objWrite.close()
             Else
                 ' Unlike logitemtofile, a missing folder is reported to the user here.
-                MsgBox("Directory for log file does not exist:" & Chr(10) & Mid(filename, 1, Len(filename) - Len(My.Computer.FileSystem.GetName(filename))), MsgBoxStyle.OkOnly, "Directory Error")
+                MsgBox("Directory for log file does not exist:" & vbLf & Mid(filename, 1, Len(filename) - Len(My.Computer.FileSystem.GetName(filename))), MsgBoxStyle.OkOnly, "Directory Error")
             End If
         End If
     End Sub
@@ -456,7 +456,7 @@ Partial Public Class Form1
                 MsgBox("Sorry there was a file drop error.", MsgBoxStyle.Critical)
             End If
         Else
-            MsgBox("Personal Renamer is currently monitoring " & ComboBox_Source_Dir.Text & Chr(10) & "Drag/Drop is disabled. You must stop the monitor to change the source directory or add files.")
+            MsgBox("Personal Renamer is currently monitoring " & ComboBox_Source_Dir.Text & vbLf & "Drag/Drop is disabled. You must stop the monitor to change the source directory or add files.")
         End If
     End Sub
 

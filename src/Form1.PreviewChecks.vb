@@ -240,7 +240,7 @@ Partial Public Class Form1
                         If My.Settings.showsystemitems = False Then foldercounttext = foldercounttext & ", System folders not shown"
                         StatusLabel.Text = foldercounttext
                     ElseIf foldercount = 0 Then
-                        StatusLabel.Text = "0 folders in " & Chr(34) & ComboBox_Source_Dir.Text & Chr(34)
+                        StatusLabel.Text = "0 folders in " & ControlChars.Quote & ComboBox_Source_Dir.Text & ControlChars.Quote
                     End If
                 End If
             Else
@@ -320,24 +320,24 @@ Partial Public Class Form1
         Dim errorfound As Boolean = False
         ' problemtextbox is overwritten by each failing box, so only the last offending box is
         ' colored.
-        If TextBox_replace_string_with.Text.Contains(Chr(34)) Or TextBox_replace_string_with.Text.Contains("\") Or TextBox_replace_string_with.Text.Contains("/") Or TextBox_replace_string_with.Text.Contains(":") Or TextBox_replace_string_with.Text.Contains("*") Or TextBox_replace_string_with.Text.Contains("?") Or TextBox_replace_string_with.Text.Contains("|") Or TextBox_replace_string_with.Text.Contains("=") Or TextBox_replace_string_with.Text.Contains(">") Or TextBox_replace_string_with.Text.Contains("<") Then
+        If TextBox_replace_string_with.Text.Contains(ControlChars.Quote) Or TextBox_replace_string_with.Text.Contains("\") Or TextBox_replace_string_with.Text.Contains("/") Or TextBox_replace_string_with.Text.Contains(":") Or TextBox_replace_string_with.Text.Contains("*") Or TextBox_replace_string_with.Text.Contains("?") Or TextBox_replace_string_with.Text.Contains("|") Or TextBox_replace_string_with.Text.Contains("=") Or TextBox_replace_string_with.Text.Contains(">") Or TextBox_replace_string_with.Text.Contains("<") Then
             problemtextbox = TextBox_replace_string_with
             errorfound = True
         End If
 
-        If TextBox_replace_string_with2.Text.Contains(Chr(34)) Or TextBox_replace_string_with2.Text.Contains("\") Or TextBox_replace_string_with2.Text.Contains("/") Or TextBox_replace_string_with2.Text.Contains(":") Or TextBox_replace_string_with2.Text.Contains("*") Or TextBox_replace_string_with2.Text.Contains("?") Or TextBox_replace_string_with2.Text.Contains("|") Or TextBox_replace_string_with2.Text.Contains("=") Or TextBox_replace_string_with2.Text.Contains(">") Or TextBox_replace_string_with2.Text.Contains("<") Then
+        If TextBox_replace_string_with2.Text.Contains(ControlChars.Quote) Or TextBox_replace_string_with2.Text.Contains("\") Or TextBox_replace_string_with2.Text.Contains("/") Or TextBox_replace_string_with2.Text.Contains(":") Or TextBox_replace_string_with2.Text.Contains("*") Or TextBox_replace_string_with2.Text.Contains("?") Or TextBox_replace_string_with2.Text.Contains("|") Or TextBox_replace_string_with2.Text.Contains("=") Or TextBox_replace_string_with2.Text.Contains(">") Or TextBox_replace_string_with2.Text.Contains("<") Then
             problemtextbox = TextBox_replace_string_with2
             errorfound = True
 
         End If
 
-        If TextBox_Beginning_String.Text.Contains(Chr(34)) Or TextBox_Beginning_String.Text.Contains("\") Or TextBox_Beginning_String.Text.Contains("/") Or TextBox_Beginning_String.Text.Contains(":") Or TextBox_Beginning_String.Text.Contains("*") Or TextBox_Beginning_String.Text.Contains("?") Or TextBox_Beginning_String.Text.Contains("|") Or TextBox_Beginning_String.Text.Contains("=") Or TextBox_Beginning_String.Text.Contains(">") Or TextBox_Beginning_String.Text.Contains("<") Then
+        If TextBox_Beginning_String.Text.Contains(ControlChars.Quote) Or TextBox_Beginning_String.Text.Contains("\") Or TextBox_Beginning_String.Text.Contains("/") Or TextBox_Beginning_String.Text.Contains(":") Or TextBox_Beginning_String.Text.Contains("*") Or TextBox_Beginning_String.Text.Contains("?") Or TextBox_Beginning_String.Text.Contains("|") Or TextBox_Beginning_String.Text.Contains("=") Or TextBox_Beginning_String.Text.Contains(">") Or TextBox_Beginning_String.Text.Contains("<") Then
             problemtextbox = TextBox_Beginning_String
             errorfound = True
 
         End If
 
-        If TextBox_End_String.Text.Contains(Chr(34)) Or TextBox_End_String.Text.Contains("\") Or TextBox_End_String.Text.Contains("/") Or TextBox_End_String.Text.Contains(":") Or TextBox_End_String.Text.Contains("*") Or TextBox_End_String.Text.Contains("?") Or TextBox_End_String.Text.Contains("|") Or TextBox_End_String.Text.Contains("=") Or TextBox_End_String.Text.Contains(">") Or TextBox_End_String.Text.Contains("<") Then
+        If TextBox_End_String.Text.Contains(ControlChars.Quote) Or TextBox_End_String.Text.Contains("\") Or TextBox_End_String.Text.Contains("/") Or TextBox_End_String.Text.Contains(":") Or TextBox_End_String.Text.Contains("*") Or TextBox_End_String.Text.Contains("?") Or TextBox_End_String.Text.Contains("|") Or TextBox_End_String.Text.Contains("=") Or TextBox_End_String.Text.Contains(">") Or TextBox_End_String.Text.Contains("<") Then
             problemtextbox = TextBox_End_String
             errorfound = True
         End If

@@ -387,8 +387,8 @@ Partial Public Class Form1
         My.Settings.FILEMODE = True
         Button_Folderrenamemode.Checked = False
         Button_filerenamemode.Checked = True
-        ListView1.Columns.Item(0).Text = "File Name"
-        ListView2.Columns.Item(0).Text = "File Name"
+        filenameheader.Text = "File Name"
+        Filenameheader2.Text = "File Name"
         ' "*.*" is the file pattern, and folder mode uses "*". The wildcard must change before the
         ' list is repopulated.
         ComboBox_SourceDir_Wildcard.Text = "*.*"
@@ -398,8 +398,8 @@ Partial Public Class Form1
         My.Settings.FOLDERMODE = True
         Button_filerenamemode.Checked = False
         Button_Folderrenamemode.Checked = True
-        ListView1.Columns.Item(0).Text = "Folder Name"
-        ListView2.Columns.Item(0).Text = "Folder Name"
+        filenameheader.Text = "Folder Name"
+        Filenameheader2.Text = "Folder Name"
         ComboBox_SourceDir_Wildcard.Text = "*"
     End Sub
     Private Sub Button_filerenamemode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_filerenamemode.Click

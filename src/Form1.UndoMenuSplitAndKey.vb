@@ -134,17 +134,17 @@ Partial Public Class Form1
         'if we press enter after entering text into this text box
         'then refresh the list box
 
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             Populate_listbox2()
         End If
     End Sub
     Private Sub TextBox_splitstringitems_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox_splitstringitems.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             Populate_listbox2()
         End If
     End Sub
     Private Sub TextBox_newdelimeter_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox_newdelimeter.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             Populate_listbox2()
         End If
     End Sub

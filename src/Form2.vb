@@ -156,9 +156,8 @@ Public Class Form2
     ' Display all or hide log
     '----------------------------------------------------------------
     Private Sub showmonitorlog()
-        ' showmonitorfolderlists is a Boolean, so = 0 means the folder lists are hidden. The form
-        ' then grows to 660 high to make room for the log alone.
-        If My.Settings.showmonitorfolderlists = 0 Then
+        ' With the folder lists hidden, the form grows to 660 high to make room for the log alone.
+        If My.Settings.showmonitorfolderlists = False Then
             Size = New Size(Width, 660)
             FormBorderStyle = FormBorderStyle.Sizable
             My.Settings.form2sizelocked = False
@@ -184,7 +183,7 @@ Public Class Form2
         Button_togglelistboxmonitor.Checked = False
         HideLogToolStripMenuItem.Checked = False
         SplitContainer_foldersandlogs.Panel2Collapsed = True
-        If My.Settings.showmonitorfolderlists = 0 Then
+        If My.Settings.showmonitorfolderlists = False Then
             ' The height is the sum of the strips and tabs, 24 + 120 + 25 + 22 = 191 with the
             ' designer sizes. Shrinking the form is what hides the lists, because a SplitContainer
             ' keeps one panel uncollapsed.
@@ -197,7 +196,7 @@ Public Class Form2
 
 #Region "Show folder status"
     Private Sub showfolderlists()
-        If My.Settings.showmonitorlog = 0 Then
+        If My.Settings.showmonitorlog = False Then
             Size = New Size(Width, 660)
             FormBorderStyle = FormBorderStyle.Sizable
             My.Settings.form2sizelocked = False
@@ -213,7 +212,7 @@ Public Class Form2
         Button_showfolderlists.Checked = False
         FolderStatusToolStripMenuItem.Checked = False
         SplitContainer_foldersandlogs.Panel1Collapsed = True
-        If My.Settings.showmonitorlog = 0 Then
+        If My.Settings.showmonitorlog = False Then
             Size = New Size(Width, MenuStrip1.Height + TabControl1.Height + ToolStrip2.Height + StatusStrip_Form2.Height)
             FormBorderStyle = FormBorderStyle.FixedSingle
             My.Settings.form2sizelocked = True
@@ -262,7 +261,7 @@ Public Class Form2
     End Sub
 
     Private Sub Button_togglelistboxmonitor_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button_togglelistboxmonitor.Click, HideLogToolStripMenuItem.Click
-        If My.Settings.showmonitorlog = 0 Then
+        If My.Settings.showmonitorlog = False Then
             showmonitorlog()
         Else
             hidemonitorlog()

@@ -237,7 +237,7 @@ Public Class AdvancedRenameTests
             Assert.Equal("Ready", f.StatusLabel.Text)
             Assert.True(f.buttonstartrename.Enabled)
             f.TextBox_End_String.Text = "_1?"
-            UI.PressKey(f.TextBox_End_String, ChrW(13))
+            UI.PressKey(f.TextBox_End_String, ChrW(Keys.Enter))
             Assert.Equal(bad, f.TextBox_End_String.BackColor)
             Assert.Equal("Invalid Characters Used in Filename. ", f.StatusLabel.Text)
             Assert.False(f.buttonstartrename.Enabled)
