@@ -1,4 +1,4 @@
-''' <summary>The advanced rename (issue 4): folders, filter, preview, checks, Start.</summary>
+''' <summary>The advanced rename: folders, filter, preview, checks, Start.</summary>
 <Collection("UI")>
 Public Class AdvancedRenameTests
 

@@ -1,4 +1,4 @@
-''' <summary>Issue 6: the source and destination list tools, the views and folder mode.</summary>
+''' <summary>The source and destination list tools, the views and folder mode.</summary>
 <Collection("UI")>
 Public Class ListToolsTests
 

@@ -1,4 +1,4 @@
-''' <summary>Issue 7: the program log, in its tab and in the log file.</summary>
+''' <summary>The program log, in its tab and in the log file.</summary>
 <Collection("UI")>
 Public Class LogTests
 

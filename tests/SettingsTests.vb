@@ -1,7 +1,7 @@
 Imports Personal_Renamer
 Imports PR = Personal_Renamer
 
-''' <summary>Issue 7: settings files, the Settings dialog, the window's options, Help.</summary>
+''' <summary>Settings files, the Settings dialog, the window's options, Help.</summary>
 <Collection("UI")>
 Public Class SettingsTests
 

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Personal_Renamer
 
-''' <summary>Issue 8: the directory tree, drag and drop, opening folders and the web site.</summary>
+''' <summary>The directory tree, drag and drop, opening folders and the web site.</summary>
 <Collection("UI")>
 Public Class TreeAndDropTests
 
