@@ -6,7 +6,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 
-#Region "principles"
+#Region "Selected source files"
     Private Sub DeleteSelectedFilesFromMyComputerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteSelectedFilesFromMyComputerToolStripMenuItem.Click
         Dim erroroccured As Boolean = False
         Dim deletedany As Boolean = False
